@@ -1,0 +1,4 @@
+Partial Class Frm_Exp_Log
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_Log_Att
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_Titolo As System.Windows.Forms.Label
+    Friend WithEvents Dgv_Log_A As System.Windows.Forms.DataGridView
+    Friend WithEvents chk_Jol As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Time As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmb_Banda As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_Mod As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Mod As System.Windows.Forms.Label
+    Friend WithEvents lbl_Band As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pro As System.Windows.Forms.Label
+    Friend WithEvents lbl_Prg As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pun As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Coll As System.Windows.Forms.Label
+    Friend WithEvents Pic_J As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_Qso_Val As System.Windows.Forms.Label
+    Friend WithEvents lbl_Tit_Scor As System.Windows.Forms.Label
+    Friend WithEvents lbl_P As System.Windows.Forms.Label
+    Friend WithEvents btn_Date_A As System.Windows.Forms.Button
+    Friend WithEvents lbl_Avvisa As System.Windows.Forms.Label
+    Friend WithEvents Dtp_Data_L As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Dgv_Time_H As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_H_L As System.Windows.Forms.Label
+    Friend WithEvents btn_Vedi_Q As System.Windows.Forms.Button
+    Friend WithEvents btn_Ham As System.Windows.Forms.Button
+    Friend WithEvents btn_Fin As System.Windows.Forms.Button
+    Friend WithEvents btn_Clea As System.Windows.Forms.Button
+    Friend WithEvents btn_Qrz As System.Windows.Forms.Button
+    Friend WithEvents btn_fine As System.Windows.Forms.Button
+    Friend WithEvents btn_Sav As System.Windows.Forms.Button
+    Friend WithEvents Btn_Modi As System.Windows.Forms.Button
+    Friend WithEvents Btn_Del_Last As System.Windows.Forms.Button
+    Friend WithEvents Btn_Date_M As System.Windows.Forms.Button
+    Friend WithEvents Lbl_M_L As System.Windows.Forms.Label
+    Friend WithEvents Lbl_S_L As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Dgv_Time_M As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Pan_Time_C As System.Windows.Forms.Panel
+    Friend WithEvents lbl_Cal As System.Windows.Forms.Label
+    Friend WithEvents txt_Rice As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Tit_Coun As System.Windows.Forms.Label
+    Friend WithEvents lbl_Oy As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ope As System.Windows.Forms.Label
+    Friend WithEvents txt_FM As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Oper As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,142 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Man_Agg
+    Inherits System.Windows.Forms.Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla trascinando il mouse nell'Editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Man_Agg))
+        Me.Lbl_Clos = New System.Windows.Forms.Label
+        Me.lbl_Tit_Ag = New System.Windows.Forms.Label
+        Me.Prb_Agg = New System.Windows.Forms.ProgressBar
+        Me.Btn_Esci = New System.Windows.Forms.Button
+        Me.Btn_Esegui = New System.Windows.Forms.Button
+        Me.Rtb_Aggio = New System.Windows.Forms.RichTextBox
+        Me.Rtb_Avvis = New System.Windows.Forms.RichTextBox
+        Me.SuspendLayout()
+        '
+        'Lbl_Clos
+        '
+        Me.Lbl_Clos.BackColor = System.Drawing.Color.White
+        Me.Lbl_Clos.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Lbl_Clos.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lbl_Clos.ForeColor = System.Drawing.Color.Blue
+        Me.Lbl_Clos.Location = New System.Drawing.Point(77, 163)
+        Me.Lbl_Clos.Name = "Lbl_Clos"
+        Me.Lbl_Clos.Size = New System.Drawing.Size(187, 18)
+        Me.Lbl_Clos.TabIndex = 632
+        Me.Lbl_Clos.Text = "Label1"
+        Me.Lbl_Clos.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Lbl_Clos.Visible = False
+        '
+        'lbl_Tit_Ag
+        '
+        Me.lbl_Tit_Ag.BackColor = System.Drawing.Color.Transparent
+        Me.lbl_Tit_Ag.Font = New System.Drawing.Font("Comic Sans MS", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbl_Tit_Ag.ForeColor = System.Drawing.Color.Red
+        Me.lbl_Tit_Ag.Location = New System.Drawing.Point(8, 1)
+        Me.lbl_Tit_Ag.Name = "lbl_Tit_Ag"
+        Me.lbl_Tit_Ag.Size = New System.Drawing.Size(328, 25)
+        Me.lbl_Tit_Ag.TabIndex = 631
+        Me.lbl_Tit_Ag.Text = "Aggiornamenti Manuali"
+        Me.lbl_Tit_Ag.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'Prb_Agg
+        '
+        Me.Prb_Agg.Location = New System.Drawing.Point(5, 145)
+        Me.Prb_Agg.Name = "Prb_Agg"
+        Me.Prb_Agg.Size = New System.Drawing.Size(331, 8)
+        Me.Prb_Agg.TabIndex = 630
+        '
+        'Btn_Esci
+        '
+        Me.Btn_Esci.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Esci.Location = New System.Drawing.Point(270, 162)
+        Me.Btn_Esci.Name = "Btn_Esci"
+        Me.Btn_Esci.Size = New System.Drawing.Size(61, 23)
+        Me.Btn_Esci.TabIndex = 627
+        Me.Btn_Esci.Text = "Esci"
+        Me.Btn_Esci.UseVisualStyleBackColor = True
+        '
+        'Btn_Esegui
+        '
+        Me.Btn_Esegui.Enabled = False
+        Me.Btn_Esegui.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btn_Esegui.Location = New System.Drawing.Point(5, 162)
+        Me.Btn_Esegui.Name = "Btn_Esegui"
+        Me.Btn_Esegui.Size = New System.Drawing.Size(66, 23)
+        Me.Btn_Esegui.TabIndex = 626
+        Me.Btn_Esegui.Text = "Esegui"
+        Me.Btn_Esegui.UseVisualStyleBackColor = True
+        '
+        'Rtb_Aggio
+        '
+        Me.Rtb_Aggio.BackColor = System.Drawing.Color.White
+        Me.Rtb_Aggio.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Rtb_Aggio.ForeColor = System.Drawing.Color.Blue
+        Me.Rtb_Aggio.Location = New System.Drawing.Point(5, 96)
+        Me.Rtb_Aggio.Name = "Rtb_Aggio"
+        Me.Rtb_Aggio.ReadOnly = True
+        Me.Rtb_Aggio.Size = New System.Drawing.Size(331, 50)
+        Me.Rtb_Aggio.TabIndex = 629
+        Me.Rtb_Aggio.Text = ""
+        '
+        'Rtb_Avvis
+        '
+        Me.Rtb_Avvis.BackColor = System.Drawing.Color.White
+        Me.Rtb_Avvis.Font = New System.Drawing.Font("Arial Narrow", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Rtb_Avvis.ForeColor = System.Drawing.Color.Blue
+        Me.Rtb_Avvis.Location = New System.Drawing.Point(5, 34)
+        Me.Rtb_Avvis.Name = "Rtb_Avvis"
+        Me.Rtb_Avvis.ReadOnly = True
+        Me.Rtb_Avvis.Size = New System.Drawing.Size(331, 60)
+        Me.Rtb_Avvis.TabIndex = 628
+        Me.Rtb_Avvis.Text = ""
+        '
+        'Frm_Man_Agg
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(342, 191)
+        Me.Controls.Add(Me.Lbl_Clos)
+        Me.Controls.Add(Me.lbl_Tit_Ag)
+        Me.Controls.Add(Me.Prb_Agg)
+        Me.Controls.Add(Me.Btn_Esci)
+        Me.Controls.Add(Me.Btn_Esegui)
+        Me.Controls.Add(Me.Rtb_Aggio)
+        Me.Controls.Add(Me.Rtb_Avvis)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Frm_Man_Agg"
+        Me.Text = "Frm_Man_Agg"
+        Me.TopMost = True
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Lbl_Clos As System.Windows.Forms.Label
+    Friend WithEvents lbl_Tit_Ag As System.Windows.Forms.Label
+    Friend WithEvents Prb_Agg As System.Windows.Forms.ProgressBar
+    Friend WithEvents Btn_Esci As System.Windows.Forms.Button
+    Friend WithEvents Btn_Esegui As System.Windows.Forms.Button
+    Friend WithEvents Rtb_Aggio As System.Windows.Forms.RichTextBox
+    Friend WithEvents Rtb_Avvis As System.Windows.Forms.RichTextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_Mod_Log
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btn_Clea As System.Windows.Forms.Button
+    Friend WithEvents btn_fine As System.Windows.Forms.Button
+    Friend WithEvents btn_Sav As System.Windows.Forms.Button
+    Friend WithEvents txt_Rice As System.Windows.Forms.TextBox
+    Friend WithEvents btn_Ham As System.Windows.Forms.Button
+    Friend WithEvents btn_Fin As System.Windows.Forms.Button
+    Friend WithEvents btn_Qrz As System.Windows.Forms.Button
+    Friend WithEvents lbl_Cal As System.Windows.Forms.Label
+    Friend WithEvents lbl_Avvisa As System.Windows.Forms.Label
+    Friend WithEvents Dgv_Time_M As System.Windows.Forms.DataGridView
+    Friend WithEvents Dgv_Time_H As System.Windows.Forms.DataGridView
+    Friend WithEvents Txt_Note As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Annul As System.Windows.Forms.TextBox
+    Friend WithEvents Pic_Spday As System.Windows.Forms.PictureBox
+    Friend WithEvents Txt_Qrg_K As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Locat As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Tip_Class As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Ti_Cl As System.Windows.Forms.Label
+    Friend WithEvents lbl_Tit_Coun As System.Windows.Forms.Label
+    Friend WithEvents lbl_Oy As System.Windows.Forms.Label
+    Friend WithEvents lbl_Ope As System.Windows.Forms.Label
+    Friend WithEvents txt_FM As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Oper As System.Windows.Forms.TextBox
+    Friend WithEvents txt_Qth As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Qth As System.Windows.Forms.Label
+    Friend WithEvents Pan_Time_C As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_H_L As System.Windows.Forms.Label
+    Friend WithEvents Lbl_M_L As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_S_L As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Mh As System.Windows.Forms.Label
+    Friend WithEvents Dtp_Data_M As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chk_Jol As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Time As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cmb_Banda As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_Mod As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Mod As System.Windows.Forms.Label
+    Friend WithEvents lbl_Band As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pro As System.Windows.Forms.Label
+    Friend WithEvents lbl_Prg As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pun_Hu As System.Windows.Forms.Label
+    Friend WithEvents Pic_J As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_P As System.Windows.Forms.Label
+    Friend WithEvents Lbl_N As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Id As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Call As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class

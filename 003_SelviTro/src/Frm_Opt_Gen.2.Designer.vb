@@ -1,0 +1,56 @@
+Partial Class Frm_Opt_Gen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Btn_Save As System.Windows.Forms.Button
+    Friend WithEvents Btn_Exit As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Dir_L As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Dir_B As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Dir_D As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Dir_Ei As System.Windows.Forms.Label
+    Friend WithEvents Btn_M03 As System.Windows.Forms.Button
+    Friend WithEvents Btn_M02 As System.Windows.Forms.Button
+    Friend WithEvents Btn_M01 As System.Windows.Forms.Button
+    Friend WithEvents Btn_C01 As System.Windows.Forms.Button
+    Friend WithEvents Btn_C02 As System.Windows.Forms.Button
+    Friend WithEvents Btn_C03 As System.Windows.Forms.Button
+    Friend WithEvents Btn_C04 As System.Windows.Forms.Button
+    Friend WithEvents Btn_M04 As System.Windows.Forms.Button
+    Friend WithEvents Btn_Clear As System.Windows.Forms.Button
+    Friend WithEvents lbl_Tit_O As System.Windows.Forms.Label
+    Friend WithEvents Pan_Pref_2 As System.Windows.Forms.Panel
+    Friend WithEvents Pan_Pref_3 As System.Windows.Forms.Panel
+    Friend WithEvents Btn_Pan1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_Pan3 As System.Windows.Forms.Button
+    Friend WithEvents Fdb_Gen As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Pan_Pref_1 As System.Windows.Forms.Panel
+    Friend WithEvents Btn_Pan2 As System.Windows.Forms.Button
+    Friend WithEvents Chk_Back As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_Qso As System.Windows.Forms.CheckBox
+    Friend WithEvents lbl_Ban_P As System.Windows.Forms.Label
+    Friend WithEvents cmb_Ban_P As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_Mod_P As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_Mod_P As System.Windows.Forms.Label
+    Friend WithEvents chk_Color As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_Call As System.Windows.Forms.CheckBox
+    Friend WithEvents chk_Nomi_El As System.Windows.Forms.CheckBox
+    Friend WithEvents Pic_Vis_Q As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_Vis_H As System.Windows.Forms.PictureBox
+    Friend WithEvents Btn_Test_H As System.Windows.Forms.Button
+    Friend WithEvents Btn_Test_Q As System.Windows.Forms.Button
+    Friend WithEvents lbl_Avv_Op As System.Windows.Forms.Label
+    Friend WithEvents lbl_Opt_Avv As System.Windows.Forms.Label
+    Friend WithEvents Chb_Ham_YN As System.Windows.Forms.CheckBox
+    Friend WithEvents txt_Hamq_Pwd As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txt_Hamq_Login As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txt_Qr_Pwd As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Qr_Pwd As System.Windows.Forms.Label
+    Friend WithEvents txt_Qr_Login As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Qrz As System.Windows.Forms.Label
+    Friend WithEvents Chb_Qrz_YN As System.Windows.Forms.CheckBox
+End Class

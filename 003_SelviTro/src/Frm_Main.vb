@@ -1,6 +1,5 @@
 Imports System
 Imports System.Data
-Imports System.String
 Imports System.IO
 Imports System.Data.SqlServerCe
 

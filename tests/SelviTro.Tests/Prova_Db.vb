@@ -1,0 +1,54 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+
+' The program's forms and modules keep their state in default instances and shared
+' variables, as in the running program: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: a scratch copy of the program's databases, and the answer given to
+''' the program's message boxes, which would otherwise wait for a click.
+''' </summary>
+Public Module Prova_Db
+    Public Messaggi As New List(Of String)
+    Public Risposta As DialogResult = DialogResult.Yes
+    Private WithEvents X_Tim As Timer
+
+    ''' <summary>Copies the freshly built .sdf files into a new folder and points |DataDirectory| at it.</summary>
+    Public Function Nuovo_Db() As String
+        Messaggi.Clear()
+        Risposta = DialogResult.Yes
+        If X_Tim Is Nothing Then
+            X_Tim = New Timer With {.Interval = 100}
+            X_Tim.Start()
+        End If
+        Dim X_Dir As String = Path.Combine(Path.GetTempPath, "SelviTro_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(X_Dir)
+        For Each X_File As String In {"Sysarex_Att.sdf", "Book_1.sdf"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Db", X_File), Path.Combine(X_Dir, X_File))
+        Next
+        AppDomain.CurrentDomain.SetData("DataDirectory", X_Dir)
+        Return X_Dir
+    End Function
+
+    ''' <summary>Answers each open message box with Risposta and keeps its text in Messaggi.</summary>
+    Private Sub X_Tim_Tick(sender As Object, e As EventArgs) Handles X_Tim.Tick
+        For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            If X_Frm.GetType.Name = "MessageBoxForm" Then
+                Dim X_Campo As FieldInfo = X_Frm.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messaggi.Add(If(X_Campo Is Nothing, X_Frm.Text, CStr(X_Campo.GetValue(X_Frm))))
+                X_Frm.DialogResult = Risposta
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms' timers and pending events run for the given time.</summary>
+    Public Sub Attendi(X_Ms As Integer)
+        Dim X_Fine As Date = Now.AddMilliseconds(X_Ms)
+        While Now < X_Fine
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+End Module

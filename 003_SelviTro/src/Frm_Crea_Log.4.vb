@@ -137,7 +137,7 @@ Partial Public Class Frm_Crea_Log
                 X_New_Log(21) = Trim(Lbl_Prg_yn.Text)
                 X_New_Log(22) = Trim(Lbl_Gen_Re_Hu.Text)
                 X_New_Log(23) = Trim(X_Cod_Pr)
-                X_New_Log(24) = Trim(Lbl_Sp_Iq_At.Text)
+                X_New_Log(24) = Trim(Lbl_Sp_Iq_Hu.Text)
                 X_New_Log(25) = "N"
                 X_New_Log(26) = X_Ceck_Log
                 X_New_Log(27) = Trim(X_Cod_Cl)

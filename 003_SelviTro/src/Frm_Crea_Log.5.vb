@@ -33,12 +33,12 @@ Partial Public Class Frm_Crea_Log
                             lbl_Avv_Hu.BackColor = Color.Yellow
                             lbl_Avv_Hu.ForeColor = Color.Red
                         Case 1
-                        Case 2
                             lbl_Avv_At.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(237 + X_Lang_Value))) & Chr(13) _
                                         & My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(323 + X_Lang_Value)))
                             'Colore dello sfondo e del testo
                             lbl_Avv_At.BackColor = Color.Yellow
                             lbl_Avv_At.ForeColor = Color.Red
+                        Case 2
                     End Select
 
                     btn_Modif.Enabled = False
@@ -56,11 +56,11 @@ Partial Public Class Frm_Crea_Log
                             lbl_Avv_Hu.BackColor = Color.Yellow
                             lbl_Avv_Hu.ForeColor = Color.Red
                         Case 1
-                        Case 2
                             lbl_Avv_At.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(290 + X_Lang_Value)))
                             'Colore dello sfondo e del testo
                             lbl_Avv_At.BackColor = Color.Yellow
                             lbl_Avv_At.ForeColor = Color.Red
+                        Case 2
                     End Select
 
                     btn_Modif.Enabled = True

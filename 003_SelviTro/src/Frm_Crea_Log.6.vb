@@ -75,29 +75,29 @@ Partial Public Class Frm_Crea_Log
                 ' The activator is also the responsible operator. Their own name, gender and email
                 ' are copied into the responsible panel, and that panel is disabled.
                 Case 1
-                    Pan_Res_H.Enabled = False
+                    Pan_Res_A.Enabled = False
                     ' Str puts a leading space before a positive number, so Trim is needed to
                     ' build the key. With X_Lang_Value 0, this key is "String102".
                     Lbl_Ope_Log.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(102 + X_Lang_Value)))
 
-                    Txt_Find_R_Hu.Text = txt_Find_L.Text
-                    Lbl_Op_Re_Hu.Text = Lbl_Ope_Log.Text
-                    Lbl_Gen_Re_Hu.Text = Lbl_Gen_La.Text
-                    Lbl_Ema_Re_Hu.Text = Lbl_Ema_At.Text
+                    Txt_Find_R_At.Text = txt_Find_L.Text
+                    Lbl_Op_Re_At.Text = Lbl_Log_Ope.Text
+                    Lbl_Gen_Re_At.Text = Lbl_Gen_La.Text
+                    Lbl_Ema_Re_At.Text = Lbl_Ema_At.Text
 
                 Case 2 'Att  
-                    Pan_Res_H.Enabled = True
+                    Pan_Res_A.Enabled = True
                     Lbl_Ope_Log.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(47 + X_Lang_Value)))
 
                 Case 3  'SWL
-                    Pan_Res_H.Enabled = True
+                    Pan_Res_A.Enabled = True
                     Lbl_Ope_Log.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(47 + X_Lang_Value)))
 
 
                 Case 4  'Spec Att
-                    Pan_Res_H.Enabled = True
+                    Pan_Res_A.Enabled = True
                     Lbl_Ope_Log.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(47 + X_Lang_Value)))
-                    Txt_Find_R_Hu.Focus()
+                    Txt_Find_R_At.Focus()
                 Case 5
 
                 Case 6
@@ -189,6 +189,7 @@ Partial Public Class Frm_Crea_Log
         X_Cmd = New SqlCeCommand(X_Sql(12), X_Con_Dbg)  'SCELTA BAND
         If X_Con_Dbg.State = ConnectionState.Closed Then X_Con_Dbg.Open()
         X_Cmd.ExecuteNonQuery()
+        X_Imp_Data(17) = Lbl_Log_Num.Text
 
         ' Esporta tutto come cabrillo
         Frm_Exp_Log.Esporta_Cabrillo(2)
@@ -653,11 +654,22 @@ Partial Public Class Frm_Crea_Log
     End Sub
 
     Private Sub Btn_Camb_At_Click(sender As Object, e As EventArgs) Handles Btn_Camb_At.Click
-
+        Btn_Find_R_At.Enabled = True
+        Txt_Find_R_At.Text = ""
+        Lbl_Op_Re_At.Text = ""
+        Lbl_Gen_Re_At.Text = ""
+        Lbl_Ema_Re_At.Text = ""
+        Nome_Log()
+        Txt_Find_R_At.Focus()
     End Sub
 
     Private Sub Btn_Mod_R_At_Click(sender As Object, e As EventArgs) Handles Btn_Mod_R_At.Click
+        Me.Visible = False
+        Frm_Pers_Dat.txt_Rice.Text = Txt_Find_R_At.Text
+        Frm_Pers_Dat.ShowDialog()
+        Me.Visible = True
 
+        Btn_Find_R_At_Click(sender, e)
     End Sub
 
     Private Sub Btn_Find_R_Hu_Click(sender As Object, e As EventArgs) Handles Btn_Find_R_Hu.Click

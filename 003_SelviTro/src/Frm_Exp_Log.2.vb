@@ -222,7 +222,7 @@ Partial Public Class Frm_Exp_Log
     Private Sub Rdb_Tra_MouseEnter(sender As Object, e As EventArgs) Handles Rdb_Tra.MouseEnter
         Lbl_Avvi_1.BackColor = Color.Yellow
         Lbl_Avvi_1.ForeColor = Color.Red
-        Lbl_Avvi_1.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(3053 + X_Lang_Value)))
+        Lbl_Avvi_1.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(305 + X_Lang_Value)))
 
     End Sub
 

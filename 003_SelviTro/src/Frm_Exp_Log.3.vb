@@ -11,7 +11,7 @@ Partial Public Class Frm_Exp_Log
       If Fdb_Exp.ShowDialog() = DialogResult.OK Then
             Lbl_Avvi_2.Text = Fdb_Exp.SelectedPath
             ' The folder changes only on OK, so cancelling keeps the previous X_Per_Expo.
-            X_Per_Expo = Fdb_Exp.SelectedPath
+            X_Per_Expo = Fdb_Exp.SelectedPath & "\"
         End If
     End Sub
 

@@ -362,11 +362,11 @@ Partial Public Class Frm_Exp_Log
 
         Try
             If X_1 > 110 Then
-                ' X_Percorso is joined directly to the name, so it must end with a path separator.
+                ' X_Per_Expo is joined directly to the name, so it must end with a path separator.
                 ' The file is named call_operator plus the extension.
-                oBook.SaveAs(X_Percorso & X_Call & "_" & X_Ope & ".xlsx")
+                oBook.SaveAs(X_Per_Expo & X_Call & "_" & X_Ope & ".xlsx")
             Else
-                oBook.SaveAs(X_Percorso & X_Call & "_" & X_Ope & ".xls")
+                oBook.SaveAs(X_Per_Expo & X_Call & "_" & X_Ope & ".xls")
             End If
 
         Catch ex As Exception

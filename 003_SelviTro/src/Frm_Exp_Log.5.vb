@@ -150,10 +150,10 @@ Partial Public Class Frm_Exp_Log
         X_S_Linea(4) = "NAME: " & X_Ope_Use & " / " & X_Ope_Resp
         X_S_Linea(5) = "ADDRESS: "
         X_S_Linea(6) = "ADDRESS-POSTALCODE: "
-        X_S_Linea(6) = "ADDRESS-CITY: "
-        X_S_Linea(7) = "ADDRESS-STATE-PROVINCE: "
-        X_S_Linea(8) = "ADDRESS-COUNTRY: " & X_Country_Use
-        X_S_Linea(9) = "CATEGORY-OPERATOR: SINGLE-OP"
+        X_S_Linea(7) = "ADDRESS-CITY: "
+        X_S_Linea(8) = "ADDRESS-STATE-PROVINCE: "
+        X_S_Linea(9) = "ADDRESS-COUNTRY: " & X_Country_Use
+        X_S_Linea(10) = "CATEGORY-OPERATOR: SINGLE-OP"
 
 
         Select Case X_Cod_Use
@@ -170,16 +170,16 @@ Partial Public Class Frm_Exp_Log
 
         End Select
 
-        X_S_Linea(10) = "CATEGORY-MODE: " & X_pre_Cat
-        X_S_Linea(11) = "CATEGORY-BAND:  All"
-        X_S_Linea(12) = "X-POINT: " & X_Pun_Cod_Use
-        X_S_Linea(13) = "X-QSO: " & Lbl_Qso_N.Text
-        X_S_Linea(14) = "CLAIMED-SCORE: " & X_Score_Log.ToString
-        X_S_Linea(15) = "EMAIL: " & Trim(Txt_Ema_Cab.Text)
+        X_S_Linea(11) = "CATEGORY-MODE: " & X_pre_Cat
+        X_S_Linea(12) = "CATEGORY-BAND:  All"
+        X_S_Linea(13) = "X-POINT: " & X_Pun_Cod_Use
+        X_S_Linea(14) = "X-QSO: " & Lbl_Qso_N.Text
+        X_S_Linea(15) = "CLAIMED-SCORE: " & X_Score_Log.ToString
+        X_S_Linea(16) = "EMAIL: " & Trim(Txt_Ema_Cab.Text)
 
-        X_S_Linea(16) = "SOAPBOX: Log Name: " & X_Log_Name_Use
-        X_S_Linea(17) = "SOAPBOX: Comment " & Trim(Rtb_Comm.Text)
-        X_S_Linea(18) = "SOAPBOX: Fields Qrg-Band-Mode-Date-Time-User-Rst-Prg-Call-Rst-Code"
+        X_S_Linea(17) = "SOAPBOX: Log Name: " & X_Log_Name_Use
+        X_S_Linea(18) = "SOAPBOX: Comment " & Trim(Rtb_Comm.Text)
+        X_S_Linea(19) = "SOAPBOX: Fields Qrg-Band-Mode-Date-Time-User-Rst-Prg-Call-Rst-Code"
 
         ' CreateText truncates an existing file, so the header must be written before
         ' Scrive_Record_Cabri appends the QSO lines.
@@ -189,8 +189,8 @@ Partial Public Class Frm_Exp_Log
 
 
         'Scrivo le righe di intestazione--------------------------------------------------------------------------------------------------------------------------
-        For X_Indice = 0 To 18
-            ' The loop writes indexes 0 to 18 only, so slots 19 and 20 are never written.
+        For X_Indice = 0 To 19
+            ' The loop writes indexes 0 to 19 only, so slot 20 is never written.
             sw.WriteLine(X_S_Linea(X_Indice))
         Next
 

@@ -295,7 +295,7 @@ Partial Public Class Frm_Exp_Log
 
                     If X_Adi_Camp(19) Then X_App = X_App & X_Adif_Tag(25) & Trim(Len(X_Str_Lin(41))) & ">" & X_Str_Lin(41)
                     If X_Adi_Camp(20) Then X_App = X_App & X_Adif_Tag(26) & Trim(Len(X_Str_Lin(19))) & ">" & X_Str_Lin(19)
-                    If X_Adi_Camp(21) Then X_App = X_App & X_Adif_Tag(32) & Trim(Len(X_Str_Lin(4))) & ">" & X_Str_Lin(4)
+                    If X_Adi_Camp(21) Then X_App = X_App & X_Adif_Tag(15) & Trim(Len(X_Str_Lin(4))) & ">" & X_Str_Lin(4)
                     If X_Adi_Camp(22) Then X_App = X_App & X_Adif_Tag(27) & Trim(Len(X_Str_Lin(46))) & ">" & X_Str_Lin(46)
                     If X_Adi_Camp(23) Then X_App = X_App & X_Adif_Tag(32) & Trim(Len(X_Str_Lin(22))) & ">" & X_Str_Lin(22)
 

@@ -192,7 +192,7 @@ Public Class Frm_First_Agg
             Case Is = 0
                 X_Sql(0) = "SELECT * FROM IMPOST_GEN"
             Case Is = 1
-                X_Sql(1) = "UPDATE TAB_AGG SET AGG_FIRST_YEA = " & X_Year
+                X_Sql(1) = "UPDATE TAB_AGG SET AGG_FIRST_YEAR = " & X_Year
             Case Is = 2
             Case Is = 3
         End Select
@@ -246,6 +246,10 @@ Public Class Frm_First_Agg
         Prb_Agg.Value = 6
         btn_Esci.Enabled = True
         Tim_Clo.Enabled = True
+        Crea_Sql(1)
+        X_Cmd = New SqlCeCommand(X_Sql(1), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then X_Con_Dbg.Open()
+        X_Cmd.ExecuteNonQuery()
         X_Con_Dbb.Close()
         X_Con_Dbg.Close()
     End Sub

@@ -122,14 +122,13 @@ Public Class Frm_Gest_Log
                 Mod_Variabili.X_Sql(4) = "UPDATE ELEN_LOG SET LOG_IN_USO = 'Y' WHERE ID_L = " & CInt(Lbl_Id_L.Text)
                 Mod_Variabili.X_Sql(4) &= "AND LOG_YEAR = " & CInt(Lbl_Ye_Log.Text)
             Case 5
-                ' Entries in LOG_ATT are removed before the log row in ELEN_LOG. Both are matched
-                ' on log number, callsign and X_Year_Use, which is not the X_Year used to list the
-                ' logs.
-                Mod_Variabili.X_Sql(5) = "DELETE LOG_ATT WHERE LOG_NUM = " & CInt(Lbl_Log_Num.Text) & " AND LOG_CALL_USE = @Call_L "
-                Mod_Variabili.X_Sql(5) &= "AND LOG_QSO_YEAR = " & Mod_Variabili.X_Year_Use
+                ' The QSOs (LOG_HUN for a hunter log, LOG_ATT otherwise) are removed before the log
+                ' row in ELEN_LOG. Both are matched on log number, callsign and the chosen row's year.
+                Mod_Variabili.X_Sql(5) = "DELETE " & If(Lbl_Co.Text = "0", "LOG_HUN", "LOG_ATT") & " WHERE LOG_NUM = " & CInt(Lbl_Log_Num.Text) & " AND LOG_CALL_USE = @Call_L "
+                Mod_Variabili.X_Sql(5) &= "AND LOG_QSO_YEAR = " & CInt(Lbl_Ye_Log.Text)
             Case 6
                 Mod_Variabili.X_Sql(6) = "DELETE ELEN_LOG WHERE LOG_NUM = " & CInt(Lbl_Log_Num.Text) & " AND  CALL_LOG = @Call_L "
-                Mod_Variabili.X_Sql(6) &= "AND LOG_YEAR = " & Mod_Variabili.X_Year_Use
+                Mod_Variabili.X_Sql(6) &= "AND LOG_YEAR = " & CInt(Lbl_Ye_Log.Text)
             Case 7
             Case 8
             Case 9

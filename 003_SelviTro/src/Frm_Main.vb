@@ -156,7 +156,7 @@ Public Class Frm_Main
 				Frm_Auto_Agg.Controllo_Agg()
 
 				If X_Agg_Disp_F Then
-					Frm_Auto_Agg.Controllo_Agg()
+					Controllo_First_Anno()
 					Legge_Agg()
 					Assegna_Stringhe()
 				End If
@@ -350,12 +350,12 @@ Public Class Frm_Main
     Private Sub Controllo_Path()
 
         Controllo_Cartelle()
-        X_Pref_Us(18) = X_Pht & "Logs\"
+        X_Pref_Us(20) = X_Pht & "Logs\"
 
 
-        X_Pref_Us(20) = X_Pht & "Backup\"
-        X_Pref_Us(21) = X_Pht & "Download\"
-        X_Pref_Us(22) = X_Pht & "Exp_Imp\"
+        X_Pref_Us(18) = X_Pht & "Backup\"
+        X_Pref_Us(22) = X_Pht & "Download\"
+        X_Pref_Us(21) = X_Pht & "Exp_Imp\"
         Dim X_Sql As String
         ' There is no WHERE clause, so every IMPOST_GEN row gets the same four paths.
         X_Sql = "UPDATE IMPOST_GEN SET PER_BACK = @PER_BACK,"
@@ -363,20 +363,20 @@ Public Class Frm_Main
         X_Sql = X_Sql + "PER_DOWN = @PER_DOWN,"
         X_Sql = X_Sql + "PER_EXP = @PER_EXP"
         X_Cmd = New SqlCeCommand(X_Sql, X_Con_Dbg)
-        X_Cmd.Parameters.AddWithValue("@PER_BACK", X_Pref_Us(20))
-        X_Cmd.Parameters.AddWithValue("@PER_LOG", X_Pref_Us(18))
-        X_Cmd.Parameters.AddWithValue("@PER_DOWN", X_Pref_Us(21))
-        X_Cmd.Parameters.AddWithValue("@PER_EXP", X_Pref_Us(22))
+        X_Cmd.Parameters.AddWithValue("@PER_BACK", X_Pref_Us(18))
+        X_Cmd.Parameters.AddWithValue("@PER_LOG", X_Pref_Us(20))
+        X_Cmd.Parameters.AddWithValue("@PER_DOWN", X_Pref_Us(22))
+        X_Cmd.Parameters.AddWithValue("@PER_EXP", X_Pref_Us(21))
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
         End If
         X_Cmd.ExecuteNonQuery()
         ' These are written into the default Frm_Opt_Gen instance so the options dialog shows the
         ' paths in use.
-        Frm_Opt_Gen.Lbl_Dir_L.Text = X_Pref_Us(18)
-        Frm_Opt_Gen.Lbl_Dir_B.Text = X_Pref_Us(20)
-        Frm_Opt_Gen.Lbl_Dir_D.Text = X_Pref_Us(21)
-        Frm_Opt_Gen.Lbl_Dir_Ei.Text = X_Pref_Us(22)
+        Frm_Opt_Gen.Lbl_Dir_L.Text = X_Pref_Us(20)
+        Frm_Opt_Gen.Lbl_Dir_B.Text = X_Pref_Us(18)
+        Frm_Opt_Gen.Lbl_Dir_D.Text = X_Pref_Us(22)
+        Frm_Opt_Gen.Lbl_Dir_Ei.Text = X_Pref_Us(21)
 
     End Sub
 
@@ -753,7 +753,11 @@ Public Class Frm_Main
     End Sub
 
     Private Sub Mst_Mod_Log_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mst_Mod_Log.Click
+        Me.Visible = False
+        Frm_Log_Mod.Lbl_Id_L.Text = X_Id_Use
+        Frm_Log_Mod.ShowDialog()
         Frm_Main_LocationChanged(sender, e)
+        Me.Visible = True
     End Sub
 
     Private Sub Mst_Exp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mst_Exp.Click
@@ -887,6 +891,13 @@ Public Class Frm_Main
         Me.Visible = False
         Frm_Opt_Gen.Btn_Pan1_Click(sender, e)
         Frm_Opt_Gen.ShowDialog()
+        Assegna_Stringhe()
+        Me.Mst_Ita.Checked = (X_Lang_Value = 0)
+        Me.Mst_Eng.Checked = (X_Lang_Value = 1000)
+        Me.Mst_Fra.Checked = (X_Lang_Value = 2000)
+        Me.Mst_Spa.Checked = (X_Lang_Value = 3000)
+        Me.Mst_Ted.Checked = (X_Lang_Value = 4000)
+        Assegna_Internet()
         Frm_Main_LocationChanged(sender, e)
         Me.Visible = True
     End Sub

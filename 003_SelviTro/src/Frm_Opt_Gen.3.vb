@@ -186,12 +186,12 @@ Partial Public Class Frm_Opt_Gen
             X_Pref_Us(16) = Rd_Pref("HAMQTH_LOGIN").ToString
             X_Pref_Us(17) = Rd_Pref("HAMQTH_PWD").ToString
             X_Pref_Us(18) = Rd_Pref("PER_BACK").ToString
-            ' Slot 19 is never filled by this read, and PER_DOWN goes to slot 21 and PER_EXP to
+            ' Slot 19 is never filled by this read, and PER_EXP goes to slot 21 and PER_DOWN to
             ' slot 22. Keep these indexes in step with Assegna_Old_Pref_2 and Assegna_New_Pref,
             ' which address the folders by slot number.
             X_Pref_Us(20) = Rd_Pref("PER_LOG").ToString
-            X_Pref_Us(22) = Rd_Pref("PER_EXP").ToString
-            X_Pref_Us(21) = Rd_Pref("PER_DOWN").ToString
+            X_Pref_Us(21) = Rd_Pref("PER_EXP").ToString
+            X_Pref_Us(22) = Rd_Pref("PER_DOWN").ToString
             X_Pref_Us(23) = Rd_Pref("SUGG_CA_IN").ToString
             X_Pref_Us(24) = Rd_Pref("SUGG_NA_IN").ToString
 
@@ -448,8 +448,8 @@ Partial Public Class Frm_Opt_Gen
 
         X_Per_Back = X_Pref_Us(18) : Lbl_Dir_B.Text = X_Pref_Us(18)
         X_Per_Logs = X_Pref_Us(20) : Lbl_Dir_L.Text = X_Pref_Us(20)
-        X_Per_Expo = X_Pref_Us(22) : Lbl_Dir_Ei.Text = X_Pref_Us(22)
-        X_Per_Down = X_Pref_Us(21) : Lbl_Dir_D.Text = X_Pref_Us(21)
+        X_Per_Expo = X_Pref_Us(21) : Lbl_Dir_Ei.Text = X_Pref_Us(21)
+        X_Per_Down = X_Pref_Us(22) : Lbl_Dir_D.Text = X_Pref_Us(22)
 
         Txt_Ca_In.Text = X_Pref_Us(23)  ' CallSignSug_Ini
         Txt_No_In.Text = X_Pref_Us(24)  ' NomeSug_Ini
@@ -527,6 +527,10 @@ Partial Public Class Frm_Opt_Gen
                         End If
                         X_Cmd.ExecuteNonQuery()
                         X_Backup = True
+                        ' Panel 1 is stored, so the second pass looks only at panels 2 and 3.
+                        For k As Integer = 0 To 10
+                            X_Pref_Us(k) = X_New_Pref(k)
+                        Next
                     End If
                 Case 1
                     Controllo_Save()

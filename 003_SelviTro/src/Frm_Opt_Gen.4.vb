@@ -74,10 +74,10 @@ Partial Public Class Frm_Opt_Gen
         Btn_C01.Visible = True
         Btn_M01.Visible = False
         If Fdb_Gen.ShowDialog = DialogResult.OK Then
-            Lbl_Dir_L.Text = Fdb_Gen.SelectedPath
+            Lbl_Dir_L.Text = Fdb_Gen.SelectedPath & "\"
             ' Folder mapping: Lbl_Dir_L to 20, Lbl_Dir_B to 18, Lbl_Dir_D to 22, Lbl_Dir_Ei to 21.
             ' The Cxx handlers and Btn_Def read the same X_Pref_Us indexes back.
-            X_New_Pref(20) = Fdb_Gen.SelectedPath
+            X_New_Pref(20) = Fdb_Gen.SelectedPath & "\"
         Else
             Btn_C01_Click(sender, e)
         End If
@@ -88,8 +88,8 @@ Partial Public Class Frm_Opt_Gen
         Btn_C02.Visible = True
         Btn_M02.Visible = False
         If Fdb_Gen.ShowDialog = DialogResult.OK Then
-            Lbl_Dir_B.Text = Fdb_Gen.SelectedPath
-            X_New_Pref(18) = Fdb_Gen.SelectedPath
+            Lbl_Dir_B.Text = Fdb_Gen.SelectedPath & "\"
+            X_New_Pref(18) = Fdb_Gen.SelectedPath & "\"
         Else
             Btn_C02_Click(sender, e)
         End If
@@ -100,8 +100,8 @@ Partial Public Class Frm_Opt_Gen
         Btn_C03.Visible = True
         Btn_M03.Visible = False
         If Fdb_Gen.ShowDialog = DialogResult.OK Then
-            Lbl_Dir_D.Text = Fdb_Gen.SelectedPath
-            X_New_Pref(22) = Fdb_Gen.SelectedPath
+            Lbl_Dir_D.Text = Fdb_Gen.SelectedPath & "\"
+            X_New_Pref(22) = Fdb_Gen.SelectedPath & "\"
         Else
             Btn_C03_Click(sender, e)
         End If
@@ -112,8 +112,8 @@ Partial Public Class Frm_Opt_Gen
         Btn_C04.Visible = True
         Btn_M04.Visible = False
         If Fdb_Gen.ShowDialog = DialogResult.OK Then
-            Lbl_Dir_Ei.Text = Fdb_Gen.SelectedPath
-            X_New_Pref(21) = Fdb_Gen.SelectedPath
+            Lbl_Dir_Ei.Text = Fdb_Gen.SelectedPath & "\"
+            X_New_Pref(21) = Fdb_Gen.SelectedPath & "\"
         Else
             Btn_C04_Click(sender, e)
         End If
@@ -178,7 +178,7 @@ Partial Public Class Frm_Opt_Gen
 
         ' Written trimmed into X_Pref_Us on every change, so unlike the folders there is no cancel
         ' step for this value.
-        X_Pref_Us(15) = Trim(Txt_Pref_D.Text)
+        X_Pref_Us(3) = Trim(Txt_Pref_D.Text)
 
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class Frm_Opt_Gen
     End Sub
     Private Sub Txt_Pref_F_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Pref_F.TextChanged
 
-        X_Pref_Us(14) = Trim(Txt_Pref_F.Text)
+        X_Pref_Us(2) = Trim(Txt_Pref_F.Text)
 
     End Sub
 

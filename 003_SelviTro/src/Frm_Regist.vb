@@ -222,10 +222,10 @@ Public Class Frm_Regist
             Case 1
 
                 X_Sql(1) = "SELECT * FROM DIR_ATT "
-                ' A callsign counts as found in DIR_ATT only if CODE_ABIL is 'Y' and YEAR_ABIL
+                ' A callsign counts as found in DIR_ATT only if ABIL_ATT is 'Y' and YEAR_ABIL
                 ' equals X_Year. The year is concatenated into the text, not passed as a
                 ' parameter.
-                X_Sql(1) &= "WHERE CODE_ABIL = 'Y' "
+                X_Sql(1) &= "WHERE ABIL_ATT = 'Y' "
                 X_Sql(1) &= "AND CALL = @CALL "
                 X_Sql(1) &= "AND YEAR_ABIL = " & X_Year
 
@@ -363,7 +363,7 @@ Public Class Frm_Regist
             Txt_Ema.Text = rGen("EMAIL_ATT").ToString
             Cmb_Coun.Text = rGen("COUNTRY").ToString
             Txt_Locat.Text = rGen("LOCATOR").ToString
-            X_Code_A = rGen("CODE_ABIL").ToString
+            X_Code_A = rGen("ABIL_ATT").ToString
             X_Error = False
 
         End While

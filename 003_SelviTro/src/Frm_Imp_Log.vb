@@ -45,7 +45,7 @@ Public Class Frm_Imp_Log
     Dim X_Lin_Int(50) As String
     ''' <summary>
     ''' This holds the fields of the contact line being imported, split on "&lt;". Entries 0 to 48
-    ''' are filled, and 0 to 47 go into the LOG_ATT insert.
+    ''' are filled, and 0 to 47 go into the LOG_ATT or LOG_HUN insert.
     ''' </summary>
     Dim X_Dat_Str(50) As String
     '
@@ -59,6 +59,12 @@ Public Class Frm_Imp_Log
     ''' </summary>
     Dim X_Dupe_Year As Integer
     Dim X_Dupe_Num As Integer
+    Dim X_Dupe_Call As String
+    ''' <summary>
+    ''' Type (0 hunter, 1 activator) of the log the QSOs go to: the header's LOG_COD_TIP for a
+    ''' transfer file, the log in use for ADIF. It picks LOG_HUN or LOG_ATT.
+    ''' </summary>
+    Dim X_Tip_Imp As Integer
     '
 
     Private Sub Frm_Imp_Log_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -197,6 +203,7 @@ Public Class Frm_Imp_Log
                 ' This must run before Controllo_Imp, because the name lookup in Crea_Sql(2) uses
                 ' X_Lin_Int(16), which is filled here.
                 Legge_Int_Log_Imp()
+                X_Tip_Imp = CInt(X_Lin_Int(7))
                 '
                 If X_Sost = False Then
                     ' In keep mode, an existing log with the same name stops the import. The
@@ -239,6 +246,9 @@ Public Class Frm_Imp_Log
                         Crea_Sql(7)
                         '
                         X_Cmd = New Data.SqlServerCe.SqlCeCommand(X_Sql(7), X_Con_Dbg)
+                        X_Cmd.Parameters.AddWithValue("@LOG_NUM", X_Dupe_Num)
+                        X_Cmd.Parameters.AddWithValue("@CALL", X_Dupe_Call)
+                        X_Cmd.Parameters.AddWithValue("@YEAR", X_Dupe_Year)
                         If X_Con_Dbg.State = ConnectionState.Closed Then X_Con_Dbg.Open()
                         X_Cmd.ExecuteNonQuery()
                         '
@@ -252,7 +262,29 @@ Public Class Frm_Imp_Log
                     End If
                 End If
             Case 1 ' Formato Adif
-
+                ' Each record up to <EOR> after the header is one QSO of the log in use; a
+                ' QSO already in the log (Crea_Sql(8)) is skipped.
+                Frm_Main.Legge_Log_In_Uso()
+                X_Tip_Imp = X_Log_Tipe
+                Dim X_Adi As String = My.Computer.FileSystem.ReadAllText(Trim(Lbl_Avvi_2.Text))
+                If InStr(X_Adi, "<EOH>", CompareMethod.Text) > 0 Then X_Adi = Mid(X_Adi, InStr(X_Adi, "<EOH>", CompareMethod.Text) + 5)
+                For Each X_Rec As String In Split(X_Adi, "<EOR>", -1, CompareMethod.Text)
+                    If InStr(X_Rec, "<") = 0 Then Continue For
+                    Array.Clear(X_Data, 0, X_Data.Length)
+                    Legge_Qso_Adi(X_Rec)
+                    Crea_Sql(8)
+                    X_Cmd = New SqlCeCommand(X_Sql(8), X_Con_Dbg)
+                    If X_Con_Dbg.State = ConnectionState.Closed Then X_Con_Dbg.Open()
+                    If X_Cmd.ExecuteReader.Read Then Continue For
+                    Assegna_Qso_Adi()
+                    Import_Log()
+                    X_Prog_Use += 1
+                Next
+                X_Cmd = New SqlCeCommand("UPDATE ELEN_LOG SET LOG_PROG = @LOG_PROG WHERE ID_L = @ID_L", X_Con_Dbg)
+                X_Cmd.Parameters.AddWithValue("@LOG_PROG", X_Prog_Use)
+                X_Cmd.Parameters.AddWithValue("@ID_L", X_Id_Use)
+                X_Cmd.ExecuteNonQuery()
+                Frm_Main.Legge_Log_In_Uso()
             Case 2 ' Formato Cabrillo
 
         End Select
@@ -412,7 +444,7 @@ Public Class Frm_Imp_Log
                 ' going to the n-th column. A new column has to be added at the same position in
                 ' both halves. Fields 10, 11, 18, 35, 41 and 46 go through CInt, so an empty or
                 ' non-numeric value there throws while the statement is built.
-                X_Sql(3) = "INSERT INTO LOG_ATT ("
+                X_Sql(3) = "INSERT INTO " & If(X_Tip_Imp = 0, "LOG_HUN", "LOG_ATT") & " ("
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_CALL,"
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_OPER,"
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_QTH,"
@@ -675,17 +707,17 @@ Public Class Frm_Imp_Log
                            " AND LOG_YEAR = " & X_Dupe_Year & _
                            " AND LOG_NUM = " & X_Dupe_Num
             Case 7
-                Select Case X_Log_Tipe
+                Select Case X_Tip_Imp
                     Case 0 ' Log Hun
-                        X_Sql(7) = "DELETE LOG_HUN WHERE  "
+                        X_Sql(7) = "DELETE LOG_HUN WHERE LOG_NUM = @LOG_NUM AND LOG_CALL_USE = @CALL AND LOG_QSO_YEAR = @YEAR"
                     Case 1 ' Log Att
-                        X_Sql(7) = "DELETE LOG_ATT WHERE  "
+                        X_Sql(7) = "DELETE LOG_ATT WHERE LOG_NUM = @LOG_NUM AND LOG_CALL_USE = @CALL AND LOG_QSO_YEAR = @YEAR"
                     Case 2 ' Log Maratona
                 End Select
             Case 8
-                X_Sql(8) = "SELECT * FROM lOG_ATT WHERE LOG_QSO_CALL = '" & Sql_Txt(X_Data(0)) & "' AND " & _
+                X_Sql(8) = "SELECT * FROM " & If(X_Tip_Imp = 0, "LOG_HUN", "LOG_ATT") & " WHERE LOG_QSO_CALL = '" & Sql_Txt(X_Data(0)) & "' AND " & _
                            "LOG_BAND = '" & Sql_Txt(X_Data(6)) & "' AND LOG_MODE = '" & Sql_Txt(X_Data(2)) & _
-                           "' AND LOG_DATE = '" & Sql_Txt(X_Data(5)) & "'"
+                           "' AND LOG_DATE = '" & Sql_Txt(X_Data(3)) & "'"
             Case 10
                 X_Sql(10) = "SELECT * FROM POS_FORM "
                 X_Sql(10) = X_Sql(10) & "WHERE NUM_FORM = " & X_Form_Num
@@ -780,8 +812,8 @@ Public Class Frm_Imp_Log
     ''' <summary>
     ''' Parses one ADIF record. The text is split on "&lt;", the piece before the first tag is
     ''' skipped, and each tag name (before ":") is matched in lower case. The value is whatever
-    ''' follows "&gt;" up to the next "&lt;", trailing spaces included, and the length in the tag is
-    ''' not used: "&lt;BAND:3&gt;80M &lt;" yields "80M ".
+    ''' follows "&gt;" up to the next "&lt;" (call, mode and band are trimmed), and the length in
+    ''' the tag is not used. A 4-digit time gets seconds 00.
     ''' </summary>
     Private Sub Legge_Qso_Adi(ByVal X_Sx As String)
         Dim X_Parse() As String
@@ -793,7 +825,7 @@ Public Class Frm_Imp_Log
                 Case "call"
                     '"<CALL:n>...<"
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(0) = X_St(1)
+                    X_Data(0) = Trim(X_St(1))
                 Case "gridsquare"
                     '"<GRIDSQUARE:6> JN 51 SV "
                     X_St = Split(X_Parse(X_St_C), ">")
@@ -801,23 +833,25 @@ Public Class Frm_Imp_Log
                 Case "mode"
                     '"<MODE:3>SSB "
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(2) = X_St(1)
+                    X_Data(2) = Trim(X_St(1))
                 Case "qso_date"
                     '"<QSO_DATE:8>19960228<"
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(3) = X_St(1).Substring(6, 2) & "/" & X_St(1).Substring(5, 2) & "/" & X_St(1).Substring(0, 4)
+                    X_Data(3) = X_St(1).Substring(6, 2) & "/" & X_St(1).Substring(4, 2) & "/" & X_St(1).Substring(0, 4)
                 Case "time_on"
                     '"<TIME_ON:4>1628< "
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(4) = X_St(1).Substring(0, 2) & ":" & X_St(1).Substring(3, 2) & ":" & X_St(1).Substring(4, 2)
+                    X_St(1) = (Trim(X_St(1)) & "00").Substring(0, 6)
+                    X_Data(4) = X_St(1).Substring(0, 2) & ":" & X_St(1).Substring(2, 2) & ":" & X_St(1).Substring(4, 2)
                 Case "time_off"
                     '<TIME_OFF:4>1742<
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(5) = X_St(1).Substring(0, 2) & ":" & X_St(1).Substring(3, 2) & ":" & X_St(1).Substring(4, 2)
+                    X_St(1) = (Trim(X_St(1)) & "00").Substring(0, 6)
+                    X_Data(5) = X_St(1).Substring(0, 2) & ":" & X_St(1).Substring(2, 2) & ":" & X_St(1).Substring(4, 2)
                 Case "band"
                     '<BAND:3>80M<
                     X_St = Split(X_Parse(X_St_C), ">")
-                    X_Data(6) = X_St(1)
+                    X_Data(6) = Trim(X_St(1))
                 Case "freq"
                     '<FREQ:7>3.63254
                     X_St = Split(X_Parse(X_St_C), ">")
@@ -830,7 +864,7 @@ Public Class Frm_Imp_Log
                     '"<MY_GRIDSQUARE:6>JN61JJ<"
                     X_St = Split(X_Parse(X_St_C), ">")
                     X_Data(9) = X_St(1)
-                Case "rst_Sent"
+                Case "rst_sent"
                     '"<RST_SENT:3>599<"
                     X_St = Split(X_Parse(X_St_C), ">")
                     X_Data(10) = X_St(1)
@@ -951,6 +985,7 @@ Public Class Frm_Imp_Log
             X_Dupe_Id = CInt((X_Read("ID_L")).ToString)
             X_Dupe_Year = CInt((X_Read("LOG_YEAR")).ToString)
             X_Dupe_Num = CInt((X_Read("LOG_NUM")).ToString)
+            X_Dupe_Call = X_Read("CALL_LOG").ToString
         End While
     End Sub
 
@@ -991,7 +1026,7 @@ Public Class Frm_Imp_Log
         '
         Try
             ' Any exception, from a short line or a failing insert, leaves the loop. Rows inserted
-            ' before it stay in LOG_ATT.
+            ' before it stay in LOG_ATT or LOG_HUN.
             Using X_Sr As New System.IO.StreamReader(X_File)
                 Dim X_Row As String
                 Dim X_St() As String
@@ -1064,6 +1099,28 @@ Public Class Frm_Imp_Log
             End Using
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Puts the ADIF QSO read into X_Data in the transfer file's field order, with the log in use
+    ''' as owner, so Import_Log inserts it as it does a transfer QSO.
+    ''' </summary>
+    Private Sub Assegna_Qso_Adi()
+        For X_I As Integer = 0 To 48
+            X_Dat_Str(X_I) = ""
+        Next
+        X_Dat_Str(0) = X_Data(0) : X_Dat_Str(1) = Trim(X_Data(18)) : X_Dat_Str(2) = Trim(X_Data(19))
+        X_Dat_Str(4) = X_Data(3) : X_Dat_Str(5) = X_Data(4) : X_Dat_Str(6) = X_Data(5)
+        X_Dat_Str(7) = X_Data(6) : X_Dat_Str(8) = X_Data(2) : X_Dat_Str(9) = X_Cod_U_Desc
+        X_Dat_Str(10) = X_Prog_Use.ToString : X_Dat_Str(11) = X_Log_Num_Use.ToString : X_Dat_Str(12) = X_Log_Tipe.ToString
+        X_Dat_Str(13) = Trim(X_Data(11)) : X_Dat_Str(14) = Trim(X_Data(1))
+        X_Dat_Str(15) = "N" : X_Dat_Str(16) = "N" : X_Dat_Str(17) = "N" : X_Dat_Str(18) = "0"
+        X_Dat_Str(19) = X_Call_Use : X_Dat_Str(20) = X_Ope_Use : X_Dat_Str(21) = X_Gen_Use : X_Dat_Str(22) = X_Country_Use
+        X_Dat_Str(23) = Trim(X_Data(17)) : X_Dat_Str(24) = Trim(X_Data(7)) : X_Dat_Str(28) = X_Year_Use.ToString
+        X_Dat_Str(29) = X_Call_Resp : X_Dat_Str(30) = X_Ope_Resp : X_Dat_Str(31) = X_Gen_Resp
+        X_Dat_Str(32) = Trim(X_Data(10)) : X_Dat_Str(34) = X_Cod_Use : X_Dat_Str(35) = "0" : X_Dat_Str(41) = "0"
+        X_Dat_Str(43) = Trim(X_Data(15)) : X_Dat_Str(44) = Trim(X_Data(14)) : X_Dat_Str(45) = X_Locat_Use
+        X_Dat_Str(46) = If(IsNumeric(X_Data(12)), Trim(X_Data(12)), "0")
     End Sub
 
     Private Sub Import_Log()

@@ -156,6 +156,7 @@ Public Class Frm_Pr_Log
    End Sub
 
    Private Sub Crea_sSQL(ByVal X_Sc As Integer)
+      Dim X_Tab As String = If(X_Log_Tipe = 0, "LOG_HUN", "LOG_ATT")
 
       Select Case X_Sc
          Case 0
@@ -164,9 +165,9 @@ Public Class Frm_Pr_Log
             ' X_Sql(0) keeps its previous text.
             Select Case X_Log_Tipe
                Case 0
-                  X_Sql(0) = "SELECT * FROM LOG_HUN" & " WHERE LOG_CALL_USE = @CallUse AND LOG_QSO_YEAR = " & X_Year & " AND LOG_QSO_PROG = " & X_Prog_cerc & " ORDER BY LOG_QSO_PROG"
+                  X_Sql(0) = "SELECT * FROM LOG_HUN" & " WHERE LOG_CALL_USE = @CallUse AND LOG_QSO_YEAR = " & X_Year & " AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_QSO_PROG = " & X_Prog_cerc & " ORDER BY LOG_QSO_PROG"
                Case 1
-                  X_Sql(0) = "SELECT * FROM LOG_ATT" & " WHERE LOG_CALL_USE = @CallUse AND LOG_QSO_YEAR = " & X_Year & " AND LOG_QSO_PROG = " & X_Prog_cerc & " ORDER BY LOG_QSO_PROG"
+                  X_Sql(0) = "SELECT * FROM LOG_ATT" & " WHERE LOG_CALL_USE = @CallUse AND LOG_QSO_YEAR = " & X_Year & " AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_QSO_PROG = " & X_Prog_cerc & " ORDER BY LOG_QSO_PROG"
                Case 2
             End Select
 
@@ -190,30 +191,30 @@ Public Class Frm_Pr_Log
 
          Case 3
          Case 4
-            ' The band, mode, country and callsign queries read only LOG_ATT and count only QSOs
-            ' with LOG_QSO_ANN = 'N'.
-            X_Sql(4) = "SELECT LOG_BAND, COUNT(LOG_BAND) AS X_TOT FROM LOG_ATT "
+            ' The band, mode, country and callsign queries read the log type's table and count only
+            ' QSOs with LOG_QSO_ANN = 'N'.
+            X_Sql(4) = "SELECT LOG_BAND, COUNT(LOG_BAND) AS X_TOT FROM " & X_Tab & " "
             X_Sql(4) += "WHERE LOG_CALL_USE = @CallUse "
             X_Sql(4) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(4) += "AND LOG_QSO_ANN = 'N' "
             X_Sql(4) += "AND LOG_QSO_YEAR = " & X_Year & " "
             X_Sql(4) += "GROUP BY LOG_BAND"
          Case 5
-            X_Sql(5) = "SELECT COUNT(*) AS X_ANN FROM LOG_ATT "
+            X_Sql(5) = "SELECT COUNT(*) AS X_ANN FROM " & X_Tab & " "
             X_Sql(5) += "WHERE LOG_CALL_USE = @CallUse "
             X_Sql(5) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(5) += "AND LOG_QSO_ANN = 'Y' "
             X_Sql(5) += "AND LOG_QSO_YEAR = " & X_Year & " "
 
          Case 6
-            X_Sql(6) = "SELECT COUNT(*) AS X_VAL FROM LOG_ATT "
+            X_Sql(6) = "SELECT COUNT(*) AS X_VAL FROM " & X_Tab & " "
             X_Sql(6) += "WHERE LOG_CALL_USE = @CallUse "
             X_Sql(6) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(6) += "AND LOG_QSO_ANN = 'N' "
             X_Sql(6) += "AND LOG_QSO_YEAR = " & X_Year & " "
 
          Case 7
-            X_Sql(7) = "SELECT LOG_MODE, COUNT(LOG_MODE) AS X_TOT FROM LOG_ATT "
+            X_Sql(7) = "SELECT LOG_MODE, COUNT(LOG_MODE) AS X_TOT FROM " & X_Tab & " "
             X_Sql(7) += "WHERE LOG_CALL_USE = @CallUse "
             X_Sql(7) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(7) += "AND LOG_QSO_ANN = 'N' "
@@ -221,7 +222,7 @@ Public Class Frm_Pr_Log
             X_Sql(7) += "GROUP BY LOG_MODE"
 
          Case 8
-            X_Sql(8) = "SELECT DISTINCT LOG_COUNTRY_QSO FROM LOG_ATT WHERE LOG_CALL_USE = @CallUse "
+            X_Sql(8) = "SELECT DISTINCT LOG_COUNTRY_QSO FROM " & X_Tab & " WHERE LOG_CALL_USE = @CallUse "
             X_Sql(8) += "AND LOG_QSO_YEAR = " & X_Year & " "
             X_Sql(8) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(8) += "AND LOG_QSO_ANN = 'N' "
@@ -229,7 +230,7 @@ Public Class Frm_Pr_Log
             X_Sql(8) += "AND LOG_COUNTRY_QSO <> ''"
 
          Case 9
-            X_Sql(9) = "SELECT DISTINCT LOG_QSO_CALL FROM LOG_ATT WHERE LOG_CALL_USE = @CallUse "
+            X_Sql(9) = "SELECT DISTINCT LOG_QSO_CALL FROM " & X_Tab & " WHERE LOG_CALL_USE = @CallUse "
             X_Sql(9) += "AND LOG_QSO_YEAR = " & X_Year & " "
             X_Sql(9) += "AND LOG_NUM = " & X_Log_Num_Use & " "
             X_Sql(9) += "AND LOG_QSO_ANN = 'N' "
@@ -888,12 +889,12 @@ Public Class Frm_Pr_Log
 
       ' Stemma_2.png is read from the program folder twice on every page. If the file is missing,
       ' Image.FromFile throws and the page is not drawn.
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 50, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 50, 25, 90, 120)
 
       e.Graphics.DrawString("LOG By " & X_Call_Use, Font2, Brushes.Blue, 572, 50, X_cent)
       e.Graphics.DrawString(X_String_Print(0) & " Sysarex Award " & X_Year, Font2, Brushes.Red, 572, 80, X_cent)
 
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 1040, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 1040, 25, 90, 120)
 
       ' X_Fine_Doc is shared by all three documents. The summary branch ends the document and
       ' clears the flag for the next run.
@@ -1118,11 +1119,11 @@ Public Class Frm_Pr_Log
       X_Left.Alignment = StringAlignment.Near
       X_Right.Alignment = StringAlignment.Far
       print_Dn.DefaultPageSettings.Landscape = False
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 50, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 50, 25, 90, 120)
 
       e.Graphics.DrawString("LOG By " & X_Call_Use, Font2, Brushes.Blue, 392, 50, X_cent)
       e.Graphics.DrawString(X_String_Print(0) & "Sysarex Award " & X_Year, Font2, Brushes.Red, 392, 75, X_cent)
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 675, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 675, 25, 90, 120)
 
       If X_Fine_Doc = True Then
          e.Graphics.DrawString(X_String_Print(6), Font2, Brushes.Black, 340, 120)
@@ -1312,11 +1313,11 @@ Public Class Frm_Pr_Log
       X_Left.Alignment = StringAlignment.Near
       X_Right.Alignment = StringAlignment.Far
       print_Dn.DefaultPageSettings.Landscape = False
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 50, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 50, 25, 90, 120)
 
       e.Graphics.DrawString("LOG By " & X_Call_Use, Font2, Brushes.Blue, 392, 50, X_cent)
       e.Graphics.DrawString(X_String_Print(0) & "Sysarex Award " & X_Year, Font2, Brushes.Red, 392, 75, X_cent)
-      e.Graphics.DrawImage(Image.FromFile(Application.StartupPath + "\Stemma_2.png"), 675, 25, 90, 120)
+      e.Graphics.DrawImage(Image.FromFile(IO.Path.Combine(Application.StartupPath, "Stemma_2.png")), 675, 25, 90, 120)
 
       If X_Fine_Doc = True Then
          e.Graphics.DrawString(X_String_Print(6) & ":", Font2, Brushes.Black, 340, 120)

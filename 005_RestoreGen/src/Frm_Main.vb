@@ -158,7 +158,7 @@ Public Class Frm_Main
         If IO.Directory.Exists(strPath) Then
             Ofd_Back.InitialDirectory = strPath
         Else
-            Ofd_Back.InitialDirectory = "C:\"
+            Ofd_Back.InitialDirectory = Path.GetPathRoot(Application.StartupPath)
         End If
         If Ofd_Back.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Nome_Bak = Ofd_Back.FileName
@@ -233,9 +233,11 @@ Public Class Frm_Main
         Try
             Using zip As Ionic.Zip.ZipFile _
                 = Ionic.Zip.ZipFile.Read(lbl_Avv_2.Text)
-                Dim X_Base As String = Path.GetFullPath("C:\")
+                ' The backup holds each file's path from the root of its disk, so the root of the
+                ' program's own path ("C:\" on Windows, "/" elsewhere) puts the files back in place.
+                Dim X_Base As String = Path.GetFullPath(Path.GetPathRoot(Application.StartupPath))
                 ' Every entry is checked before anything is written, so one entry that resolves
-                ' outside C:\ stops the whole extraction. For example, "Data\a.mdb" becomes
+                ' outside X_Base stops the whole extraction. For example, "Data\a.mdb" becomes
                 ' C:\Data\a.mdb and passes, while a rooted "D:\a.mdb" is returned unchanged by
                 ' Path.Combine and fails the check.
                 For Each X_Entry As ZipEntry In zip
@@ -244,9 +246,9 @@ Public Class Frm_Main
                         Throw New IOException("Invalid entry path: " & X_Entry.FileName)
                     End If
                 Next
-                ' Entries land under C:\ at their stored folder paths and replace existing files
+                ' Entries land under X_Base at their stored folder paths and replace existing files
                 ' without asking.
-                zip.ExtractAll("C:\", ExtractExistingFileAction.OverwriteSilently)
+                zip.ExtractAll(X_Base, ExtractExistingFileAction.OverwriteSilently)
             End Using
         Catch ex As Exception
             MsgBox("Error : " & ex.Message.ToString, MsgBoxStyle.Critical, My.Resources.ResourceManager.GetString("String" & Trim(Str(238 + X_Lang_Val))))

@@ -7,7 +7,7 @@ Imports System.IO.Compression
 Imports System.Net
 Imports System.Threading
 
-Module Mod_Sito
+Public Module Mod_Sito
 
     Sub Main(ByVal X_Arg() As String)
         Dim X_Porta As Integer = 8765

@@ -1,0 +1,208 @@
+Imports System.Data.SqlServerCe
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports Xunit
+
+''' <summary>
+''' The jobs that talk to the award site and the callsign lookup services, run through the
+''' program's own code against the AwardSite stand-in started here on a free port, with
+''' IMPOST_GEN pointed at it; and the Excel export through the Excel stand-in.
+''' </summary>
+Public Class Rete_Test
+
+#Region "Aiuti"
+    Private Shared Sub Esegui(X_Sql As String, ParamArray X_Par() As Object)
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
+        X_Con.Open()
+        Dim X_Cmd As New SqlCeCommand(X_Sql, X_Con)
+        For X_I As Integer = 0 To X_Par.Length - 1
+            X_Cmd.Parameters.AddWithValue("@P" & X_I, X_Par(X_I))
+        Next
+        X_Cmd.ExecuteNonQuery()
+        X_Con.Close()
+    End Sub
+
+    Private Shared Function Valore(X_Sql As String, Optional X_Db As String = "Sysarex_Att") As String
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
+        X_Con.Open()
+        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql, X_Con).ExecuteReader
+        Dim X_Ris As String = ""
+        If X_Rd.Read Then X_Ris = X_Rd(0).ToString
+        X_Con.Close()
+        Return X_Ris
+    End Function
+
+    ''' <summary>
+    ''' A scratch database whose IMPOST_GEN points at the stand-in, started on a free port and read
+    ''' back by the program as at start-up.
+    ''' </summary>
+    Private Shared Function Avvia_Sito() As HttpListener
+        Prova_Db.Nuovo_Db()
+        Dim X_Tcp As New TcpListener(IPAddress.Loopback, 0)
+        X_Tcp.Start()
+        Dim X_Url As String = "http://127.0.0.1:" & CType(X_Tcp.LocalEndpoint, IPEndPoint).Port & "/"
+        X_Tcp.Stop()
+        Dim X_Sito As HttpListener = AwardSite.Mod_Sito.Avvia(CType(X_Tcp.LocalEndpoint, IPEndPoint).Port, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"))
+        Esegui("UPDATE IMPOST_GEN SET WEB_PRG = @P0, WEB_AGG = @P1, QRZ_LINK = @P2, HAMQTH_LINK = @P3, USE_INTERN = 'Y'",
+               X_Url & "prg/", X_Url & "agg/", X_Url & "xml", X_Url & "xml.php?")
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
+        Legge_Agg()
+        Return X_Sito
+    End Function
+
+    Private Shared Sub Attendi_Che(X_Cond As Func(Of Boolean), X_Ms As Integer)
+        Dim X_Fine As Date = Now.AddMilliseconds(X_Ms)
+        While Not X_Cond() AndAlso Now < X_Fine
+            Prova_Db.Attendi(100)
+        End While
+    End Sub
+#End Region
+
+    <Fact>
+    Public Sub Aggiornamenti_Automatici_Eseguono_Lo_Script_Dati_E_Quello_Del_Book()
+        Dim X_Sito As HttpListener = Avvia_Sito()
+        Dim X_Frm As New Frm_Auto_Agg
+        Try
+            X_Frm.Show()
+            Prova_Db.Attendi(300)
+            Assert.True(X_Frm.Btn_Esegui.Enabled)
+            X_Frm.Btn_Esegui.PerformClick()
+            Prova_Db.Attendi(300)
+
+            Assert.Equal("3", Valore("SELECT COUNT(*) FROM DIR_ATT WHERE YEAR_ABIL = 2026"))
+            Assert.Equal("4", Valore("SELECT CODE_ATTIV FROM DIR_ATT WHERE CALL = 'II4SLV'"))
+            Assert.Equal("Trieste", Valore("SELECT CITY FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
+            Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK FROM TAB_AGG"))
+            Legge_Agg()
+            Assert.Equal("1-1", X_Agg_Num)
+        Finally
+            X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
+            X_Sito.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Versione_Scarica_E_Estrae_L_Aggiornamento_Che_Agg_Gen_Mette_Al_Suo_Posto()
+        Dim X_Sito As HttpListener = Avvia_Sito()
+        Dim X_Down As String = Path.Combine(Application.StartupPath, "Download", "Note_Agg.txt")
+        If File.Exists(X_Down) Then File.Delete(X_Down)
+        X_Pref_Us(22) = Path.GetTempPath
+        Vers_Num()
+        Dim X_Frm As New Frm_Soft_Agg
+        Try
+            X_Frm.Show()
+            Assert.True(X_Agg_Disp_S)
+            X_Frm.Btn_Esegui.PerformClick()
+            Attendi_Che(Function() X_Frm.tim_Close.Enabled, 10000)
+            ' The countdown would hand over to Agg_Gen and end the program.
+            X_Frm.tim_Close.Enabled = False
+            Assert.True(File.Exists(X_Down))
+            Assert.Equal({"SelviTro.exe", "Note_Agg.txt"}, File.ReadAllLines(Path.Combine(Application.StartupPath, "Agg_Ini.ini")))
+        Finally
+            X_Frm.Dispose()
+            X_Sito.Close()
+        End Try
+
+        ' Agg_Gen in a folder of its own, as it finds things beside the program.
+        Dim X_Prg As String = Path.Combine(Path.GetTempPath, "AggGen_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(X_Prg, "Download"))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Agg_Gen.exe"), Path.Combine(X_Prg, "Agg_Gen.exe"))
+        File.WriteAllText(Path.Combine(X_Prg, "Data.ini"), "0" & vbCrLf)
+        File.Copy(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
+        File.Move(X_Down, Path.Combine(X_Prg, "Download", "Note_Agg.txt"))
+        Dim X_Psi As New ProcessStartInfo("mono", "Agg_Gen.exe") With {.WorkingDirectory = X_Prg, .UseShellExecute = False}
+        X_Psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim X_Agg As Process = Process.Start(X_Psi)
+        Assert.True(X_Agg.WaitForExit(30000))
+        Assert.True(File.Exists(Path.Combine(X_Prg, "Note_Agg.txt")))
+        Assert.False(File.Exists(Path.Combine(X_Prg, "Download", "Note_Agg.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub Qrz_Accede_Con_Le_Credenziali_Giuste_E_Legge_Il_Nominativo()
+        Dim X_Sito As HttpListener = Avvia_Sito()
+        Try
+            QRZ_Data = New DataSet("Q_Data")
+            X_Qrz_User = "IZ0PRV" : X_Qrz_Pwd = "sbagliata"
+            Login_Qrz()
+            Assert.False(X_Qrz_is_Online)
+
+            X_Qrz_Pwd = "Qrz_Prova_26"
+            Login_Qrz()
+            Assert.True(X_Qrz_is_Online)
+            X_Error = True
+            Legge_Call_Q("IK4QLS")
+            Assert.False(X_Error)
+            Assert.Equal({"Giulio", "JN54AP", "Italy"}, {X_QH_Str(1), X_QH_Str(6), X_QH_Str(7)})
+
+            Legge_Call_Q("ZZ9ZZ")
+            Assert.True(X_Err_Qrz)
+        Finally
+            X_Qrz_is_Online = False
+            X_Sito.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HamQth_Accede_Con_Le_Credenziali_Giuste_E_Legge_Il_Nominativo()
+        Dim X_Sito As HttpListener = Avvia_Sito()
+        Try
+            HAMQ_Data = New DataSet("H_Data")
+            X_HamQ_User = "iz0prv" : X_HamQ_Pwd = "sbagliata"
+            Login_HamQ()
+            Assert.False(X_HamQ_is_Online)
+
+            X_HamQ_Pwd = "Ham_Prova_26"
+            Login_HamQ()
+            Assert.True(X_HamQ_is_Online)
+            X_Error = True
+            Legge_Call_H("DL3KWT")
+            Assert.False(X_Error)
+            Assert.Equal({"Klaus", "Kassel", "Germany", "230"}, {X_QH_Str(0), X_QH_Str(4), X_QH_Str(7), X_QH_Str(14)})
+
+            Legge_Call_H("ZZ9ZZ")
+            Assert.True(X_Err_HamQ)
+        Finally
+            X_HamQ_is_Online = False
+            X_Sito.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Esporta_Excel_Scrive_Le_Due_Impaginazioni()
+        Prova_Db.Nuovo_Db()
+        Dim X_Dir As String = Path.Combine(Path.GetTempPath, "Excel_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(X_Dir)
+        Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
+        Esegui("INSERT INTO ELEN_LOG (LOG_IN_USO, CALL_LOG, OPER_LOG, LOG_COD_TIP, LOG_NUM, LOG_YEAR, LOG_PROG, LOG_NAME) VALUES ('Y', 'IZ5BNT', 'Paola', 1, 7, 2026, 3, 'Prova.log')")
+        For Each X_Qso In {({"1", "IK4QLS", "Giulio", "N"}), ({"2", "DL3KWT", "Klaus", "Y"})}
+            Esegui("INSERT INTO LOG_ATT (LOG_NUM, LOG_CALL_USE, LOG_OPER_USE, LOG_QSO_YEAR, LOG_QSO_PROG, LOG_QSO_CALL, LOG_QSO_OPER, LOG_QSO_QRG, LOG_QSO_ANN, LOG_DATE, LOG_BAND, LOG_MODE) " _
+                   & "VALUES (7, 'IZ5BNT', 'Paola', 2026, @P0, @P1, @P2, '14.200', @P3, '15/12/2026', '20M', 'SSB')", X_Qso(0), X_Qso(1), X_Qso(2), X_Qso(3))
+        Next
+        X_Per_Expo = X_Dir & Path.DirectorySeparatorChar
+        X_Time_Code = "0101"
+        Dim X_Frm As New Frm_Exp_Log
+        Try
+            X_Frm.Show()
+            X_Frm.Rdb_Exc.Checked = True
+            X_Frm.Rdb_Exc_Rid.Checked = True
+            X_Frm.btn_Exp.PerformClick()
+            X_Frm.Rdb_Exc_Comp.Checked = True
+            X_Frm.btn_Exp.PerformClick()
+        Finally
+            X_Frm.btn_fine.Enabled = True
+            X_Frm.btn_fine.PerformClick()
+        End Try
+
+        Dim X_Rid() As String = File.ReadAllLines(Directory.GetFiles(X_Dir, "IZ5BNT_Paola-R-0101.xls*").Single)
+        Dim X_Comp() As String = File.ReadAllLines(Directory.GetFiles(X_Dir, "IZ5BNT_Paola-C-0101.xls*").Single)
+        Assert.Equal(4, X_Rid.Length)
+        Assert.Equal({"1", "IK4QLS", "Giulio"}, X_Rid(2).Split(vbTab).Take(3))
+        Assert.Equal("Ann", X_Rid(1).Split(vbTab).Last)
+        Assert.Equal("Y", X_Rid(3).Split(vbTab)(10))
+        Assert.Equal(15, X_Comp(1).Split(vbTab).Length)
+        Assert.Equal("14.200", X_Comp(2).Split(vbTab)(9))
+    End Sub
+
+End Class

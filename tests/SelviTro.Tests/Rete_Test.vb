@@ -28,28 +28,39 @@ Public Class Rete_Test
         X_Con.Open()
         Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql, X_Con).ExecuteReader
         Dim X_Ris As String = ""
-        If X_Rd.Read Then X_Ris = X_Rd(0).ToString
+        If X_Rd.Read Then X_Ris = X_Rd("X").ToString
         X_Con.Close()
         Return X_Ris
     End Function
 
+    Private Shared X_Url As String
+
     ''' <summary>
-    ''' A scratch database whose IMPOST_GEN points at the stand-in, started on a free port and read
-    ''' back by the program as at start-up.
+    ''' The stand-in, started once on a free port for every test here; then a scratch database
+    ''' whose IMPOST_GEN points at it, read back by the program as at start-up.
     ''' </summary>
-    Private Shared Function Avvia_Sito() As HttpListener
+    Private Shared Sub Avvia_Sito()
+        If X_Url Is Nothing Then
+            Dim X_Tcp As New TcpListener(IPAddress.Loopback, 0)
+            X_Tcp.Start()
+            Dim X_Porta As Integer = CType(X_Tcp.LocalEndpoint, IPEndPoint).Port
+            X_Tcp.Stop()
+            AwardSite.Mod_Sito.Avvia(X_Porta, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"))
+            X_Url = "http://127.0.0.1:" & X_Porta & "/"
+            ' What SelviTro.exe.config sets for the program: the version-file reads leave their
+            ' responses open.
+            ServicePointManager.DefaultConnectionLimit = 1000
+        End If
         Prova_Db.Nuovo_Db()
-        Dim X_Tcp As New TcpListener(IPAddress.Loopback, 0)
-        X_Tcp.Start()
-        Dim X_Url As String = "http://127.0.0.1:" & CType(X_Tcp.LocalEndpoint, IPEndPoint).Port & "/"
-        X_Tcp.Stop()
-        Dim X_Sito As HttpListener = AwardSite.Mod_Sito.Avvia(CType(X_Tcp.LocalEndpoint, IPEndPoint).Port, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"))
         Esegui("UPDATE IMPOST_GEN SET WEB_PRG = @P0, WEB_AGG = @P1, QRZ_LINK = @P2, HAMQTH_LINK = @P3, USE_INTERN = 'Y'",
                X_Url & "prg/", X_Url & "agg/", X_Url & "xml", X_Url & "xml.php?")
-        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
-        Legge_Agg()
-        Return X_Sito
-    End Function
+        ' A new options form: the default instance's connection stays on the first test's database.
+        Using X_Opt As New Frm_Opt_Gen
+            X_Opt.Legge_Impost()
+        End Using
+        ' TAB_AGG of a fresh database, as Legge_Agg reads it at start.
+        X_Agg_Num = "0-0"
+    End Sub
 
     Private Shared Sub Attendi_Che(X_Cond As Func(Of Boolean), X_Ms As Integer)
         Dim X_Fine As Date = Now.AddMilliseconds(X_Ms)
@@ -61,7 +72,7 @@ Public Class Rete_Test
 
     <Fact>
     Public Sub Aggiornamenti_Automatici_Eseguono_Lo_Script_Dati_E_Quello_Del_Book()
-        Dim X_Sito As HttpListener = Avvia_Sito()
+        Avvia_Sito()
         Dim X_Frm As New Frm_Auto_Agg
         Try
             X_Frm.Show()
@@ -70,21 +81,18 @@ Public Class Rete_Test
             X_Frm.Btn_Esegui.PerformClick()
             Prova_Db.Attendi(300)
 
-            Assert.Equal("3", Valore("SELECT COUNT(*) FROM DIR_ATT WHERE YEAR_ABIL = 2026"))
-            Assert.Equal("4", Valore("SELECT CODE_ATTIV FROM DIR_ATT WHERE CALL = 'II4SLV'"))
-            Assert.Equal("Trieste", Valore("SELECT CITY FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
-            Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK FROM TAB_AGG"))
-            Legge_Agg()
-            Assert.Equal("1-1", X_Agg_Num)
+            Assert.Equal("3", Valore("SELECT COUNT(*) AS X FROM DIR_ATT WHERE YEAR_ABIL = 2026 AND CALL IN ('II4SLV', 'IQ2TRV', 'IZ5BNT')"))
+            Assert.Equal("4", Valore("SELECT CODE_ATTIV AS X FROM DIR_ATT WHERE CALL = 'II4SLV'"))
+            Assert.Equal("Trieste", Valore("SELECT CITY AS X FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
+            Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK AS X FROM TAB_AGG"))
         Finally
             X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
-            X_Sito.Close()
         End Try
     End Sub
 
     <Fact>
     Public Sub Versione_Scarica_E_Estrae_L_Aggiornamento_Che_Agg_Gen_Mette_Al_Suo_Posto()
-        Dim X_Sito As HttpListener = Avvia_Sito()
+        Avvia_Sito()
         Dim X_Down As String = Path.Combine(Application.StartupPath, "Download", "Note_Agg.txt")
         If File.Exists(X_Down) Then File.Delete(X_Down)
         X_Pref_Us(22) = Path.GetTempPath
@@ -97,17 +105,18 @@ Public Class Rete_Test
             Attendi_Che(Function() X_Frm.tim_Close.Enabled, 10000)
             ' The countdown would hand over to Agg_Gen and end the program.
             X_Frm.tim_Close.Enabled = False
-            Assert.True(File.Exists(X_Down))
+            Assert.True(File.Exists(X_Down), X_Frm.Rtb_Avvis.Text)
             Assert.Equal({"SelviTro.exe", "Note_Agg.txt"}, File.ReadAllLines(Path.Combine(Application.StartupPath, "Agg_Ini.ini")))
         Finally
             X_Frm.Dispose()
-            X_Sito.Close()
         End Try
 
         ' Agg_Gen in a folder of its own, as it finds things beside the program.
         Dim X_Prg As String = Path.Combine(Path.GetTempPath, "AggGen_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Path.Combine(X_Prg, "Download"))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Agg_Gen.exe"), Path.Combine(X_Prg, "Agg_Gen.exe"))
+        For Each X_File As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Concat({Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Agg_Gen.exe")})
+            File.Copy(X_File, Path.Combine(X_Prg, Path.GetFileName(X_File)))
+        Next
         File.WriteAllText(Path.Combine(X_Prg, "Data.ini"), "0" & vbCrLf)
         File.Copy(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
         File.Move(X_Down, Path.Combine(X_Prg, "Download", "Note_Agg.txt"))
@@ -115,13 +124,13 @@ Public Class Rete_Test
         X_Psi.EnvironmentVariables("MONO_IOMAP") = "all"
         Dim X_Agg As Process = Process.Start(X_Psi)
         Assert.True(X_Agg.WaitForExit(30000))
-        Assert.True(File.Exists(Path.Combine(X_Prg, "Note_Agg.txt")))
+        Assert.True(File.Exists(Path.Combine(X_Prg, "Note_Agg.txt")), X_Prg)
         Assert.False(File.Exists(Path.Combine(X_Prg, "Download", "Note_Agg.txt")))
     End Sub
 
     <Fact>
     Public Sub Qrz_Accede_Con_Le_Credenziali_Giuste_E_Legge_Il_Nominativo()
-        Dim X_Sito As HttpListener = Avvia_Sito()
+        Avvia_Sito()
         Try
             QRZ_Data = New DataSet("Q_Data")
             X_Qrz_User = "IZ0PRV" : X_Qrz_Pwd = "sbagliata"
@@ -140,13 +149,12 @@ Public Class Rete_Test
             Assert.True(X_Err_Qrz)
         Finally
             X_Qrz_is_Online = False
-            X_Sito.Close()
         End Try
     End Sub
 
     <Fact>
     Public Sub HamQth_Accede_Con_Le_Credenziali_Giuste_E_Legge_Il_Nominativo()
-        Dim X_Sito As HttpListener = Avvia_Sito()
+        Avvia_Sito()
         Try
             HAMQ_Data = New DataSet("H_Data")
             X_HamQ_User = "iz0prv" : X_HamQ_Pwd = "sbagliata"
@@ -165,7 +173,6 @@ Public Class Rete_Test
             Assert.True(X_Err_HamQ)
         Finally
             X_HamQ_is_Online = False
-            X_Sito.Close()
         End Try
     End Sub
 

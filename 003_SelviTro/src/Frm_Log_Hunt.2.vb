@@ -202,6 +202,7 @@ Partial Public Class Frm_Log_Hunt
         X_At_Ok = False
         X_Rice = ""
         X_Rice_Call = ""
+        X_Str_Num = 0
 
         ' Both pending flags are cleared so an armed cancel or delete never carries over to the
         ' next entry.
@@ -311,11 +312,11 @@ Partial Public Class Frm_Log_Hunt
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             Calcola_Score()
-            ' X_Score_Log is read from the recalculated label before Crea_Sql(16) builds its
+            ' X_Score_Log is read from the recalculated label before Crea_Sql(8) builds its
             ' statement, so this order matters.
             X_Score_Log = CInt(lbl_Score_Hu.Text)
-            Crea_Sql(16)
-            X_Cmd = New SqlCeCommand(X_Sql(16), X_Con_Dbl)
+            Crea_Sql(8)
+            X_Cmd = New SqlCeCommand(X_Sql(8), X_Con_Dbl)
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             X_Backup = True
@@ -417,7 +418,7 @@ Partial Public Class Frm_Log_Hunt
     Private Sub Btn_Ann_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Ann.Click
         lbl_Avv_Hu.BackColor = Color.Yellow
         lbl_Avv_Hu.ForeColor = Color.Red
-        lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(1437 + X_Lang_Value)))
+        lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(143 + X_Lang_Value)))
         ' Cancel and Delete only arm the action and enable Save. Nothing is written until Save (or
         ' F9) runs, and the two flags are kept mutually exclusive.
         btn_Sav_Hu.Enabled = True
@@ -482,7 +483,8 @@ Partial Public Class Frm_Log_Hunt
             Carica_Punti()
             If X_Error Then
                 ' If the first lookup fails in mode 1, it is retried with the part after the
-                ' slash. The other modes retry with the same text.
+                ' slash. The other modes retry with the same text. A retry that finds the station
+                ' goes on to the duplicate check like a first-time match.
                 If X_Stroke_Num = 1 Then
                     X_Rice = X_Part(1)
                 End If
@@ -495,7 +497,7 @@ Partial Public Class Frm_Log_Hunt
                     lbl_Avv_Hu.Visible = True
                     Exit Sub
                 End If
-                Exit Sub
+                Carica_Punti()
             End If
             Controllo_Log()
             ' For a duplicate, Save stays disabled and the message gives the matching log number
@@ -593,7 +595,18 @@ Partial Public Class Frm_Log_Hunt
     End Sub
 
     Private Sub Controllo_Qrg()
-
+        X_Error = False
+        ' MHz and kHz are joined before the check, e.g. "14" and "250" give 14250, and compared
+        ' with the band edges Assegna_Band read: 1 below the band, 2 above it.
+        Dim X_Mhz As String = Cmb_Mhz.Text & Txt_Qrg_K.Text
+        Dim X_Mhz_N As Double = CInt(X_Mhz)
+        If X_Mhz_N < CInt(X_Qrg_In) Then
+            X_Error = True
+            X_Err_Num = 1
+        ElseIf X_Mhz_N > CInt(X_Qrg_End) Then
+            X_Error = True
+            X_Err_Num = 2
+        End If
     End Sub
 
     Private Sub Lbl_H_L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lbl_H_L.Click

@@ -227,9 +227,9 @@ Partial Public Class Frm_Log_Hunt
                 Txt_Note.Text = X_Row_Old(17)
                 Txt_Qth.Text = X_Row_Old(18)
                 Lbl_Id.Text = X_Row_Old(26)
-                Txt_Cou_Hu.Text = X_Row_Old(21)
-                Txt_Stat.Text = X_Row_Old(22)
-                Txt_Cit.Text = X_Row_Old(23)
+                Txt_Cou_Hu.Text = X_Row_Old(20)
+                Txt_Stat.Text = X_Row_Old(21)
+                Txt_Cit.Text = X_Row_Old(22)
                 txt_Prog_ric_Hu.Text = X_Row_Old(25)
             Case 2
                 Control_Strok(txt_Cerc_Hu.Text)
@@ -265,7 +265,6 @@ Partial Public Class Frm_Log_Hunt
             X_Log_Ins(A) = Replace(X_Log_Ins(A), " ' ", "'")
             X_Log_Ins(A) = Replace(X_Log_Ins(A), "' ", "'")
             X_Log_Ins(A) = Replace(X_Log_Ins(A), " '", "'")
-            X_Log_Ins(A) = Replace(X_Log_Ins(A), "'", "''")
             X_Log_Ins(A) = Replace(X_Log_Ins(A), "  ", " ")
         Next
     End Sub

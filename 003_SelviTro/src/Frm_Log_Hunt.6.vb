@@ -425,7 +425,7 @@ Partial Public Class Frm_Log_Hunt
         If X_Lang_Value = 0 Then Call Apre_CHM("NuovoQso.htm", Me)
     End Sub
     Private Sub tsm_Inf_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsm_Inf.Click
-
+        Frm_Info.ShowDialog()
     End Sub
 
     Private Sub Tsm_Back_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tsm_Back.Click
@@ -488,6 +488,197 @@ Partial Public Class Frm_Log_Hunt
     End Sub
 
     Private Sub Txt_Loc_Hu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Loc_Hu.TextChanged
+
+    End Sub
+
+    Private Sub txt_Cerc_Hu_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Cerc_Hu.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        Dim T_B As Int16 = Asc(e.KeyChar)
+        ' A leading zero is dropped.
+        If e.KeyChar = "0" And txt_Cerc_Hu.TextLength = 0 Then
+            T_B = 0
+            e.KeyChar = Chr(T_B)
+            Exit Sub
+        End If
+        ' Enter starts the search with three or more characters, as the Find button does.
+        If T_B = 13 And txt_Cerc_Hu.TextLength > 2 Then
+            T_B = 0
+            e.KeyChar = Chr(T_B)
+            btn_Find_Hu_Click(sender, e)
+            Exit Sub
+        End If
+        If T_B = 8 Then
+            e.KeyChar = Chr(T_B)
+            Exit Sub
+        End If
+        If T_B = 92 Then
+            T_B = 47
+        End If
+        ' A slash is never the first character, at most two are taken and never two in a row.
+        If T_B = 47 And txt_Cerc_Hu.TextLength > 0 Then
+            If X_Str_Num = 2 Then
+                T_B = 0
+                e.KeyChar = Chr(T_B)
+                Exit Sub
+            End If
+            X_Str_Num = X_Str_Num + 1
+            If X_Last_Char = "/" Then
+                T_B = 0
+            End If
+            e.KeyChar = Chr(T_B)
+            Exit Sub
+        End If
+        If (T_B > 47 And T_B < 58) Or (T_B > 64 And T_B < 91) Then
+            e.KeyChar = Chr(T_B)
+            Exit Sub
+        End If
+        T_B = 0
+        e.KeyChar = Chr(T_B)
+    End Sub
+
+    Private Sub Txt_Qrg_K_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Qrg_K.KeyPress
+        Dim kcode As Short
+        e.KeyChar = UCase(e.KeyChar)
+        kcode = Asc(e.KeyChar)
+        ' Enter moves to the mode list. Only digits and Backspace pass, and only while the field
+        ' is editable.
+        If kcode = 13 Then
+            kcode = 0
+            cmb_Mod_Hu.Focus()
+        Else
+            If Not Txt_Qrg_K.ReadOnly Then
+                If kcode = 8 And Txt_Qrg_K.TextLength > 0 Then
+                    e.KeyChar = Chr(kcode)
+                    Exit Sub
+                ElseIf kcode > 47 And kcode < 58 Then
+                    e.KeyChar = Chr(kcode)
+                    Exit Sub
+                End If
+            End If
+            kcode = 0
+            e.KeyChar = Chr(kcode)
+        End If
+    End Sub
+
+    Private Sub Txt_Qrg_K_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Qrg_K.LostFocus
+        ' Pads to three digits before the band check: "" gives "000" and "5" gives "005".
+        Select Case Txt_Qrg_K.TextLength
+            Case 0
+                Txt_Qrg_K.Text = "000"
+            Case 1
+                Txt_Qrg_K.Text = "00" & Trim(Txt_Qrg_K.Text)
+            Case 2
+                Txt_Qrg_K.Text = "0" & Trim(Txt_Qrg_K.Text)
+        End Select
+        Controllo_Qrg()
+        If X_Error Then
+            lbl_Avv_Hu.BackColor = Color.Yellow
+            lbl_Avv_Hu.ForeColor = Color.Red
+            Select Case X_Err_Num
+                Case 1
+                    lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(338 + X_Lang_Value)))
+                Case 2
+                    lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(339 + X_Lang_Value)))
+            End Select
+        End If
+    End Sub
+
+    Private Sub Txt_Qrg_K_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Qrg_K.TextChanged
+        lbl_Avv_Hu.BackColor = Color.White
+        lbl_Avv_Hu.ForeColor = Color.Blue
+        lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(50 + X_Lang_Value)))
+    End Sub
+
+    Private Sub txt_Prog_ric_Hu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Prog_ric_Hu.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        Dim X_Val As Short = Asc(e.KeyChar)
+        ' The received serial takes digits only, with no leading zero; Enter moves on to Save.
+        If e.KeyChar = "0" And txt_Prog_ric_Hu.TextLength = 0 Then
+            X_Val = 0
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        If X_Val = 13 And txt_Prog_ric_Hu.TextLength > 0 Then
+            X_Val = 0
+            e.KeyChar = Chr(X_Val)
+            btn_Sav_Hu.Focus()
+            Exit Sub
+        End If
+        If X_Val = 8 And txt_Prog_ric_Hu.TextLength > 0 Then
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        If X_Val > 47 And X_Val < 58 Then
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        X_Val = 0
+        e.KeyChar = Chr(X_Val)
+    End Sub
+
+    Private Sub txt_Prog_ric_Hu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Prog_ric_Hu.TextChanged
+
+    End Sub
+
+    Private Sub txt_Ope_Hu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Ope_Hu.KeyPress
+        Dim kcode As Short
+        e.KeyChar = UCase(e.KeyChar)
+        kcode = Asc(e.KeyChar)
+        ' Letters, single spaces and Backspace pass; Enter moves on to the generation box.
+        If kcode = 8 And txt_Ope_Hu.TextLength > 0 Then
+            e.KeyChar = Chr(kcode)
+        ElseIf kcode = 13 Then
+            kcode = 0
+            e.KeyChar = Chr(kcode)
+            txt_Oy_Hu.Focus()
+        ElseIf kcode = 32 And txt_Ope_Hu.TextLength > 0 Then
+            If txt_Ope_Hu.Text.Substring(txt_Ope_Hu.TextLength - 1, 1) = " " Then
+                kcode = 0
+            End If
+            e.KeyChar = Chr(kcode)
+        ElseIf kcode > 64 And kcode < 91 Then
+            e.KeyChar = Chr(kcode)
+        Else
+            kcode = 0
+            e.KeyChar = Chr(kcode)
+        End If
+    End Sub
+
+    Private Sub txt_Ope_Hu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Ope_Hu.TextChanged
+
+    End Sub
+
+    Private Sub txt_Oy_Hu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Oy_Hu.KeyPress
+        Dim kcode As Short
+        e.KeyChar = UCase(e.KeyChar)
+        kcode = Asc(e.KeyChar)
+        ' Only O or Y, replacing the old letter; Enter moves on to the comment.
+        If kcode = 13 Then
+            kcode = 0
+            e.KeyChar = Chr(kcode)
+            txt_Comm_Hu.Focus()
+        ElseIf kcode = 79 Or kcode = 89 Then
+            If Not txt_Oy_Hu.ReadOnly Then txt_Oy_Hu.Text = ""
+            e.KeyChar = Chr(kcode)
+        Else
+            kcode = 0
+            e.KeyChar = Chr(kcode)
+        End If
+    End Sub
+
+    Private Sub txt_Oy_Hu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Oy_Hu.TextChanged
+
+    End Sub
+
+    Private Sub txt_Comm_Hu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Comm_Hu.KeyPress
+        ' Enter moves on to the frequency; other keys are typed as they come.
+        If Asc(e.KeyChar) = 13 Then
+            e.KeyChar = Chr(0)
+            Txt_Qrg_K.Focus()
+        End If
+    End Sub
+
+    Private Sub txt_Comm_Hu_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Comm_Hu.TextChanged
 
     End Sub
 End Class

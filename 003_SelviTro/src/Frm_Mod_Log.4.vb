@@ -4,6 +4,69 @@ Partial Public Class Frm_Mod_Log
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Puts the stored contact (X_Old_Mod) into the controls, slot for slot as Assegna_New_Value
+    ''' reads them back, then lists the countries of the call's prefix in Cmb_Coun.
+    ''' </summary>
+    Private Sub Assegna_Old_Val()
+        Dim Stringa_Temp() As String
+        Dim Ric_Dxb_Name As SqlCeDataReader
+        Cmb_Coun.Items.Clear()
+        lbl_Pro.Text = X_Old_Mod(7)
+        Lbl_Call.Text = X_Old_Mod(0)
+        txt_Oper.Text = X_Old_Mod(1)
+        txt_FM.Text = X_Old_Mod(2)
+        Dtp_Data_M.Text = X_Old_Mod(3)
+        ' Index 16 is read as "HH:MM:SS".
+        Lbl_H_L.Text = X_Old_Mod(16).Substring(0, 2)
+        Lbl_M_L.Text = X_Old_Mod(16).Substring(3, 2)
+        Lbl_S_L.Text = X_Old_Mod(16).Substring(6, 2)
+        cmb_Banda.Text = X_Old_Mod(5)
+        cmb_Mod.Text = X_Old_Mod(4)
+        Txt_Locat.Text = X_Old_Mod(8)
+        chk_Jol.Checked = (X_Old_Mod(9) = "Y")
+        Lbl_Sp_Day.Text = X_Old_Mod(10)
+        Txt_Annul.Text = X_Old_Mod(17)
+        X_Riprist = (X_Old_Mod(17) = "Y")
+        Lbl_Flag.Text = X_Old_Mod(14)
+        ' "14.025" gives 14 and 025, which Assegna_New_Value joins back with the dot.
+        Stringa_Temp = Split(X_Old_Mod(12), ".")
+        Lbl_Mh.Text = Stringa_Temp(0)
+        Txt_Qrg_K.Text = Stringa_Temp(1)
+        Txt_Note.Text = X_Old_Mod(13)
+        txt_Qth.Text = X_Old_Mod(18)
+        Lbl_Y_Day.Text = X_Old_Mod(15)
+        Cmb_Coun.Text = X_Old_Mod(11)
+        Txt_Sta.Text = X_Old_Mod(19)
+        Txt_City.Text = X_Old_Mod(20)
+        lbl_Pun_Hu.Text = X_Old_Mod(21)
+        Lbl_Modi.Text = X_Old_Mod(22)
+        Txt_Ema_M.Text = X_Old_Mod(23)
+        Txt_Zon_Cq.Text = X_Old_Mod(24)
+        Txt_Zon_Itu.Text = X_Old_Mod(25)
+        Lbl_Dxcc_M.Text = X_Old_Mod(26)
+        Lbl_Cod_Tin.Text = X_Old_Mod(29)
+        Lbl_Code_Tou.Text = X_Old_Mod(30)
+        Lbl_Qrb_M.Text = X_Old_Mod(31)
+        txt_Comm.Text = X_Old_Mod(32)
+        Pic_Qso.Image = My.Resources.Resources.ResourceManager.GetObject(X_Old_Mod(14))
+        ' The prefixes of the call are tried from the whole call down to its first character, and
+        ' the first one that names a country fills the list.
+        For Prefix_Ok As Integer = X_Old_Mod(0).Length To 1 Step -1
+            X_Prefix = X_Old_Mod(0).Substring(0, Prefix_Ok)
+            Call Crea_Sql(17)
+            X_Cmd_C = New SqlCeCommand(X_Sql(17), X_Con_Dbg)
+            If X_Con_Dbg.State = ConnectionState.Closed Then
+                X_Con_Dbg.Open()
+            End If
+            Ric_Dxb_Name = X_Cmd_C.ExecuteReader
+            Do While Ric_Dxb_Name.Read
+                Cmb_Coun.Items.Add(Ric_Dxb_Name("NAME").ToString)
+            Loop
+            If Cmb_Coun.Items.Count > 0 Then Exit For
+        Next
+    End Sub
+
+    ''' <summary>
     ''' X_New_Mod and X_Mod_Na are parallel arrays: the same index is one field's value and its
     ''' name. Both must already hold slots 0 to 32. Slots 6, 7, 27 and 28 get no value.
     ''' </summary>
@@ -125,6 +188,7 @@ Partial Public Class Frm_Mod_Log
                 X_Sql(3) = X_Sql(3) & "LOG_COUNTRY_QSO = '" & Replace(X_New_Mod(11), "'", "''") & "',"
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_QRG = '" & Replace(X_New_Mod(12), "'", "''") & "',"
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_NOTE = '" & Replace(X_New_Mod(13), "'", "''") & "',"
+                X_Sql(3) = X_Sql(3) & "LOG_QSO_COMM = '" & Replace(X_New_Mod(32), "'", "''") & "',"
                 X_Sql(3) = X_Sql(3) & "LOG_QSO_FLAG = '" & Replace(X_New_Mod(14), "'", "''") & "',"
                 ' Numeric columns are built with CInt, so the day code, points, DXCC, code and QRB
                 ' texts must hold numbers. Empty or non-numeric text throws before any SQL runs.
@@ -179,7 +243,7 @@ Partial Public Class Frm_Mod_Log
                 X_Sql(9) = X_Sql(9) & "AND LOG_DATE = '" & Replace(Dtp_Data_M.Text, "'", "''") & "' "
                 X_Sql(9) = X_Sql(9) & "AND LOG_BAND = '" & Replace(cmb_Banda.Text, "'", "''") & "' "
                 X_Sql(9) = X_Sql(9) & "AND LOG_MODE = '" & Replace(cmb_Mod.Text, "'", "''") & "' "
-                X_Sql(9) = X_Sql(9) & "AND LOG_CLASS = '" & Replace(X_Cod_Use, "'", "''") & "' "
+                X_Sql(9) = X_Sql(9) & "AND LOG_CODE_CLASS = '" & Replace(X_Cod_Use, "'", "''") & "' "
                 ' The contact being edited is excluded, so it cannot match itself as a duplicate
                 ' of the same call, date, band and mode.
                 X_Sql(9) = X_Sql(9) & "AND ID_Q <> " & CInt(Lbl_Id.Text) & " "
@@ -190,6 +254,9 @@ Partial Public Class Frm_Mod_Log
             Case 13
                 'Cerca punti su banda
                 X_Sql(13) = "SELECT * FROM TAB_BAND WHERE BANDA = '" & Replace(Trim(cmb_Banda.Text), "'", "''") & "'"
+            Case 14
+                'Cerca punti su TAB_PUNTI: the activator log reads row 0, as Frm_Log_Att does
+                X_Sql(14) = "SELECT * FROM TAB_PUNTI WHERE ABIL = 'Y' AND CODE_ST = 0"
             Case 16
                 X_Sql(16) = "SELECT * FROM TAB_DXCC WHERE NAME = '" & Replace(Trim(Cmb_Coun.Text), "'", "''") & "' "
             Case 17

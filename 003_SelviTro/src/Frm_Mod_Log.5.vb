@@ -412,9 +412,8 @@ Partial Public Class Frm_Mod_Log
         X_Sav = False
         Dim X_Mod_Num As String = ""
 
-        ' Only indexes 0 to 31 are compared, so a change to index 32 (LOG_QSO_COMM) adds nothing
-        ' to the history.
-        For i As Integer = 0 To 31
+        ' Indexes 0 to 32 are compared; 32 is the comment (LOG_QSO_COMM).
+        For i As Integer = 0 To 32
 
             If X_New_Mod(i) <> X_Old_Mod(i) Then
                 X_Sav = True
@@ -444,6 +443,29 @@ Partial Public Class Frm_Mod_Log
             X_Con_Dbg.Open()
         End If
         X_Cmd_C.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
+    ''' The activator points of the chosen mode go to lbl_Pun_Hu. A mode not listed, or no
+    ''' TAB_PUNTI row, leaves the label as it was.
+    ''' </summary>
+    Private Sub Carica_Point()
+        Call Crea_Sql(14)
+        X_Cmd_C = New SqlCeCommand(X_Sql(14), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        Dim MyReader_Pun = X_Cmd_C.ExecuteReader
+        Do While MyReader_Pun.Read
+            Select Case Trim(cmb_Mod.Text)
+                Case "SSB"
+                    lbl_Pun_Hu.Text = MyReader_Pun("POINT_AT_F").ToString
+                Case "CW"
+                    lbl_Pun_Hu.Text = MyReader_Pun("POINT_AT_C").ToString
+                Case "RTTY", "PSK31", "PSK64", "PSK125", "FT4", "FT8"
+                    lbl_Pun_Hu.Text = MyReader_Pun("POINT_AT_D").ToString
+            End Select
+        Loop
     End Sub
 
     Private Sub Calcola_Score()

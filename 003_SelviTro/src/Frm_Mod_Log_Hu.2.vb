@@ -79,7 +79,7 @@ Partial Public Class Frm_Mod_Log_Hu
         ' Runs last, after values, grids and combos are loaded, the same order btn_Clea_Click
         ' uses.
         Call Assegna_Old_Val()
-
+        X_First = False
 
     End Sub
     '--------------------------------------------------------------------------------------------------------
@@ -132,6 +132,7 @@ Partial Public Class Frm_Mod_Log_Hu
         lbl_Avvisa.ForeColor = Color.Blue
         txt_Rice.Text = ""
         txt_Rice.Enabled = True
+        X_At_Ok = False
         btn_Fin.Enabled = True
         btn_Sav.Enabled = True
         ' Restores the flag from X_Old_Mod(35) before Carica_Valori and Assegna_Old_Val reload the

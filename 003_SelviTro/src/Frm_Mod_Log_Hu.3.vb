@@ -33,7 +33,7 @@ Partial Public Class Frm_Mod_Log_Hu
             Carica_Punti()
 
             ' When the first lookup sets X_Error and X_Stroke_Num is 1, the lookup is run again
-            ' with the part after the slash.
+            ' with the part after the slash; a station found then goes on to the duplicate check.
             If X_Error = True Then
                 If X_Stroke_Num = 1 Then
                     X_Rice = Stringa_Temp(1)
@@ -50,9 +50,9 @@ Partial Public Class Frm_Mod_Log_Hu
                     lbl_Avvisa.ForeColor = Color.Red
                     lbl_Avvisa.Text = Messaggio
                     lbl_Avvisa.Visible = True
-
+                    Exit Sub
                 End If
-                Exit Sub
+                Carica_Punti()
             Else
                 Carica_Punti()
             End If

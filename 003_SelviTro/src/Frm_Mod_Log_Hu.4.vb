@@ -73,9 +73,9 @@ Partial Public Class Frm_Mod_Log_Hu
 
                 ' Numeric columns go through CInt without quotes; an empty or non-numeric value
                 ' throws before the query is built.
-                If X_Sav(15) = True Then X_Sql(7) = X_Sql(7) & "LOG_QSO_LOCAT = " & CInt(X_New_Mod(15)) & ", "
+                If X_Sav(15) = True Then X_Sql(7) = X_Sql(7) & "LOG_DAY_CODE = " & CInt(X_New_Mod(15)) & ", "
 
-                If X_Sav(16) = True Then X_Sql(7) = X_Sql(7) & "LOG_TIN = '" & Sql_Txt(X_New_Mod(16)) & "', "
+                If X_Sav(16) = True Then X_Sql(7) = X_Sql(7) & "LOG_T_IN = '" & Sql_Txt(X_New_Mod(16)) & "', "
 
                 If X_Sav(17) = True Then X_Sql(7) = X_Sql(7) & "LOG_QSO_ANN = '" & Sql_Txt(X_New_Mod(17)) & "', "
 
@@ -212,6 +212,33 @@ Partial Public Class Frm_Mod_Log_Hu
 #End Region
 
 #Region "CARICA VALORI"
+    Private Sub Carica_Cmb()
+        Dim X_Rec_Tab_Mode As SqlCeDataReader
+        Dim X_Rec_Tab_Band As SqlCeDataReader
+
+        ' Both lists are cleared first so that loading again does not duplicate entries.
+        cmb_Mod_Hu.Items.Clear()
+        Crea_Sql(5)
+        X_Cmd_C = New SqlCeCommand(X_Sql(5), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        X_Rec_Tab_Mode = X_Cmd_C.ExecuteReader
+        While X_Rec_Tab_Mode.Read
+            cmb_Mod_Hu.Items.Add(X_Rec_Tab_Mode("MODE").ToString)
+        End While
+        cmb_Banda.Items.Clear()
+        Crea_Sql(6)
+        X_Cmd_C = New SqlCeCommand(X_Sql(6), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        X_Rec_Tab_Band = X_Cmd_C.ExecuteReader
+        While X_Rec_Tab_Band.Read
+            cmb_Banda.Items.Add(X_Rec_Tab_Band("BANDA").ToString)
+        End While
+    End Sub
+
     ''' <summary>
     ''' Loads the stored entry into both the old and the new value arrays.
     ''' </summary>

@@ -189,6 +189,8 @@ Partial Public Class Frm_Mod_Log_Hu
 
     Private Sub Legge_Attiv()
 
+        ' Stays True unless a row is found, so an unknown call is refused.
+        X_Error = True
         Crea_Sql(3)
         X_Cmd_C = New SqlCeCommand(X_Sql(3), X_Con_Dbg)
 
@@ -274,10 +276,8 @@ Partial Public Class Frm_Mod_Log_Hu
 
         X_Cmd_C.ExecuteNonQuery()
 
-        ' The counter and score change only after the first statement has run without throwing.
-        X_Prog_Use += 1
-
-        lbl_Pro.Text = X_Prog_Use.ToString
+        ' The score changes only after the first statement has run without throwing. A change
+        ' leaves the next serial (X_Prog_Use) as it was.
 
         Calcola_Score()
 
@@ -296,6 +296,48 @@ Partial Public Class Frm_Mod_Log_Hu
 
         btn_Fin.PerformClick()
 
+    End Sub
+
+    ''' <summary>
+    ''' Before any search X_Cod_Point is read here for the stored call, then the hunter points of
+    ''' the mode are loaded.
+    ''' </summary>
+    Private Sub Carica_Point()
+        Dim X_Reader As SqlCeDataReader
+        Crea_Sql(12)
+        X_Cmd_C = New SqlCeCommand(X_Sql(12), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        X_Reader = X_Cmd_C.ExecuteReader
+        While X_Reader.Read
+            X_Cod_Point = CInt(X_Reader("CODE_ATTIV").ToString)
+        End While
+        Carica_Punti()
+    End Sub
+
+    ''' <summary>
+    ''' Hunter score of the log in use: the points of its contacts not annulled, into Lbl_Scor and
+    ''' X_Score_Log. SUM over no rows reads as "" and counts as 0.
+    ''' </summary>
+    Private Sub Calcola_Score()
+        Dim X_Reader As SqlCeDataReader
+        Dim X_Tot As String = ""
+        X_Cmd_C = New SqlCeCommand("SELECT SUM(LOG_QSO_POINT) AS X_Tot FROM LOG_HUN WHERE LOG_QSO_ANN = 'N' " &
+                                   "AND LOG_NUM = @Num AND LOG_QSO_YEAR = @Year AND LOG_CALL_USE = @Call", X_Con_Dbg)
+        X_Cmd_C.Parameters.AddWithValue("@Num", X_Log_Num_Use)
+        X_Cmd_C.Parameters.AddWithValue("@Year", X_Year_Use)
+        X_Cmd_C.Parameters.AddWithValue("@Call", X_Call_Use)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        X_Reader = X_Cmd_C.ExecuteReader
+        While X_Reader.Read
+            X_Tot = X_Reader("X_Tot").ToString
+        End While
+        If X_Tot = "" Then X_Tot = "0"
+        X_Score_Log = X_Tot
+        Lbl_Scor.Text = X_Tot
     End Sub
 
     Private Sub Carica_Punti()

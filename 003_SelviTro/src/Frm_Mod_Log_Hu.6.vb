@@ -240,8 +240,29 @@ Partial Public Class Frm_Mod_Log_Hu
     End Sub
 
     Private Sub Cmb_Coun_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Coun.SelectedIndexChanged
-
-
+        Dim X_Reader As SqlCeDataReader
+        Dim X_Tip As String
+        Crea_Sql(16)
+        X_Cmd_C = New SqlCeCommand(X_Sql(16), X_Con_Dbg)
+        If X_Con_Dbg.State = ConnectionState.Closed Then
+            X_Con_Dbg.Open()
+        End If
+        X_Reader = X_Cmd_C.ExecuteReader
+        ' With no row read, X_Coun_Dat keeps the previous country's values.
+        While X_Reader.Read()
+            X_Coun_Dat(0) = X_Reader("NAME").ToString
+            X_Coun_Dat(1) = X_Reader("IT_DEF").ToString
+            X_Coun_Dat(2) = X_Reader("CQ_DEF").ToString
+            X_Coun_Dat(3) = X_Reader("CONTIN").ToString
+            X_Coun_Dat(4) = X_Reader("CON_DES").ToString
+            X_Coun_Dat(5) = X_Reader("FLAG").ToString
+            X_Coun_Dat(6) = X_Reader("STATE").ToString
+        End While
+        X_Tip = X_Coun_Dat(5)
+        Txt_Sta.Text = X_Coun_Dat(6)
+        Lbl_Flag.Text = X_Tip
+        Pic_Qso.Image = My.Resources.Resources.ResourceManager.GetObject(X_Tip)
+        btn_Sav.Focus()
     End Sub
 
     Private Sub Txt_Note_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Note.KeyPress
@@ -356,8 +377,12 @@ Partial Public Class Frm_Mod_Log_Hu
     End Sub
 
     Private Sub Dtp_Data_M_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dtp_Data_M.ValueChanged
-
-
+        ' The day code and year follow the new date; the text is laid out as dd/MM/yyyy.
+        Dim X_Date As Date = CDate(Dtp_Data_M.Text)
+        Lbl_Y_Day.Text = X_Date.DayOfYear.ToString
+        X_Day_Num = X_Date.DayOfYear
+        If Dtp_Data_M.Text <> "" Then X_Year_Log = CInt(Dtp_Data_M.Text.Substring(6, 4))
+        txt_Rice.Focus()
     End Sub
 
 
@@ -436,5 +461,94 @@ Partial Public Class Frm_Mod_Log_Hu
 
     Private Sub Dgv_Time_M_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgv_Time_M.CellContentClick
 
+    End Sub
+
+    ''' <summary>
+    ''' Typed keys are dropped; Enter moves on to the frequency.
+    ''' </summary>
+    Private Sub cmb_Banda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmb_Banda.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        Dim X_Val As Short = Asc(e.KeyChar)
+        If X_Val = 13 Then
+            Txt_Qrg_K.Focus()
+        End If
+        X_Val = 0
+        e.KeyChar = Chr(X_Val)
+    End Sub
+
+    Private Sub cmb_Banda_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmb_Banda.SelectedIndexChanged
+        Assegna_Band()
+        ' Points and score are recalculated only while X_First is False, as in the mode handler.
+        If X_First = False Then
+            Carica_Point()
+            Calcola_Score()
+        End If
+        Txt_Qrg_K.Focus()
+    End Sub
+
+    Private Sub txt_Rice_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Rice.KeyPress
+        e.KeyChar = UCase(e.KeyChar)
+        Dim X_Val As Short = Asc(e.KeyChar)
+        ' A leading zero is dropped.
+        If e.KeyChar = "0" And txt_Rice.TextLength = 0 Then
+            X_Val = 0
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        ' Enter runs the search with more than two characters.
+        If X_Val = 13 And txt_Rice.TextLength > 2 Then
+            X_Val = 0
+            e.KeyChar = Chr(X_Val)
+            btn_Fin_Click(sender, e)
+            Exit Sub
+        End If
+        If X_Val = 8 Then
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        If X_Val = 92 Then X_Val = 47
+        ' A slash is taken only after the first character, at most twice and never twice in a
+        ' row.
+        If X_Val = 47 And txt_Rice.TextLength > 0 Then
+            If X_Str_Num = 2 Then
+                X_Val = 0
+            Else
+                X_Str_Num += 1
+                If X_Last_Char = "/" Then X_Val = 0
+            End If
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        If (X_Val > 47 And X_Val < 58) Or (X_Val > 64 And X_Val < 91) Then
+            e.KeyChar = Chr(X_Val)
+            Exit Sub
+        End If
+        X_Val = 0
+        e.KeyChar = Chr(X_Val)
+    End Sub
+
+    Private Sub txt_Rice_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Rice.TextChanged
+        If txt_Rice.TextLength > 0 Then
+            Dim X_Rice_Val As String = Trim(txt_Rice.Text)
+            X_Last_Char = X_Rice_Val.Substring(X_Rice_Val.Length - 1, 1)
+            ' Control_Strok sets X_Stroke and X_Stroke_Num, which btn_Fin_Click reads.
+            Call Mod_Strok.Control_Strok(txt_Rice.Text)
+            If X_Stroke = True Then
+                X_Call_R = Split(X_Rice_Val, "/")
+            Else
+                X_Call_R(0) = X_Rice_Val
+            End If
+            If X_Sugg_Call = True Then
+                Select Case X_Stroke_Num
+                    Case 0
+                        Frm_Call_Sugg.Txt_Ric.Text = txt_Rice.Text
+                    Case 1, 2
+                        Frm_Call_Sugg.Txt_Ric.Text = X_Call_R(1)
+                End Select
+                Activate()
+            End If
+        Else
+            X_Last_Char = ""
+        End If
     End Sub
 End Class

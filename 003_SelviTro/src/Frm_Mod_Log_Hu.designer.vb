@@ -1347,6 +1347,7 @@ Partial Class Frm_Mod_Log_Hu
         Me.Controls.Add(Me.Txt_City)
         Me.Controls.Add(Me.Lbl_Y_Day)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
         Me.Name = "Frm_Mod_Log_Hu"
         Me.Text = "Frm_Mod_Log_Hu"
         Me.TopMost = True

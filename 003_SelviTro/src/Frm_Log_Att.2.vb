@@ -58,6 +58,9 @@ Partial Public Class Frm_Log_Att
                     lbl_Avvisa.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(210 + X_Lang_Value))) + Environment.NewLine + My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(211 + X_Lang_Value))) + " - F9"
                     btn_Sav.Enabled = True
                     X_Ins_Null = True
+                    ' The contact time is taken now, as a search would take it.
+                    X_Time_In = X_Time_Utc
+                    Lbl_Tcod_In.Text = Trim(Str(Code_Time(X_Time_In)))
                     btn_Sav.Focus()
                     ' The call is left as the placeholder "XXX" and focus is on save, so F9 stores
                     ' a null contact.

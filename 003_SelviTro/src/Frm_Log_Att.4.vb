@@ -79,6 +79,8 @@ Partial Public Class Frm_Log_Att
     Public Sub Legge_Country(ByVal X_Sc As String)
         X_Error = True
         X_Err_Num = 0
+        ' The count is for this prefix only.
+        X_Num_Cou = 0
         ' X_Coun_Dat slots 0 to 15 are cleared so nothing from the previous call survives. Slot 0
         ' holds the name, 1 to 5 the zone, continent and flag data, and 6 the state.
         X_Flag = "_248"
@@ -213,6 +215,8 @@ Partial Public Class Frm_Log_Att
             ' If the query returns no row, the label keeps the previous score.
             Mod_Variabili.X_Score_Log = X_Read_Score("X_Tot").ToString
         End While
+        ' SUM over no contacts reads as "", which counts as 0.
+        If X_Score_Log = "" Then X_Score_Log = "0"
         lbl_Scor.Text = X_Score_Log
     End Sub
 #End Region

@@ -111,15 +111,14 @@ Partial Public Class Frm_Log_Att
             X_Agg_Book(i) = ""
         Next
 
-        ' The placeholder record uses its own index layout (the comment sits at 12, not 13) and
-        ' leaves by Exit Sub, so Rimpiazza never runs for it.
+        ' The placeholder record fills the same index layout as a normal contact, with "Del" and
+        ' "XXX" in the station fields, and leaves by Exit Sub, so Rimpiazza never runs for it.
         If X_Ins_Null = True Then
             X_Log_Ins(0) = lbl_Pro.Text
             X_Log_Ins(1) = "Del"
             X_Log_Ins(2) = "Del"
             X_Log_Ins(3) = "O"
             X_Log_Ins(4) = "Del"
-            ' In this branch index 7 stays empty.
             If X_Tim_Am = True Then
                 X_Log_Ins(5) = X_Data_Utc
                 X_Log_Ins(6) = X_Time_Utc
@@ -130,25 +129,44 @@ Partial Public Class Frm_Log_Att
             End If
             X_Log_Ins(8) = "000"
             X_Log_Ins(9) = "XXX"
-            X_Log_Ins(10) = X_Cod_Use
-            X_Log_Ins(11) = "0.000"
-            X_Log_Ins(12) = txt_Comm.Text
-            X_Log_Ins(13) = "Del"
-            X_Log_Ins(14) = "N"
-            X_Log_Ins(15) = "0"
-            X_Log_Ins(16) = "_248"
-            X_Log_Ins(17) = "JNxxxx"
-            X_Log_Ins(18) = "N"
-            X_Log_Ins(19) = "000"
-            X_Log_Ins(20) = "Del"
-            X_Log_Ins(21) = "Del"
-            X_Log_Ins(22) = " "
+            X_Log_Ins(10) = X_Cod_U_Desc
+            X_Log_Ins(11) = X_Log_Num_Use.ToString
+            X_Log_Ins(12) = "1"
+            X_Log_Ins(13) = txt_Comm.Text
+            X_Log_Ins(14) = "JNxxxx"
+            X_Log_Ins(15) = "N"
+            X_Log_Ins(16) = "N"
+            X_Log_Ins(17) = "Y"
+            X_Log_Ins(18) = "0"
+            X_Log_Ins(19) = X_Call_Use
+            X_Log_Ins(20) = X_Ope_Use
+            X_Log_Ins(21) = X_Gen_Use
+            X_Log_Ins(22) = X_Country_Use
+            X_Log_Ins(23) = "Del"
+            X_Log_Ins(24) = "0.000"
+            X_Log_Ins(25) = " "
+            X_Log_Ins(26) = "_248"
+            X_Log_Ins(27) = X_Prog_Send
             ' Substring(6, 4) assumes the date text holds the year at positions 6 to 9, as in
             ' "25/04/2022" giving 2022; shorter text throws ArgumentOutOfRangeException.
-            X_Year_Log = CType(Dtp_Data_L.Text.Substring(6, 4), Int32)
+            X_Log_Ins(28) = Dtp_Data_L.Text.Substring(6, 4)
+            X_Log_Ins(29) = X_Call_Resp
+            X_Log_Ins(30) = X_Ope_Resp
+            X_Log_Ins(31) = X_Gen_Resp
+            X_Log_Ins(32) = "000"
+            X_Log_Ins(33) = "000"
+            X_Log_Ins(34) = X_Cod_Use
             ' CType parses the date with the current culture; e.g. 1 February gives 32.
-            X_Log_Ins(24) = (CType(Dtp_Data_L.Text, Date)).DayOfYear.ToString
-            X_Log_Ins(25) = "Y"
+            X_Log_Ins(35) = (CType(Dtp_Data_L.Text, Date)).DayOfYear.ToString
+            X_Log_Ins(36) = "Del"
+            X_Log_Ins(37) = "Del"
+            X_Log_Ins(38) = "X"
+            X_Log_Ins(41) = "0"
+            X_Log_Ins(45) = X_Locat_Use
+            X_Log_Ins(46) = "0"
+            X_Log_Ins(49) = Lbl_Tcod_In.Text
+            X_Log_Ins(50) = Lbl_Tcod_Ou.Text
+            X_Year_Log = CType(X_Log_Ins(28), Int32)
             Exit Sub
         End If
 

@@ -267,6 +267,7 @@ Partial Public Class Frm_Log_Att
         Pic_Flag_Qso.Image = My.Resources._248
         X_Delete = False
         X_Annulla = False
+        X_Ins_Null = False
         X_Regis_Call = False
         X_Call_Book = False
         Pan_Time_C.Visible = True

@@ -59,6 +59,8 @@ Partial Public Class Frm_Log_Att
 
             lbl_Pro.Text = X_Prog_Use.ToString
 
+            ' The score is counted again first, so ELEN_LOG gets the score after the delete.
+            Calcola_Score()
             Crea_Sql(8)
 
             X_Cmd = New SqlCeCommand(X_Sql(8), X_Con_Dbg)
@@ -123,7 +125,7 @@ Partial Public Class Frm_Log_Att
                         lbl_Avvisa.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(341 + X_Lang_Value))) & My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(340 + X_Lang_Value)))
                         Lbl_H_L_Click(sender, e)
                     Case 4
-                        lbl_Avvisa.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(342 + X_Lang_Value))) & My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(342 + X_Lang_Value)))
+                        lbl_Avvisa.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(342 + X_Lang_Value))) & My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(340 + X_Lang_Value)))
                         Lbl_M_L_Click(sender, e)
                 End Select
 
@@ -361,7 +363,7 @@ Partial Public Class Frm_Log_Att
         X_Cmd = New SqlCeCommand(St, X_Con_Dbg)
         ' The doubling is undone for the parameter, since a parameter value needs no quote
         ' escaping. With no wildcard in the name, LIKE acts as a plain match.
-        X_Cmd.Parameters.AddWithValue("@Nome", Replace(X_QH_Str(1), "''", "'") & "")
+        X_Cmd.Parameters.AddWithValue("@Nome", Replace(X_QH_Str(0), "''", "'") & "")
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
         End If

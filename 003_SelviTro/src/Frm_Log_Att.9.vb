@@ -92,7 +92,7 @@ Partial Public Class Frm_Log_Att
     '        MAIN  MENU
     '****************************************************************************************************************
     Private Sub tsm_Esci_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsm_Esci.Click
-
+        btn_fine_Click(sender, e)
     End Sub
     Private Sub Tsm_Back_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tsm_Back.Click
         Frm_Back.ShowDialog()

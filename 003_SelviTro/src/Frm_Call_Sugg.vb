@@ -191,9 +191,15 @@ Public Class Frm_Call_Sugg
 
                 Case 1
 
-                    ' In split-call mode, writes "first/clicked" only when the clicked call
-                    ' differs from the first; otherwise the field is left unchanged.
-                    If X_Call_R(0) <> X_Row(0) Then Frm_Log_Att.txt_Rice.Text = X_Call_R(0) & "/" & X_Row(0)
+                    ' In split-call mode, writes "first/clicked" into the open log only when the
+                    ' clicked call differs from the first; otherwise the field is left unchanged.
+                    If X_Call_R(0) <> X_Row(0) Then
+                        If X_Log_Tipe = 0 Then
+                            Frm_Log_Hunt.txt_Cerc_Hu.Text = X_Call_R(0) & "/" & X_Row(0)
+                        Else
+                            Frm_Log_Att.txt_Rice.Text = X_Call_R(0) & "/" & X_Row(0)
+                        End If
+                    End If
 
             End Select
 
@@ -219,7 +225,7 @@ Public Class Frm_Call_Sugg
 
         Dgv_Call.ClearSelection()
 
-        Frm_Log_Att.Activate()
+        If X_Log_Tipe = 0 Then Frm_Log_Hunt.Activate() Else Frm_Log_Att.Activate()
 
     End Sub
 
@@ -229,16 +235,16 @@ Public Class Frm_Call_Sugg
 
     Private Sub Dgv_Call_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dgv_Call.MouseClick
         ' Hands focus back to the log window after any mouse action on the grid.
-        Frm_Log_Att.Activate()
+        If X_Log_Tipe = 0 Then Frm_Log_Hunt.Activate() Else Frm_Log_Att.Activate()
     End Sub
 
     Private Sub Dgv_Call_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dgv_Call.MouseDoubleClick
-        Frm_Log_Att.Activate()
+        If X_Log_Tipe = 0 Then Frm_Log_Hunt.Activate() Else Frm_Log_Att.Activate()
 
     End Sub
 
     Private Sub Dgv_Call_MouseLeave(sender As Object, e As EventArgs) Handles Dgv_Call.MouseLeave
-        Frm_Log_Att.Activate()
+        If X_Log_Tipe = 0 Then Frm_Log_Hunt.Activate() Else Frm_Log_Att.Activate()
     End Sub
 
 #End Region

@@ -73,6 +73,12 @@ Public Class Frm_Ins_Log
     End Sub
 
     Private Sub btn_Clea_Click(sender As Object, e As System.EventArgs) Handles btn_Clea.Click
+        ' Clears what the user typed; call, country, state and flag come from the log form.
+        txt_Oper.Text = ""
+        txt_FM.Text = ""
+        txt_Qth.Text = ""
+        Txt_Locat.Text = ""
+        Txt_Ema.Text = ""
     End Sub
 
     ''' <summary>

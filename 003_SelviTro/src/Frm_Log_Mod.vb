@@ -159,7 +159,7 @@ Public Class Frm_Log_Mod
         X_Cmd = New SqlCeCommand(X_Sql(5), X_Con_Dbg)
         ' These indexes must match the @P names built in Crea_Sql(5) one for one. Slots 1, 2, 3, 7
         ' and 13 are compared but never written.
-        Dim X_Par_Idx() As Integer = {0, 4, 5, 6, 8, 9, 10, 11, 12, 14, 15, 16, 17, 18, 19, 20, 21}
+        Dim X_Par_Idx() As Integer = {0, 4, 5, 6, 8, 9, 10, 11, 12, 14, 15, 16, 17, 18, 19, 20, 21, 22}
         For Each X_I As Integer In X_Par_Idx
             X_Cmd.Parameters.AddWithValue("@P" & X_I, X_Log_New(X_I))
         Next
@@ -194,7 +194,17 @@ Public Class Frm_Log_Mod
     End Sub
 
     Private Sub Cmb_Tip_Cl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Tip_Cl.SelectedIndexChanged
-
+        ' The chosen class brings its description, code and serial flag from TAB_CLASS_MODE.
+        Crea_Sql(3)
+        X_Cmd = New SqlCeCommand(X_Sql(3), X_Con_Dbg)
+        X_Cmd.Parameters.AddWithValue("@MODE_CL", Trim(Cmb_Tip_Cl.Text))
+        If X_Con_Dbg.State = ConnectionState.Closed Then X_Con_Dbg.Open()
+        Dim X_Read As SqlCeDataReader = X_Cmd.ExecuteReader()
+        While X_Read.Read()
+            Lbl_Sect_Desc.Text = X_Read("DESC_CL").ToString
+            X_Cod_Cl = X_Read("COD_CLASS").ToString
+            Lbl_Prg_yn.Text = X_Read("PRG_YNM").ToString
+        End While
     End Sub
 
     ''' <summary>
@@ -366,6 +376,7 @@ Public Class Frm_Log_Mod
                 X_Sql(2) = "SELECT * FROM TAB_CLASS_MODE WHERE LANG_VAL = " & X_Val
 
             Case 3
+                X_Sql(3) = "SELECT * FROM TAB_CLASS_MODE WHERE LANG_VAL = " & X_Val & " AND MODE_CL = @MODE_CL"
             Case 4
             Case 5
                 X_Sql(5) = "UPDATE ELEN_LOG SET "
@@ -377,6 +388,7 @@ Public Class Frm_Log_Mod
 
                 X_Sql(5) = X_Sql(5) & "LOG_CLASS_TIP = @P8,"
                 X_Sql(5) = X_Sql(5) & "LOG_CLASS_DESC = @P9,"
+                X_Sql(5) = X_Sql(5) & "LOG_CLASS_CODE = @P22,"
                 X_Sql(5) = X_Sql(5) & "LOG_COUNTRY = @P10,"
                 X_Sql(5) = X_Sql(5) & "NOTE_LOG = @P11,"
                 X_Sql(5) = X_Sql(5) & "STAZ_SPEC = @P12,"
@@ -398,8 +410,8 @@ Public Class Frm_Log_Mod
                 ' Only bands marked 'Y' are listed, highest first.
                 X_Sql(8) = "SELECT * FROM TAB_BAND WHERE ABI_BAND = 'Y' ORDER BY BANDA DESC"
             Case 9
-                ' X_Cod_Cl keeps its initial "_" in this class, so the mode list is always the
-                ' COD_CLASS '_' set.
+                ' The mode list is loaded at Load, before Carica_Dati reads X_Cod_Cl, so it is
+                ' always the COD_CLASS '_' set.
                 X_Sql(9) = "SELECT * FROM TAB_MODE WHERE COD_CLASS = '" & X_Cod_Cl & "' ORDER BY MODE DESC"
             Case 10
                 X_Sql(10) = "SELECT * FROM POS_FORM "
@@ -489,14 +501,16 @@ Public Class Frm_Log_Mod
             X_Log_Old(19) = X_Read("EMAIL").ToString
             X_Log_Old(20) = X_Read("LOCATOR_USE").ToString
             X_Log_Old(21) = X_Read("EMAIL_RESP").ToString
+            X_Log_Old(22) = X_Read("LOG_CLASS_CODE").ToString
         End While
+        X_Cod_Cl = X_Log_Old(22)
 
         Assegna_Dati()
 
     End Sub
 
     ''' <summary>
-    ''' Only slots 0 to 18 are copied here. Assegna_New rewrites every slot from 0 to 21 before any
+    ''' Only slots 0 to 18 are copied here. Assegna_New rewrites every slot from 0 to 22 before any
     ''' comparison. A flag stored as anything other than "Y" loads unchecked and is saved back as
     ''' "N". For example, an empty LOG_CART becomes "N", which alone counts as a change.
     ''' </summary>
@@ -546,7 +560,7 @@ Public Class Frm_Log_Mod
     End Sub
 
     ''' <summary>
-    ''' A save happens when any slot from 0 to 21 differs, and the comparison is case-sensitive. New
+    ''' A save happens when any slot from 0 to 22 differs, and the comparison is case-sensitive. New
     ''' values are trimmed but old ones are not, so a stored "AB " against an edited "AB" counts as
     ''' a change.
     ''' </summary>
@@ -554,7 +568,7 @@ Public Class Frm_Log_Mod
 
         X_Save = False
 
-        For X_J As Integer = 0 To 21
+        For X_J As Integer = 0 To 22
             If Not X_Log_Old(X_J) = X_Log_New(X_J) Then
                 X_Save = True
                 Exit For
@@ -595,6 +609,7 @@ Public Class Frm_Log_Mod
         X_Log_New(18) = Trim(cmb_Mod.Text)
         X_Log_New(19) = Trim(Txt_Ema.Text)
         X_Log_New(20) = Trim(Txt_Locat.Text)
+        X_Log_New(22) = Trim(X_Cod_Cl)
 
         ' When Txt_Sts is "N" and the responsible e-mail box is empty, the station e-mail is
         ' stored as the responsible e-mail. TextLength is measured before trimming, so a box

@@ -29,7 +29,7 @@ Module Mod_Azi
         X_f = Math.Atan2(X_y, X_x)
         X_f = X_f * (360.0# / 6.28)
         If X_f < 0.0# Then
-            X_f = 180.0# + X_f
+            X_f = 360.0# + X_f
         End If
         Azimut = X_f
 

@@ -113,8 +113,8 @@ Module Mod_Long
 
         End Select
         X_App(2) = X_App(2) + 2.3
-        ' Values above 55 carry one degree and drop by 60.
-        If X_App(2) > 55 Then
+        ' Values of 60 or more carry one degree and drop by 60.
+        If X_App(2) >= 60 Then
             X_App(1) = X_App(1) + 1
             X_App(2) = X_App(2) - 60
         End If

@@ -179,6 +179,8 @@ Partial Public Class Frm_Mod_Log_Hu
                 X_Sql(19) = X_Sql(19) & "AND LOG_MODE = '" & Sql_Txt(cmb_Mod_Hu.Text) & "' "
                 X_Sql(19) = X_Sql(19) & "AND LOG_CLASS = '" & Sql_Txt(X_Cod_Use) & "' "
                 X_Sql(19) = X_Sql(19) & "AND LOG_QSO_YEAR = " & X_Year & " "
+                ' The contact being changed is left out, so it is no duplicate of itself.
+                X_Sql(19) = X_Sql(19) & "AND ID_Q <> " & CInt(Lbl_Id.Text) & " "
                 X_Sql(19) = X_Sql(19) & "AND LOG_NUM = " & X_Log_Num_Use & " "
 
             Case 20    'SOMMA PUNTEGGIO

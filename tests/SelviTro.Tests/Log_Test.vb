@@ -1,0 +1,487 @@
+Imports System.Reflection
+Imports System.Data.SqlServerCe
+Imports Xunit
+
+''' <summary>
+''' QSO entry and modification in the activator and hunter logs, run through the forms as the
+''' program opens them, on a scratch copy of the databases.
+''' </summary>
+Public Class Log_Test
+
+#Region "Aiuti"
+    ''' <summary>Runs one statement on the scratch Sysarex_Att (or Book_1) database.</summary>
+    Private Shared Sub Esegui(X_Sql As String, Optional X_Db As String = "Sysarex_Att")
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
+        X_Con.Open()
+        Call New SqlCeCommand(X_Sql, X_Con).ExecuteNonQuery()
+        X_Con.Close()
+    End Sub
+
+    ''' <summary>First column of the first row, as text ("" for none or NULL).</summary>
+    Private Shared Function Valore(X_Sql As String) As String
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
+        X_Con.Open()
+        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql, X_Con).ExecuteReader
+        Dim X_Ris As String = ""
+        If X_Rd.Read Then X_Ris = X_Rd(0).ToString
+        X_Con.Close()
+        Return X_Ris
+    End Function
+
+    ''' <summary>Raises a control's protected On... event method, as a key or a click would.</summary>
+    Private Shared Sub Evento(X_Ctl As Object, X_Nome As String, X_Arg As EventArgs)
+        X_Ctl.GetType.GetMethod(X_Nome, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {X_Arg.GetType}, Nothing).Invoke(X_Ctl, {X_Arg})
+    End Sub
+
+    ''' <summary>Presses one key in a control: KeyPress, then the character lands if the handler let it.</summary>
+    Private Shared Sub Tasto(X_Box As TextBox, X_Car As Char)
+        Dim X_Arg As New KeyPressEventArgs(X_Car)
+        Evento(X_Box, "OnKeyPress", X_Arg)
+        If AscW(X_Arg.KeyChar) > 31 And Not X_Arg.Handled Then X_Box.AppendText(X_Arg.KeyChar)
+    End Sub
+
+    Private Shared Sub Digita(X_Box As TextBox, X_Testo As String)
+        For Each X_Car As Char In X_Testo
+            Tasto(X_Box, X_Car)
+        Next
+    End Sub
+
+    ''' <summary>A function key on a form (KeyPreview sends it there first).</summary>
+    Private Shared Sub Tasto_F(X_Frm As Form, X_Key As Keys)
+        Evento(X_Frm, "OnKeyDown", New KeyEventArgs(X_Key))
+    End Sub
+
+    ''' <summary>Clicks a grid row, as the user does to pick a logged contact.</summary>
+    Private Shared Sub Clic_Riga(X_Dgv As DataGridView, X_Riga As Integer)
+        X_Dgv.CurrentCell = X_Dgv(1, X_Riga)
+        Evento(X_Dgv, "OnCellClick", New DataGridViewCellEventArgs(1, X_Riga))
+    End Sub
+
+    ''' <summary>
+    ''' Runs X_Apri, which opens a modal form, and X_Azione inside that form's message loop. If
+    ''' X_Azione fails the form is closed through its exit button and the failure raised here.
+    ''' </summary>
+    Private Shared Sub Nel_Dialogo(X_Apri As Action, X_Azione As Action)
+        Dim X_Err As Exception = Nothing
+        Dim X_Tim As New Timer With {.Interval = 300}
+        AddHandler X_Tim.Tick, Sub()
+                                   X_Tim.Stop()
+                                   Try
+                                       X_Azione()
+                                   Catch ex As Exception
+                                       X_Err = ex
+                                   End Try
+                                   For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If X_Frm.Modal Then X_Frm.GetType.GetMethod("btn_fine_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(X_Frm, {X_Frm, EventArgs.Empty})
+                                   Next
+                               End Sub
+        X_Tim.Start()
+        X_Apri()
+        If X_Err IsNot Nothing Then Throw New Exception("In the dialog: " & X_Err.Message, X_Err)
+    End Sub
+
+    ''' <summary>
+    ''' A scratch database holding one log in use of the given type (0 hunter, 1 activator) for
+    ''' IQ1TST, class FO, the bands 20M and 40M, SSB and CW, and the activator IK0ABC; then the
+    ''' program reads the log in use as Frm_Main does before opening it.
+    ''' </summary>
+    Private Shared Sub Prepara(X_Tipe As Integer, Optional X_Cart As String = "N", Optional X_Ope_Att As String = "ROSSI")
+        Dim X_Dir As String = Nuovo_Db()
+        Dim X_Anno As Integer = Date.UtcNow.Year
+        Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
+        Esegui("INSERT INTO ELEN_LOG (LOG_IN_USO,CALL_LOG,CALL_RESP,OPER_LOG,OPER_RES,LOG_COD_TIP,LOG_NUM,LOG_YEAR,LOG_CART,LOG_GEN," &
+               "LOG_PROG,LOG_SCORE,LOG_CLASS_TIP,LOG_CLASS_DESC,LOG_NAME,CODE_POINT,LOG_COUNTRY,LOG_FLAG,PROG_YN,LOG_RES_GEN,CODE_PROG," &
+               "STAZ_SPEC,CHECK_LOG,LOG_CLASS_CODE,BAND_PREF,MODE_PREF,EMAIL,LOCATOR_USE,EMAIL_RESP,LOG_TIPE) VALUES " &
+               "('Y','IQ1TST','I1RES','MARIO','MARIO'," & X_Tipe & ",7," & X_Anno & ",'" & X_Cart & "','O',1,0,'Fissa','Stazione fissa'," &
+               "'Prova',0,'Italy','_248','Y','O','Y','N','N','FO','20M','SSB','','JN45AA','','" & X_Tipe & "')")
+        Esegui("DELETE FROM TAB_BAND")
+        Esegui("INSERT INTO TAB_BAND (BANDA,BAND_MHZ,MHZ_END,BAND_INI,BAND_OUT,CW_FREQ,SSB_FREQ,AM_FREQ,FM_FREQ,RTTY_FREQ,PSK_FREQ,FT4_FREQ,FT8_FREQ,ABI_BAND) " &
+               "VALUES ('20M',14,14,'14000','14350','025','250','250','250','080','070','080','074','Y')")
+        Esegui("INSERT INTO TAB_BAND (BANDA,BAND_MHZ,MHZ_END,BAND_INI,BAND_OUT,CW_FREQ,SSB_FREQ,AM_FREQ,FM_FREQ,RTTY_FREQ,PSK_FREQ,FT4_FREQ,FT8_FREQ,ABI_BAND) " &
+               "VALUES ('40M',7,7,'7000','7200','025','150','150','150','040','035','047','074','Y')")
+        Esegui("DELETE FROM TAB_MODE")
+        Esegui("INSERT INTO TAB_MODE (MODE,COD_CLASS,ABI_GEN,PRG_YNM,ORDINE) VALUES ('SSB','FO','Y','Y',1)")
+        Esegui("INSERT INTO TAB_MODE (MODE,COD_CLASS,ABI_GEN,PRG_YNM,ORDINE) VALUES ('CW','FO','Y','Y',2)")
+        Esegui("DELETE FROM TAB_PUNTI")
+        Esegui("INSERT INTO TAB_PUNTI (CODE_ST,ABIL,POINT_AT_F,POINT_AT_C,POINT_AT_D,POINT_HU_F,POINT_HU_C,POINT_HU_D) VALUES (0,'Y',1,2,3,0,0,0)")
+        Esegui("INSERT INTO TAB_PUNTI (CODE_ST,ABIL,POINT_AT_F,POINT_AT_C,POINT_AT_D,POINT_HU_F,POINT_HU_C,POINT_HU_D) VALUES (2,'Y',0,0,0,5,7,9)")
+        Esegui("DELETE FROM DIR_ATT")
+        Esegui("INSERT INTO DIR_ATT (CALL,OPER,GEN_MF,CODE_ATTIV,CODE_PROG,LOCATOR,COUNTRY,ABIL_ATT,FLAG_CODE,EMAIL_ATT,STATE,CAP,CITY,INDIR,PROV_SIG) " &
+               "VALUES ('IK0ABC','" & X_Ope_Att.Replace("'", "''") & "','O',2,'Y','JN61AA','Italy','Y','_248','','Lazio','00100','Roma','Via Roma 1','RM')")
+        X_Year = X_Anno
+        X_Per_Logs = X_Dir & "\"
+        X_Sugg_Call = False
+        Frm_Main.Legge_Log_In_Uso()
+    End Sub
+
+    ''' <summary>Opens the hunter log, finds IK0ABC (or X_Call) by call and Enter, types serial 12 and saves.</summary>
+    Private Shared Sub Qso_Hunter(Optional X_Call As String = "IK0ABC")
+        If Not Frm_Log_Hunt.Visible Then Frm_Log_Hunt.Show() : Attendi(200)
+        Frm_Log_Hunt.txt_Cerc_Hu.Text = ""
+        Digita(Frm_Log_Hunt.txt_Cerc_Hu, X_Call)
+        Tasto(Frm_Log_Hunt.txt_Cerc_Hu, ChrW(13))
+        Frm_Log_Hunt.txt_Prog_ric_Hu.Text = ""
+        Digita(Frm_Log_Hunt.txt_Prog_ric_Hu, "12")
+        Frm_Log_Hunt.btn_Sav_Hu.PerformClick()
+    End Sub
+
+    Private Shared Sub Chiudi()
+        Const X_Bf As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            If X_Frm.IsDisposed OrElse Not X_Frm.Visible Then Continue For
+            Dim X_Fine As MethodInfo = Nothing
+            For Each X_Nome As String In {"btn_Exit_Hu_Click", "btn_fine_Click", "Btn_Close_Click"}
+                If X_Fine Is Nothing Then X_Fine = X_Frm.GetType.GetMethod(X_Nome, X_Bf)
+            Next
+            If X_Fine IsNot Nothing Then X_Fine.Invoke(X_Frm, {X_Frm, EventArgs.Empty}) Else X_Frm.Close()
+        Next
+        Attendi(100)
+    End Sub
+#End Region
+
+#Region "Lavori"
+    <Fact>
+    Public Sub Hunter_Qso_Trovato_Con_Invio_Qrg_Fuori_Banda_Rifiutato_E_Salvato()
+        Prepara(0)
+        Try
+            Frm_Log_Hunt.Show() : Attendi(200)
+            Digita(Frm_Log_Hunt.txt_Cerc_Hu, "ik0abc")
+            Tasto(Frm_Log_Hunt.txt_Cerc_Hu, ChrW(13))
+            Assert.Equal("ROSSI", Frm_Log_Hunt.txt_Ope_Hu.Text)
+            Assert.True(Frm_Log_Hunt.btn_Sav_Hu.Enabled)
+
+            ' 14.900 lies above the 20M band (14000-14350).
+            Frm_Log_Hunt.Txt_Qrg_K.Text = "900"
+            Evento(Frm_Log_Hunt.Txt_Qrg_K, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal(Color.Yellow, Frm_Log_Hunt.lbl_Avv_Hu.BackColor)
+            Frm_Log_Hunt.Txt_Qrg_K.Text = ""
+            Digita(Frm_Log_Hunt.Txt_Qrg_K, "2x5")
+            Evento(Frm_Log_Hunt.Txt_Qrg_K, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal("025", Frm_Log_Hunt.Txt_Qrg_K.Text)
+            Assert.Equal(Color.White, Frm_Log_Hunt.lbl_Avv_Hu.BackColor)
+
+            Frm_Log_Hunt.txt_Prog_ric_Hu.Text = ""
+            Digita(Frm_Log_Hunt.txt_Prog_ric_Hu, "1A2")
+            Assert.Equal("12", Frm_Log_Hunt.txt_Prog_ric_Hu.Text)
+            Frm_Log_Hunt.btn_Sav_Hu.PerformClick()
+
+            Assert.Equal("IK0ABC|ROSSI|14.025|12|5", Valore("SELECT LOG_QSO_CALL || '|' || LOG_QSO_OPER || '|' || LOG_QSO_QRG || '|' || LOG_QSO_PROG_SEND || '|' || LOG_QSO_POINT FROM LOG_HUN"))
+            Assert.Equal("2", Valore("SELECT LOG_PROG FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Apostrofo_Salvato_Una_Volta()
+        Prepara(0, X_Ope_Att:="D'ANGELO")
+        Try
+            Qso_Hunter()
+            Assert.Equal("D'ANGELO", Valore("SELECT LOG_QSO_OPER FROM LOG_HUN"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Chiamata_Portatile_Salvata()
+        Prepara(0)
+        Try
+            Qso_Hunter("F/IK0ABC")
+            Assert.Equal("F/IK0ABC|5", Valore("SELECT LOG_QSO_CALL || '|' || LOG_QSO_POINT FROM LOG_HUN"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Hunter_Mostra_Qso_Cambia_Modo_Punti_E_Salva()
+        Prepara(0)
+        Try
+            Qso_Hunter()
+            Clic_Riga(Frm_Log_Hunt.Dgv_Log_H, 0)
+            ' The log form shows the picked contact's country and state in their own boxes.
+            Assert.Equal("Italy|Lazio", Frm_Log_Hunt.Txt_Cou_Hu.Text & "|" & Frm_Log_Hunt.Txt_Stat.Text)
+            Dim X_Visto As String = ""
+            Nel_Dialogo(Sub() Frm_Log_Hunt.btn_Modif_Hu.PerformClick(),
+                        Sub()
+                            Dim F As Frm_Mod_Log_Hu = Frm_Mod_Log_Hu
+                            X_Visto = F.Lbl_Call.Text & "|" & F.txt_Oper.Text & "|" & F.cmb_Banda.Text & "|" & F.cmb_Mod_Hu.Text & "|" &
+                                      F.Cmb_Mhz.Text & "." & F.Txt_Qrg_K.Text & "|" & F.txt_Prog_ric_Hu.Text & "|" & F.lbl_Pun_Hu.Text
+                            F.cmb_Mod_Hu.SelectedItem = "CW"
+                            Assert.Equal("7", F.lbl_Pun_Hu.Text)
+                            Assert.Equal("5", F.Lbl_Scor.Text)
+                            F.cmb_Banda.SelectedItem = "40M"
+                            Assert.Equal("7", F.Cmb_Mhz.Text)
+                            F.btn_Sav.PerformClick()
+                        End Sub)
+            Assert.Equal("IK0ABC|ROSSI|20M|SSB|14.250|12|5", X_Visto)
+            Assert.Equal("CW|40M|7|7.025", Valore("SELECT LOG_MODE || '|' || LOG_BAND || '|' || LOG_QSO_POINT || '|' || LOG_QSO_QRG FROM LOG_HUN"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Hunter_Ora_E_Data_Salvate_Progressivo_Invariato()
+        Prepara(0)
+        Try
+            Qso_Hunter()
+            Clic_Riga(Frm_Log_Hunt.Dgv_Log_H, 0)
+            Dim X_Giorno As Date = Date.UtcNow.Date.AddDays(-1)
+            Nel_Dialogo(Sub() Frm_Log_Hunt.btn_Modif_Hu.PerformClick(),
+                        Sub()
+                            Dim F As Frm_Mod_Log_Hu = Frm_Mod_Log_Hu
+                            F.Dtp_Data_M.Value = X_Giorno
+                            F.Lbl_H_L.Text = "00"
+                            F.Lbl_M_L.Text = "01"
+                            F.Lbl_S_L.Text = "02"
+                            F.btn_Sav.PerformClick()
+                        End Sub)
+            Assert.Equal("00:01:02|" & X_Giorno.ToString("dd/MM/yyyy") & "|" & X_Giorno.DayOfYear,
+                         Valore("SELECT LOG_T_IN || '|' || LOG_DATE || '|' || LOG_DAY_CODE FROM LOG_HUN"))
+            Assert.Equal("2", Frm_Log_Hunt.Lbl_Pro.Text)
+            Qso_Hunter()
+            Assert.Equal("1,2", Valore("SELECT GROUP_CONCAT(LOG_QSO_PROG) FROM LOG_HUN"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Attivatore_Mostra_Qso_Cambia_Modo_Punti_E_Salva()
+        Prepara(1)
+        Dim X_Oggi As String = Date.UtcNow.ToString("dd/MM/yyyy")
+        Esegui("INSERT INTO LOG_ATT (LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_QTH,LOG_QSO_GEN,LOG_DATE,LOG_T_IN,LOG_T_OU,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM," &
+               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
+               "LOG_QSO_NOTE,LOG_QSO_FLAG,LOG_QSO_YEAR,LOG_CODE_CLASS,LOG_DAY_CODE,LOG_STATE,LOG_CITY,NOTE_MOD,LOG_QRB,LOG_CQ_ZONE,LOG_ITU_ZONE,LOG_COD_DXCC," &
+               "LOG_T_COD_IN,LOG_T_COD_OU) VALUES ('I1ABC','BIANCHI','Via Po','O','" & X_Oggi & "','00:00:01','00:00:01','20M','SSB','Stazione fissa',1,7," &
+               "'1','Ciao','JN45AA','N','N','N',1,'IQ1TST','Italy','14.250','','_248'," & Date.UtcNow.Year & ",'FO'," & Date.UtcNow.DayOfYear &
+               ",'Piemonte','Torino','',12,'15','28',248,1,1)")
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 2 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 0)
+            Dim X_Visto As String = ""
+            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
+                        Sub()
+                            Dim F As Frm_Mod_Log = Frm_Mod_Log
+                            Attendi(200)
+                            X_Visto = F.Lbl_Call.Text & "|" & F.txt_Oper.Text & "|" & F.cmb_Banda.Text & "|" & F.cmb_Mod.Text & "|" &
+                                      F.Lbl_Mh.Text & "." & F.Txt_Qrg_K.Text & "|" & F.txt_Comm.Text & "|" & F.lbl_Pun_Hu.Text & "|" &
+                                      F.Lbl_H_L.Text & F.Lbl_M_L.Text & F.Lbl_S_L.Text & "|" & F.Cmb_Coun.Text
+                            F.cmb_Mod.SelectedItem = "CW"
+                            Assert.Equal("2", F.lbl_Pun_Hu.Text)
+                            Assert.Equal("1", F.Lbl_Scor.Text)
+                            F.txt_Comm.Text = "Grazie"
+                            F.btn_Sav.PerformClick()
+                        End Sub)
+            Assert.Equal("I1ABC|BIANCHI|20M|SSB|14.250|Ciao|1|000001|Italy", X_Visto)
+            Assert.Equal("CW|2|Grazie", Valore("SELECT LOG_MODE || '|' || LOG_QSO_POINT || '|' || LOG_QSO_COMM FROM LOG_ATT"))
+            Assert.Contains("Commento:Grazie-Ciao>", Valore("SELECT NOTE_MOD FROM LOG_ATT"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Attivatore_Qso_Nullo_Salvato_E_Il_Successivo_Normale()
+        Prepara(1, X_Cart:="Y")
+        Esegui("INSERT INTO DIR_HUNT (CALL,OPER,GEN_MF,INDIR,COUNTRY,FLAG_COD,LOCATOR,CITY,STATE,ANNUL,SECTOR) VALUES " &
+               "('I1ABC','BIANCHI','O','Via Po','Italy','_248','JN45AA','Torino','Piemonte','N','Cac')", "Book_1")
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Tasto_F(Frm_Log_Att, Keys.F6)
+            Tasto_F(Frm_Log_Att, Keys.F9)
+            Assert.Equal("Del|XXX|Y|0", Valore("SELECT LOG_QSO_CALL || '|' || LOG_MODE || '|' || LOG_QSO_ANN || '|' || LOG_QSO_POINT FROM LOG_ATT"))
+            Digita(Frm_Log_Att.txt_Rice, "I1ABC")
+            Tasto(Frm_Log_Att.txt_Rice, ChrW(13))
+            ' In a paper log the operator sets the time; it must not precede the null contact.
+            Frm_Log_Att.Lbl_H_L.Text = "23"
+            Tasto_F(Frm_Log_Att, Keys.F9)
+            Assert.Equal("I1ABC|SSB|N|1", Valore("SELECT LOG_QSO_CALL || '|' || LOG_MODE || '|' || LOG_QSO_ANN || '|' || LOG_QSO_POINT FROM LOG_ATT WHERE LOG_QSO_PROG = 2"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rilevamento_Da_JN45_A_Ovest_Circa_270()
+        Frm_Qrb.Txt_Loc_1.Text = "JN45AA"
+        Frm_Qrb.Txt_Loc_2.Text = "JN25AA"
+        Frm_Qrb.Btn_Coor_Click(Nothing, EventArgs.Empty)
+        Assert.InRange(CDbl(Frm_Qrb.Lbl_Azi.Text), 265, 285)
+    End Sub
+#End Region
+
+#Region "Regole"
+    <Fact>
+    Public Sub Azimut_Nei_Quattro_Punti_Cardinali()
+        ' Destination first, then the origin at 45N 8E.
+        Assert.InRange(Azimut(45, 2, 45, 8), 265, 285)
+        Assert.InRange(Azimut(45, 14, 45, 8), 75, 95)
+        Assert.Equal(0, Azimut(50, 8, 45, 8))
+        Assert.Equal(180, Azimut(40, 8, 45, 8))
+    End Sub
+
+    <Fact>
+    Public Sub Longitudine_Porta_Il_Grado_Da_60_Minuti()
+        ' The fifth letter steps 5 minutes from A; L is 55' + 2'30'' and X 115' + 2'30''.
+        Longit("JN45LL")
+        Assert.Equal("8°57'30''", X_Longitu)
+        Longit("JN45XX")
+        Assert.Equal("9°57'30''", X_Longitu)
+        Longit("JN45AA")
+        Assert.Equal("8°2'30''", X_Longitu)
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Ricerca_Filtra_I_Tasti_Della_Chiamata()
+        Prepara(0)
+        Try
+            Frm_Log_Hunt.Show() : Attendi(200)
+            ' Leading zero, a slash first, symbols, a double slash and a third slash are refused.
+            Digita(Frm_Log_Hunt.txt_Cerc_Hu, "0/f-//ik0abc/p/x")
+            Assert.Equal("F/IK0ABC/PX", Frm_Log_Hunt.txt_Cerc_Hu.Text)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Qrg_Sotto_E_Sopra_La_Banda()
+        Prepara(0)
+        Try
+            Frm_Log_Hunt.Show() : Attendi(200)
+            Frm_Log_Hunt.Cmb_Mhz.Text = "13"
+            Frm_Log_Hunt.Txt_Qrg_K.Text = "999"
+            Evento(Frm_Log_Hunt.Txt_Qrg_K, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal(1, X_Err_Num)
+            Frm_Log_Hunt.Cmb_Mhz.Text = "14"
+            Frm_Log_Hunt.Txt_Qrg_K.Text = "351"
+            Evento(Frm_Log_Hunt.Txt_Qrg_K, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal(2, X_Err_Num)
+            Frm_Log_Hunt.Txt_Qrg_K.Text = "350"
+            Evento(Frm_Log_Hunt.Txt_Qrg_K, "OnLostFocus", EventArgs.Empty)
+            Assert.False(X_Error)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Annullo_Scrive_Il_Punteggio()
+        Prepara(0)
+        Try
+            Qso_Hunter()
+            Frm_Log_Hunt.cmb_Band_Hu.SelectedItem = "40M"
+            Qso_Hunter()
+            Assert.Equal("10", Valore("SELECT LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+            Clic_Riga(Frm_Log_Hunt.Dgv_Log_H, 0)
+            Frm_Log_Hunt.Btn_Ann.PerformClick()
+            Frm_Log_Hunt.btn_Sav_Hu.PerformClick()
+            Assert.Equal("Y", Valore("SELECT LOG_QSO_ANN FROM LOG_HUN WHERE LOG_QSO_PROG = 1"))
+            Assert.Equal("5", Valore("SELECT LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Attivatore_Cancella_Ultimo_Scrive_Il_Punteggio_Dopo()
+        Prepara(1)
+        Dim X_Oggi As String = Date.UtcNow.ToString("dd/MM/yyyy")
+        For X_I As Integer = 1 To 2
+            Esegui("INSERT INTO LOG_ATT (LOG_QSO_CALL,LOG_DATE,LOG_T_IN,LOG_BAND,LOG_MODE,LOG_QSO_PROG,LOG_NUM,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE," &
+                   "LOG_QSO_QRG,LOG_QSO_FLAG,LOG_QSO_YEAR,LOG_CODE_CLASS,LOG_DAY_CODE) VALUES ('I1AB" & X_I & "','" & X_Oggi & "','00:00:0" & X_I &
+                   "','20M','SSB'," & X_I & ",7,'N'," & X_I * 2 & ",'IQ1TST','14.250','_248'," & Date.UtcNow.Year & ",'FO'," & Date.UtcNow.DayOfYear & ")")
+        Next
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 3, LOG_SCORE = 6 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 1)
+            Frm_Log_Att.Btn_Del_Last.PerformClick()
+            Frm_Log_Att.btn_Sav.PerformClick()
+            Assert.Equal("2|2", Valore("SELECT LOG_PROG || '|' || LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Hunter_Ricerca_Sconosciuta_E_Doppione()
+        Prepara(0)
+        Try
+            Qso_Hunter()
+            ' A second IK0ABC contact on 40M, to be the duplicate of the first moved to 40M.
+            Esegui("INSERT INTO LOG_HUN (LOG_QSO_CALL,LOG_DATE,LOG_T_IN,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM,LOG_QSO_ANN,LOG_CALL_USE,LOG_QSO_YEAR) " &
+                   "SELECT LOG_QSO_CALL,LOG_DATE,LOG_T_IN,'40M',LOG_MODE,LOG_CLASS,9,LOG_NUM,'N',LOG_CALL_USE,LOG_QSO_YEAR FROM LOG_HUN")
+            Clic_Riga(Frm_Log_Hunt.Dgv_Log_H, 0)
+            Dim X_Visto As New List(Of String)
+            Nel_Dialogo(Sub() Frm_Log_Hunt.btn_Modif_Hu.PerformClick(),
+                        Sub()
+                            Dim F As Frm_Mod_Log_Hu = Frm_Mod_Log_Hu
+                            ' The stored call found again is no duplicate of its own contact.
+                            Digita(F.txt_Rice, "ik0abc")
+                            Tasto(F.txt_Rice, ChrW(13))
+                            X_Visto.Add(F.btn_Sav.Enabled & "|" & F.txt_Rice.Enabled)
+                            ' An unknown call is refused, and the search box stays open.
+                            F.btn_Clea.PerformClick()
+                            Digita(F.txt_Rice, "IZ9ZZZ")
+                            Tasto(F.txt_Rice, ChrW(13))
+                            X_Visto.Add(F.lbl_Avvisa.BackColor.Name & "|" & F.txt_Rice.Enabled)
+                            ' After a duplicate, Clear lets a new search run.
+                            F.btn_Clea.PerformClick()
+                            F.cmb_Banda.SelectedItem = "40M"
+                            Digita(F.txt_Rice, "IK0ABC")
+                            Tasto(F.txt_Rice, ChrW(13))
+                            X_Visto.Add(F.btn_Sav.Enabled & "|" & F.txt_Rice.Enabled)
+                            F.btn_Clea.PerformClick()
+                            Digita(F.txt_Rice, "IZ9ZZZ")
+                            Tasto(F.txt_Rice, ChrW(13))
+                            X_Visto.Add(F.lbl_Avvisa.BackColor.Name & "|" & F.txt_Rice.Enabled)
+                        End Sub)
+            Assert.Equal({"True|False", "Yellow|True", "False|False", "Yellow|True"}, X_Visto.ToArray)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Suggerimento_Con_Barra_Va_Al_Log_Hunter()
+        Prepara(0)
+        Try
+            X_Sugg_Call = True
+            Frm_Log_Hunt.Show() : Attendi(300)
+            Digita(Frm_Log_Hunt.txt_Cerc_Hu, "F/IK0")
+            Attendi(700)
+            Clic_Riga(Frm_Call_Sugg.Dgv_Call, 0)
+            Assert.Equal("F/IK0ABC", Frm_Log_Hunt.txt_Cerc_Hu.Text)
+        Finally
+            Chiudi()
+            X_Sugg_Call = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Intestazione_Log_Nuova_Classe_Salva_Descrizione_E_Codice()
+        Prepara(1)
+        Esegui("DELETE FROM TAB_CLASS_MODE")
+        Esegui("INSERT INTO TAB_CLASS_MODE (MODE_CL,DESC_CL,COD_CLASS,PRG_YNM,LANG_VAL,ABIL_CLASS) VALUES ('Fissa','Stazione fissa','FO','Y',0,'Y')")
+        Esegui("INSERT INTO TAB_CLASS_MODE (MODE_CL,DESC_CL,COD_CLASS,PRG_YNM,LANG_VAL,ABIL_CLASS) VALUES ('Mobile','Stazione mobile','MB','Y',0,'Y')")
+        Try
+            Frm_Log_Mod.Lbl_Id_L.Text = Valore("SELECT ID_L FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'")
+            Frm_Log_Mod.Show() : Attendi(200)
+            Frm_Log_Mod.Cmb_Tip_Cl.SelectedItem = "Mobile"
+            Frm_Log_Mod.Btn_Save.PerformClick()
+            Assert.Equal("Mobile|Stazione mobile|MB", Valore("SELECT LOG_CLASS_TIP || '|' || LOG_CLASS_DESC || '|' || LOG_CLASS_CODE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+            Assert.Equal("MB", X_Cod_Use)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+#End Region
+
+End Class

@@ -46,9 +46,9 @@ Partial Public Class Frm_Log_Hunt
                         Frm_Call_Sugg.Txt_Ric.Text = X_Call_R(1)
                 End Select
                 Activate()
-            Else
-                X_Last_Char = ""
             End If
+        Else
+            X_Last_Char = ""
         End If
         If X_Stroke Then
         End If
@@ -521,9 +521,10 @@ Partial Public Class Frm_Log_Hunt
                 e.KeyChar = Chr(T_B)
                 Exit Sub
             End If
-            X_Str_Num = X_Str_Num + 1
             If X_Last_Char = "/" Then
                 T_B = 0
+            Else
+                X_Str_Num = X_Str_Num + 1
             End If
             e.KeyChar = Chr(T_B)
             Exit Sub

@@ -513,8 +513,7 @@ Partial Public Class Frm_Mod_Log_Hu
             If X_Str_Num = 2 Then
                 X_Val = 0
             Else
-                X_Str_Num += 1
-                If X_Last_Char = "/" Then X_Val = 0
+                If X_Last_Char = "/" Then X_Val = 0 Else X_Str_Num += 1
             End If
             e.KeyChar = Chr(X_Val)
             Exit Sub

@@ -9,6 +9,48 @@ Imports Xunit
 Public Class Log_Test
 
 #Region "Aiuti"
+    ' The program's default instances, as its own code reaches them.
+    Private Shared ReadOnly Property Frm_Log_Hunt As Frm_Log_Hunt
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Log_Hunt
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Log_Att As Frm_Log_Att
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Log_Att
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Mod_Log_Hu As Frm_Mod_Log_Hu
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Mod_Log_Hu
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Mod_Log As Frm_Mod_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Mod_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Main As Frm_Main
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Main
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Qrb As Frm_Qrb
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Qrb
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Call_Sugg As Frm_Call_Sugg
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Call_Sugg
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Log_Mod As Frm_Log_Mod
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Log_Mod
+        End Get
+    End Property
+
     ''' <summary>Runs one statement on the scratch Sysarex_Att (or Book_1) database.</summary>
     Private Shared Sub Esegui(X_Sql As String, Optional X_Db As String = "Sysarex_Att")
         Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
@@ -21,9 +63,10 @@ Public Class Log_Test
     Private Shared Function Valore(X_Sql As String) As String
         Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
         X_Con.Open()
-        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql, X_Con).ExecuteReader
+        ' The reader is read by column name, so the value is named V.
+        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql.Insert(X_Sql.IndexOf(" FROM "), " AS V"), X_Con).ExecuteReader
         Dim X_Ris As String = ""
-        If X_Rd.Read Then X_Ris = X_Rd(0).ToString
+        If X_Rd.Read Then X_Ris = X_Rd("V").ToString
         X_Con.Close()
         Return X_Ris
     End Function
@@ -86,6 +129,11 @@ Public Class Log_Test
     ''' program reads the log in use as Frm_Main does before opening it.
     ''' </summary>
     Private Shared Sub Prepara(X_Tipe As Integer, Optional X_Cart As String = "N", Optional X_Ope_Att As String = "ROSSI")
+        ' Forms left by an earlier test keep their connections open on its database.
+        With SelviTro.My.MyProject.Forms
+            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Call_Sugg = Nothing : .Frm_Qrb = Nothing
+            .Frm_Log_Att = Nothing : .Frm_Log_Hunt = Nothing : .Frm_Ins_Log = Nothing : .Frm_Log_Mod = Nothing
+        End With
         Dim X_Dir As String = Nuovo_Db()
         Dim X_Anno As Integer = Date.UtcNow.Year
         Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
@@ -123,6 +171,17 @@ Public Class Log_Test
         Frm_Log_Hunt.txt_Prog_ric_Hu.Text = ""
         Digita(Frm_Log_Hunt.txt_Prog_ric_Hu, "12")
         Frm_Log_Hunt.btn_Sav_Hu.PerformClick()
+    End Sub
+
+    ''' <summary>A stored activator contact of today, 20M, with its own call, serial and mode.</summary>
+    Private Shared Sub Qso_Attivatore(X_Call As String, X_Prog As Integer, X_Modo As String)
+        Dim X_Oggi As String = Date.UtcNow.ToString("dd/MM/yyyy")
+        Esegui("INSERT INTO LOG_ATT (LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_QTH,LOG_QSO_GEN,LOG_DATE,LOG_T_IN,LOG_T_OU,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM," &
+               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
+               "LOG_QSO_NOTE,LOG_QSO_FLAG,LOG_QSO_YEAR,LOG_CODE_CLASS,LOG_DAY_CODE,LOG_STATE,LOG_CITY,NOTE_MOD,LOG_QRB,LOG_CQ_ZONE,LOG_ITU_ZONE,LOG_COD_DXCC," &
+               "LOG_T_COD_IN,LOG_T_COD_OU) VALUES ('" & X_Call & "','BIANCHI','Via Po','O','" & X_Oggi & "','00:00:0" & X_Prog & "','00:00:0" & X_Prog & "','20M','" & X_Modo & "','Stazione fissa'," & X_Prog & ",7," &
+               "'1','Ciao','JN45AA','N','N','N',1,'IQ1TST','Italy','14.250','','_248'," & Date.UtcNow.Year & ",'FO'," & Date.UtcNow.DayOfYear &
+               ",'Piemonte','Torino','',12,'15','28',248,1,1)")
     End Sub
 
     Private Shared Sub Chiudi()
@@ -251,13 +310,7 @@ Public Class Log_Test
     <Fact>
     Public Sub Modifica_Attivatore_Mostra_Qso_Cambia_Modo_Punti_E_Salva()
         Prepara(1)
-        Dim X_Oggi As String = Date.UtcNow.ToString("dd/MM/yyyy")
-        Esegui("INSERT INTO LOG_ATT (LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_QTH,LOG_QSO_GEN,LOG_DATE,LOG_T_IN,LOG_T_OU,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM," &
-               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
-               "LOG_QSO_NOTE,LOG_QSO_FLAG,LOG_QSO_YEAR,LOG_CODE_CLASS,LOG_DAY_CODE,LOG_STATE,LOG_CITY,NOTE_MOD,LOG_QRB,LOG_CQ_ZONE,LOG_ITU_ZONE,LOG_COD_DXCC," &
-               "LOG_T_COD_IN,LOG_T_COD_OU) VALUES ('I1ABC','BIANCHI','Via Po','O','" & X_Oggi & "','00:00:01','00:00:01','20M','SSB','Stazione fissa',1,7," &
-               "'1','Ciao','JN45AA','N','N','N',1,'IQ1TST','Italy','14.250','','_248'," & Date.UtcNow.Year & ",'FO'," & Date.UtcNow.DayOfYear &
-               ",'Piemonte','Torino','',12,'15','28',248,1,1)")
+        Qso_Attivatore("I1ABC", 1, "SSB")
         Esegui("UPDATE ELEN_LOG SET LOG_PROG = 2 WHERE LOG_IN_USO = 'Y'")
         Frm_Main.Legge_Log_In_Uso()
         Try
@@ -444,6 +497,31 @@ Public Class Log_Test
                             X_Visto.Add(F.lbl_Avvisa.BackColor.Name & "|" & F.txt_Rice.Enabled)
                         End Sub)
             Assert.Equal({"True|False", "Yellow|True", "False|False", "Yellow|True"}, X_Visto.ToArray)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Attivatore_Doppione_Rifiutato()
+        Prepara(1)
+        Qso_Attivatore("I1ABC", 1, "SSB")
+        Qso_Attivatore("I1ABC", 2, "CW")
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 3 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 1)
+            Dim X_Salva As Boolean = True
+            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
+                        Sub()
+                            ' SSB would make it the same contact as serial 1.
+                            Frm_Mod_Log.cmb_Mod.SelectedItem = "SSB"
+                            Frm_Mod_Log.btn_Sav.PerformClick()
+                            X_Salva = Frm_Mod_Log.btn_Sav.Enabled
+                        End Sub)
+            Assert.False(X_Salva)
+            Assert.Equal("CW", Valore("SELECT LOG_MODE FROM LOG_ATT WHERE LOG_QSO_PROG = 2"))
         Finally
             Chiudi()
         End Try

@@ -386,8 +386,8 @@ Public Class Frm_Main
 
         X_Pat = Application.StartupPath & "\"
 
-        If My.Computer.FileSystem.DirectoryExists(X_Pat & "logs") = False Then
-            My.Computer.FileSystem.CreateDirectory(X_Pat & "logs")
+        If My.Computer.FileSystem.DirectoryExists(X_Pat & "Logs") = False Then
+            My.Computer.FileSystem.CreateDirectory(X_Pat & "Logs")
         End If
         If My.Computer.FileSystem.DirectoryExists(X_Pat & "Backup") = False Then
             My.Computer.FileSystem.CreateDirectory(X_Pat & "Backup")

@@ -115,7 +115,7 @@ Public Class Log_Test
                                        X_Err = ex
                                    End Try
                                    For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If X_Frm.Modal Then X_Frm.GetType.GetMethod("btn_fine_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(X_Frm, {X_Frm, EventArgs.Empty})
+                                       If X_Frm.Modal AndAlso Not X_Frm.IsDisposed Then Chiudi_Form(X_Frm)
                                    Next
                                End Sub
         X_Tim.Start()
@@ -184,15 +184,19 @@ Public Class Log_Test
                ",'Piemonte','Torino','',12,'15','28',248,1,1)")
     End Sub
 
-    Private Shared Sub Chiudi()
+    ''' <summary>Closes a form through its own exit button, the only way its FormClosing lets it go.</summary>
+    Private Shared Sub Chiudi_Form(X_Frm As Form)
         Const X_Bf As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim X_Fine As MethodInfo = Nothing
+        For Each X_Nome As String In {"btn_Exit_Hu_Click", "btn_fine_Click", "Btn_Close_Click", "Btn_Exi_Click"}
+            If X_Fine Is Nothing Then X_Fine = X_Frm.GetType.GetMethod(X_Nome, X_Bf)
+        Next
+        If X_Fine IsNot Nothing Then X_Fine.Invoke(X_Frm, {X_Frm, EventArgs.Empty}) Else X_Frm.Close()
+    End Sub
+
+    Private Shared Sub Chiudi()
         For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
-            If X_Frm.IsDisposed OrElse Not X_Frm.Visible Then Continue For
-            Dim X_Fine As MethodInfo = Nothing
-            For Each X_Nome As String In {"btn_Exit_Hu_Click", "btn_fine_Click", "Btn_Close_Click"}
-                If X_Fine Is Nothing Then X_Fine = X_Frm.GetType.GetMethod(X_Nome, X_Bf)
-            Next
-            If X_Fine IsNot Nothing Then X_Fine.Invoke(X_Frm, {X_Frm, EventArgs.Empty}) Else X_Frm.Close()
+            If Not X_Frm.IsDisposed AndAlso X_Frm.Visible Then Chiudi_Form(X_Frm)
         Next
         Attendi(100)
     End Sub
@@ -525,6 +529,75 @@ Public Class Log_Test
         Finally
             Chiudi()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Attivatore_Data_Prima_Dell_Ultimo_Rifiutata()
+        Prepara(1)
+        Qso_Attivatore("I1ABC", 1, "SSB")
+        Qso_Attivatore("I1ABD", 2, "SSB")
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 3 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 1)
+            Dim X_Salva As Boolean = True
+            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
+                        Sub()
+                            ' The day before serial 1 would put serial 2 out of order.
+                            Frm_Mod_Log.Dtp_Data_M.Value = Date.UtcNow.Date.AddDays(-1)
+                            Frm_Mod_Log.btn_Sav.PerformClick()
+                            X_Salva = Frm_Mod_Log.btn_Sav.Enabled
+                        End Sub)
+            Assert.False(X_Salva)
+            Assert.Equal(Date.UtcNow.ToString("dd/MM/yyyy"), Valore("SELECT LOG_DATE FROM LOG_ATT WHERE LOG_QSO_PROG = 2"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Attivatore_Menu_File_Esci_Chiude_Il_Log()
+        Prepara(1)
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Dim X_Frm As Form = Frm_Log_Att
+            Frm_Log_Att.tsm_Esci.PerformClick()
+            Attendi(100)
+            Assert.True(X_Frm.IsDisposed)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Hunter_Menu_Info_Apre_Le_Informazioni()
+        Prepara(0)
+        Try
+            Frm_Log_Hunt.Show() : Attendi(200)
+            Dim X_Vista As Boolean = False
+            Nel_Dialogo(Sub() Frm_Log_Hunt.tsm_Inf.PerformClick(),
+                        Sub() X_Vista = SelviTro.My.MyProject.Forms.Frm_Info.Visible)
+            Assert.True(X_Vista)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Inserimento_Nominativo_Pulisci_Svuota_Quanto_Scritto()
+        Prepara(1)
+        Dim X_Visto As String = ""
+        Nel_Dialogo(Sub() SelviTro.My.MyProject.Forms.Frm_Ins_Log.ShowDialog(),
+                    Sub()
+                        Dim F As Frm_Ins_Log = SelviTro.My.MyProject.Forms.Frm_Ins_Log
+                        F.Txt_Call.Text = "I1ABC"
+                        F.txt_Oper.Text = "BIANCHI" : F.txt_FM.Text = "O" : F.txt_Qth.Text = "Via Po"
+                        F.Txt_Locat.Text = "JN45AA" : F.Txt_Ema.Text = "a@b.it"
+                        F.btn_Clea.PerformClick()
+                        X_Visto = F.Txt_Call.Text & "|" & F.txt_Oper.Text & F.txt_FM.Text & F.txt_Qth.Text & F.Txt_Locat.Text & F.Txt_Ema.Text
+                    End Sub)
+        Assert.Equal("I1ABC|", X_Visto)
     End Sub
 
     <Fact>

@@ -133,6 +133,7 @@ Partial Public Class Frm_Mod_Log_Hu
         txt_Rice.Text = ""
         txt_Rice.Enabled = True
         X_At_Ok = False
+        X_Str_Num = 0
         btn_Fin.Enabled = True
         btn_Sav.Enabled = True
         ' Restores the flag from X_Old_Mod(35) before Carica_Valori and Assegna_Old_Val reload the

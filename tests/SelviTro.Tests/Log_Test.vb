@@ -129,14 +129,12 @@ Public Class Log_Test
     ''' program reads the log in use as Frm_Main does before opening it.
     ''' </summary>
     Private Shared Sub Prepara(X_Tipe As Integer, Optional X_Cart As String = "N", Optional X_Ope_Att As String = "ROSSI")
-        ' Forms left by an earlier test keep their connections open on its database.
-        With SelviTro.My.MyProject.Forms
-            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Call_Sugg = Nothing : .Frm_Qrb = Nothing
-            .Frm_Log_Att = Nothing : .Frm_Log_Hunt = Nothing : .Frm_Ins_Log = Nothing : .Frm_Log_Mod = Nothing
-        End With
+        Azzera_Form()
         Dim X_Dir As String = Nuovo_Db()
         Dim X_Anno As Integer = Date.UtcNow.Year
         Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
+        Esegui("DELETE FROM LOG_HUN")
+        Esegui("DELETE FROM LOG_ATT")
         Esegui("INSERT INTO ELEN_LOG (LOG_IN_USO,CALL_LOG,CALL_RESP,OPER_LOG,OPER_RES,LOG_COD_TIP,LOG_NUM,LOG_YEAR,LOG_CART,LOG_GEN," &
                "LOG_PROG,LOG_SCORE,LOG_CLASS_TIP,LOG_CLASS_DESC,LOG_NAME,CODE_POINT,LOG_COUNTRY,LOG_FLAG,PROG_YN,LOG_RES_GEN,CODE_PROG," &
                "STAZ_SPEC,CHECK_LOG,LOG_CLASS_CODE,BAND_PREF,MODE_PREF,EMAIL,LOCATOR_USE,EMAIL_RESP,LOG_TIPE) VALUES " &
@@ -199,6 +197,19 @@ Public Class Log_Test
             If Not X_Frm.IsDisposed AndAlso X_Frm.Visible Then Chiudi_Form(X_Frm)
         Next
         Attendi(100)
+        Azzera_Form()
+    End Sub
+
+    ''' <summary>
+    ''' Default instances keep their connections open on the database they first used, so each
+    ''' test starts and ends with new ones.
+    ''' </summary>
+    Private Shared Sub Azzera_Form()
+        With SelviTro.My.MyProject.Forms
+            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Call_Sugg = Nothing : .Frm_Qrb = Nothing
+            .Frm_Log_Att = Nothing : .Frm_Log_Hunt = Nothing : .Frm_Ins_Log = Nothing : .Frm_Log_Mod = Nothing
+            .Frm_Mod_Log = Nothing : .Frm_Mod_Log_Hu = Nothing
+        End With
     End Sub
 #End Region
 
@@ -369,6 +380,7 @@ Public Class Log_Test
         Frm_Qrb.Txt_Loc_2.Text = "JN25AA"
         Frm_Qrb.Btn_Coor_Click(Nothing, EventArgs.Empty)
         Assert.InRange(CDbl(Frm_Qrb.Lbl_Azi.Text), 265, 285)
+        Azzera_Form()
     End Sub
 #End Region
 
@@ -597,6 +609,7 @@ Public Class Log_Test
                         F.btn_Clea.PerformClick()
                         X_Visto = F.Txt_Call.Text & "|" & F.txt_Oper.Text & F.txt_FM.Text & F.txt_Qth.Text & F.Txt_Locat.Text & F.Txt_Ema.Text
                     End Sub)
+        Azzera_Form()
         Assert.Equal("I1ABC|", X_Visto)
     End Sub
 

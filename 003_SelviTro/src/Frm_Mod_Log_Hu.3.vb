@@ -206,6 +206,8 @@ Partial Public Class Frm_Mod_Log_Hu
         Dim Stringa_Temp() As String
         Dim Prefix_Ok As Integer
         Dim Ric_Dxb_Name As SqlCeDataReader
+        ' The list is filled again below, so a reload neither doubles it nor picks a country.
+        Cmb_Coun.Items.Clear()
         'mod-2020-11
         lbl_Pro.Text = X_Old_Mod(7)
         'fine mod
@@ -272,8 +274,7 @@ Partial Public Class Frm_Mod_Log_Hu
         End If
         ' Tries the prefixes of the callsign from the whole call down to its first character and
         ' stops at the first one that returns rows. A 5-character call tries lengths 5, 4, 3, 2
-        ' and 1, while an empty call skips the loop. Found names are added after the items already
-        ' in Cmb_Coun.
+        ' and 1, while an empty call skips the loop.
         For Prefix_Ok = Long_Call To 1 Step -1
             X_Prefix = X_Old_Mod(0).Substring(0, Prefix_Ok)
 

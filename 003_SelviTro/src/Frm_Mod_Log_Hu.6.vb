@@ -529,7 +529,7 @@ Partial Public Class Frm_Mod_Log_Hu
     Private Sub txt_Rice_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_Rice.TextChanged
         If txt_Rice.TextLength > 0 Then
             Dim X_Rice_Val As String = Trim(txt_Rice.Text)
-            X_Last_Char = X_Rice_Val.Substring(X_Rice_Val.Length - 1, 1)
+            X_Last_Char = Microsoft.VisualBasic.Right(X_Rice_Val, 1)
             ' Control_Strok sets X_Stroke and X_Stroke_Num, which btn_Fin_Click reads.
             Call Mod_Strok.Control_Strok(txt_Rice.Text)
             If X_Stroke = True Then

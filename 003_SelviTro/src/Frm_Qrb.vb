@@ -84,8 +84,8 @@ Public Class Frm_Qrb
             ' changes which end the bearing is measured from.
             X_Azimuth = Azimut(X_Latit_D1, X_Longi_D1, X_Latit_D, X_Longi_D)
             Lbl_Azi.Text = X_Azimuth.ToString
-            ' The long path is the short path plus 180. For example, a short path of 90 gives 270.
-            Lbl_Azi_Lp.Text = (X_Azimuth + 180).ToString
+            ' The long path is the short path plus 180, within 0-359. For example, 270 gives 90.
+            Lbl_Azi_Lp.Text = ((X_Azimuth + 180) Mod 360).ToString
 
             X_Dist = Mod_Qrb.GreatCircleDistance(X_Latit_D, X_Longi_D, X_Latit_D1, X_Longi_D1, True, False)
             ' Two decimals are kept, so 1234.5678 is shown as 1234.57.

@@ -118,7 +118,7 @@ Public Class Rete_Test
             File.Copy(X_File, Path.Combine(X_Prg, Path.GetFileName(X_File)))
         Next
         File.WriteAllText(Path.Combine(X_Prg, "Data.ini"), "0" & vbCrLf)
-        File.Copy(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
+        File.Move(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
         File.Move(X_Down, Path.Combine(X_Prg, "Download", "Note_Agg.txt"))
         Dim X_Psi As New ProcessStartInfo("mono", "Agg_Gen.exe") With {.WorkingDirectory = X_Prg, .UseShellExecute = False}
         X_Psi.EnvironmentVariables("MONO_IOMAP") = "all"

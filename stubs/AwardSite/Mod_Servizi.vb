@@ -110,7 +110,6 @@ Module Mod_Servizi
             X_Sess.Add(New XElement("Key", X_Key))
         End If
 
-        X_Sess.Add(New XElement("GMTime", DateTime.UtcNow.ToString("ddd MMM d HH:mm:ss yyyy", Globalization.CultureInfo.InvariantCulture)))
         X_Radice.Add(X_Sess)
         Return Documento(X_Radice)
     End Function

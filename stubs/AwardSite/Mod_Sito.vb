@@ -75,10 +75,15 @@ Public Module Mod_Sito
         End Try
 
         Console.WriteLine(DateTime.UtcNow.ToString("HH:mm:ss") & " " & X_Ctx.Request.HttpMethod & " " & X_Ctx.Request.RawUrl & " " & X_Ctx.Response.StatusCode)
-        X_Ctx.Response.ContentType = X_Tipo
-        X_Ctx.Response.ContentLength64 = X_Corpo.Length
-        X_Ctx.Response.OutputStream.Write(X_Corpo, 0, X_Corpo.Length)
-        X_Ctx.Response.Close()
+        ' A client that went away must not end the server.
+        Try
+            X_Ctx.Response.ContentType = X_Tipo
+            X_Ctx.Response.ContentLength64 = X_Corpo.Length
+            X_Ctx.Response.OutputStream.Write(X_Corpo, 0, X_Corpo.Length)
+            X_Ctx.Response.Close()
+        Catch ex As Exception
+            X_Ctx.Response.Abort()
+        End Try
     End Sub
 
     ''' <summary>

@@ -116,19 +116,6 @@ Public Class Range
         X_R1 = X_Ra : X_C1 = X_Ca : X_R2 = X_Rb : X_C2 = X_Cb
     End Sub
 
-    Public Property Value As Object
-        Get
-            Return X_Foglio.Testo(X_R1, X_C1)
-        End Get
-        Set(ByVal value As Object)
-            For X_R As Integer = X_R1 To X_R2
-                For X_C As Integer = X_C1 To X_C2
-                    X_Foglio.Scrive(X_R, X_C, value)
-                Next
-            Next
-        End Set
-    End Property
-
     Public ReadOnly Property EntireRow As Range
         Get
             Return New Range(X_Foglio, X_R1, 1, X_R2, 16384)

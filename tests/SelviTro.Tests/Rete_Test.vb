@@ -51,15 +51,19 @@ Public Class Rete_Test
             ' responses open.
             ServicePointManager.DefaultConnectionLimit = 1000
         End If
+        Nuove_Istanze()
         Prova_Db.Nuovo_Db()
         Esegui("UPDATE IMPOST_GEN SET WEB_PRG = @P0, WEB_AGG = @P1, QRZ_LINK = @P2, HAMQTH_LINK = @P3, USE_INTERN = 'Y'",
                X_Url & "prg/", X_Url & "agg/", X_Url & "xml", X_Url & "xml.php?")
-        ' A new options form: the default instance's connection stays on the first test's database.
-        Using X_Opt As New Frm_Opt_Gen
-            X_Opt.Legge_Impost()
-        End Using
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
         ' TAB_AGG of a fresh database, as Legge_Agg reads it at start.
         X_Agg_Num = "0-0"
+    End Sub
+
+    ''' <summary>Forms left by an earlier test keep their connections open on its database.</summary>
+    Private Shared Sub Nuove_Istanze()
+        SelviTro.My.MyProject.Forms.Frm_Main = Nothing
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen = Nothing
     End Sub
 
     Private Shared Sub Attendi_Che(X_Cond As Func(Of Boolean), X_Ms As Integer)
@@ -178,6 +182,7 @@ Public Class Rete_Test
 
     <Fact>
     Public Sub Esporta_Excel_Scrive_Le_Due_Impaginazioni()
+        Nuove_Istanze()
         Prova_Db.Nuovo_Db()
         Dim X_Dir As String = Path.Combine(Path.GetTempPath, "Excel_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(X_Dir)

@@ -95,6 +95,22 @@ Public Class Rete_Test
     End Sub
 
     <Fact>
+    Public Sub Aggiornamenti_Di_Un_Altro_Anno_Non_Sono_Offerti()
+        Avvia_Sito()
+        Esegui("UPDATE IMPOST_GEN SET SYSAREX_YEAR = 2025")
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
+        Dim X_Frm As New Frm_Auto_Agg
+        Try
+            X_Frm.Show()
+            Prova_Db.Attendi(300)
+            Assert.True(X_Agg_Disp_F)
+            Assert.False(X_Frm.Btn_Esegui.Enabled)
+        Finally
+            X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Versione_Scarica_E_Estrae_L_Aggiornamento_Che_Agg_Gen_Mette_Al_Suo_Posto()
         Avvia_Sito()
         Dim X_Down As String = Path.Combine(Application.StartupPath, "Download", "Note_Agg.txt")

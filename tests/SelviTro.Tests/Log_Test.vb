@@ -614,6 +614,25 @@ Public Class Log_Test
     End Sub
 
     <Fact>
+    Public Sub Suggerimento_Nel_Log_Attivatore_Dai_Primi_Nominativi_Del_Book()
+        Prepara(1)
+        Try
+            X_Sugg_Call = True
+            Frm_Log_Att.Show() : Attendi(300)
+            Frm_Log_Att.txt_Rice.Text = ""
+            Digita(Frm_Log_Att.txt_Rice, "IK")
+            Attendi(700)
+            ' Only IK4BBB of Book_1's stations starts with IK; at most 50 rows come back.
+            Assert.Equal(1, Frm_Call_Sugg.Dgv_Call.RowCount)
+            Clic_Riga(Frm_Call_Sugg.Dgv_Call, 0)
+            Assert.Equal("IK4BBB", Frm_Log_Att.txt_Rice.Text)
+        Finally
+            Chiudi()
+            X_Sugg_Call = False
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Suggerimento_Con_Barra_Va_Al_Log_Hunter()
         Prepara(0)
         Try

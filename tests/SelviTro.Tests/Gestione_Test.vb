@@ -1,0 +1,321 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Data.SqlServerCe
+Imports Xunit
+
+''' <summary>
+''' Log management, transfer and ADIF import, export, send, print and options, run through the
+''' forms as the program opens them (default instances) on a scratch copy of the databases.
+''' </summary>
+Public Class Gestione_Test
+
+#Region "Aiuti"
+    ' The program's default instances, as its own code reaches them.
+    Private Shared ReadOnly Property Frm_Main As Frm_Main
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Main
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Exp_Log As Frm_Exp_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Exp_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Imp_Log As Frm_Imp_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Imp_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Send_Log As Frm_Send_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Send_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Pr_Log As Frm_Pr_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Pr_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Gest_Log As Frm_Gest_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Gest_Log
+        End Get
+    End Property
+    Private Shared ReadOnly Property Frm_Opt_Gen As Frm_Opt_Gen
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Opt_Gen
+        End Get
+    End Property
+
+    ''' <summary>Runs one statement on the scratch Sysarex_Att database.</summary>
+    Private Shared Sub Esegui(X_Sql As String)
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
+        X_Con.Open()
+        Call New SqlCeCommand(X_Sql, X_Con).ExecuteNonQuery()
+        X_Con.Close()
+    End Sub
+
+    ''' <summary>First column of the first row, as text ("" for none or NULL).</summary>
+    Private Shared Function Valore(X_Sql As String) As String
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
+        X_Con.Open()
+        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql.Insert(X_Sql.IndexOf(" FROM "), " AS V"), X_Con).ExecuteReader
+        Dim X_Ris As String = ""
+        If X_Rd.Read Then X_Ris = X_Rd("V").ToString
+        X_Con.Close()
+        Return X_Ris
+    End Function
+
+    ''' <summary>A private field of a form, where a job leaves what it read.</summary>
+    Private Shared Function Campo(X_Frm As Object, X_Nome As String) As Object
+        Return X_Frm.GetType.GetField(X_Nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(X_Frm)
+    End Function
+
+    Private Shared X_Dir As String
+
+    ''' <summary>
+    ''' A scratch database with a log of IQ1TST (type 0 hunter, 1 activator) in use: number 7, this
+    ''' year, PROG_YN 'Y', CODE_PROG 'M', responsible I1RES; its folders in the scratch folder.
+    ''' </summary>
+    Private Shared Sub Prepara(X_Tipe As Integer, X_Qso As Integer)
+        ' Forms left by an earlier test keep their connections open on its database.
+        With SelviTro.My.MyProject.Forms
+            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Imp_Log = Nothing : .Frm_Send_Log = Nothing
+            .Frm_Pr_Log = Nothing : .Frm_Gest_Log = Nothing : .Frm_Opt_Gen = Nothing : .Frm_Crea_Log = Nothing
+        End With
+        ' And the modules' own connections, left open on an earlier test's database.
+        For Each X_T As Type In GetType(Frm_Main).Assembly.GetTypes
+            For Each X_F As FieldInfo In X_T.GetFields(BindingFlags.NonPublic Or BindingFlags.Static)
+                If X_F.FieldType Is GetType(SqlCeConnection) Then CType(X_F.GetValue(Nothing), SqlCeConnection).Close()
+            Next
+        Next
+        X_Dir = Nuovo_Db()
+        X_Year = Date.UtcNow.Year
+        Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
+        Nuovo_Log("Y", X_Tipe, 7, X_Qso)
+        X_Per_Expo = X_Dir & Path.DirectorySeparatorChar
+        X_Per_Logs = X_Per_Expo
+        Frm_Main.Legge_Log_In_Uso()
+    End Sub
+
+    Private Shared Sub Nuovo_Log(X_Uso As String, X_Tipe As Integer, X_Num As Integer, X_Qso As Integer)
+        Dim X_Nome As String = "IQ1TST_" & If(X_Tipe = 0, "HUN", "ATT") & "_F111MN_" & X_Num & ".log"
+        Esegui("INSERT INTO ELEN_LOG (LOG_IN_USO,CALL_LOG,CALL_RESP,OPER_LOG,OPER_RES,LOG_COD_TIP,LOG_NUM,LOG_YEAR,LOG_CART,LOG_GEN," &
+               "LOG_PROG,LOG_SCORE,LOG_CLASS_TIP,LOG_CLASS_DESC,LOG_NAME,LOG_DESC_CALL,CODE_POINT,CODE_BAND,LOG_STROKE,LOG_COUNTRY,LOG_FLAG,PROG_YN,LOG_RES_GEN,CODE_PROG," &
+               "STAZ_SPEC,NOTE_LOG,CHECK_LOG,LOG_CLASS_CODE,BAND_PREF,MODE_PREF,EMAIL,LOCATOR_USE,EMAIL_RESP) VALUES " &
+               "('" & X_Uso & "','IQ1TST','I1RES','MARIO','LUCA'," & X_Tipe & "," & X_Num & "," & X_Year & ",'N','O'," & X_Qso + 1 & ",0,'Fissa','Stazione fissa'," &
+               "'" & X_Nome & "','',1,1,'','Italy','_248','Y','O','M','N','','N','FONIA','20M','SSB','iq1tst@prova.it','JN45AA','')")
+        For X_P As Integer = 1 To X_Qso
+            Qso(X_Tipe, X_Num, X_P, "I" & X_Num & "Q" & Chr(64 + X_P) & "X")
+        Next
+    End Sub
+
+    Private Shared Sub Qso(X_Tipe As Integer, X_Num As Integer, X_Prog As Integer, X_Call As String)
+        Esegui("INSERT INTO " & If(X_Tipe = 0, "LOG_HUN", "LOG_ATT") & " (LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_QTH,LOG_QSO_GEN,LOG_DATE,LOG_T_IN,LOG_T_OU,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM," &
+               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
+               "LOG_QSO_PROG_SEND,LOG_QSO_YEAR,LOG_QSO_RST_TX,LOG_QSO_RST_RX,LOG_CODE_CLASS,LOG_DAY_CODE,LOG_REGION,LOG_COD_DXCC) VALUES " &
+               "('" & X_Call & "','BIANCHI','Via Po','O','15/03/" & X_Year & "','14:05:0" & X_Prog & "','14:06:00','20M','SSB','Stazione fissa'," & X_Prog & "," & X_Num & "," &
+               "'1','','JN45OB','N','N','N',1,'IQ1TST','Italy','14.200','" & X_Prog & "'," & X_Year & ",'59','59','FONIA',74,0,248)")
+    End Sub
+
+    Private Shared Function Righe(X_File As String, X_Inizio As String) As List(Of String)
+        Return File.ReadAllLines(X_File).Where(Function(X_R) X_R.StartsWith(X_Inizio)).ToList
+    End Function
+#End Region
+
+    <Fact>
+    Public Sub Trasferimento_Esportato_E_Reimportato_Sostituendo_Tiene_Prog_Yn_E_Code_Prog()
+        Prepara(1, 2)
+        Frm_Exp_Log.Show()
+        Frm_Exp_Log.Rdb_Tra.Checked = True
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.btn_fine.PerformClick()
+        Dim X_File As String = Path.Combine(X_Dir, "IQ1TST_ATT_F111MN_7.exp")
+        Assert.True(File.Exists(X_File))
+
+        Frm_Imp_Log.Show()
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Rdb_Sost.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Frm_Imp_Log.Btn_End.PerformClick()
+
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
+        Assert.Equal("Y", Valore("SELECT PROG_YN FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
+        Assert.Equal("M", Valore("SELECT CODE_PROG FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
+        ' The replaced log's QSOs are gone, the file's are there once.
+        Assert.Equal("2", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7"))
+    End Sub
+
+    <Fact>
+    Public Sub Trasferimento_Di_Un_Log_Cacciatore_Mette_I_Qso_In_Log_Hun()
+        Prepara(0, 3)
+        Frm_Exp_Log.Show()
+        Frm_Exp_Log.Rdb_Tra.Checked = True
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.btn_fine.PerformClick()
+        ' Imported into a database that does not hold the log.
+        Esegui("DELETE FROM LOG_HUN")
+        Esegui("DELETE FROM ELEN_LOG")
+        Frm_Imp_Log.Show()
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Rdb_No_S.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "IQ1TST_HUN_F111MN_7.exp")
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Frm_Imp_Log.Btn_End.PerformClick()
+
+        Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_HUN WHERE LOG_NUM = 7"))
+        Assert.Equal("0", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+
+    <Fact>
+    Public Sub Adif_Di_Tre_Qso_Entra_Nel_Log_In_Uso()
+        Prepara(1, 0)
+        Dim X_File As String = Path.Combine(X_Dir, "tre.adi")
+        File.WriteAllText(X_File, "<ADIF_VER:4>3.12 <EOH>" & vbCrLf &
+            "<CALL:6>IK2AAA <NAME:5>PAOLO<QSO_DATE:8>20260315<TIME_ON:6>140509<BAND:3>20M<MODE:3>SSB<RST_SENT:2>59<EOR>" & vbCrLf &
+            "<CALL:6>IK2BBB<QSO_DATE:8>20260316<TIME_ON:4>1628<BAND:3>40M<MODE:2>CW<DXCC:3>248<eor>" & vbCrLf &
+            "<CALL:6>IK2CCC<QSO_DATE:8>20260317<TIME_ON:6>090000<BAND:3>20M<MODE:3>SSB<EOR>" & vbCrLf)
+
+        Frm_Imp_Log.Show()
+        Frm_Imp_Log.Rdb_Adg.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+
+        Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7 AND LOG_CALL_USE = 'IQ1TST'"))
+        Assert.Equal("15/03/2026", Valore("SELECT LOG_DATE FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2AAA'"))
+        Assert.Equal("14:05:09", Valore("SELECT LOG_T_IN FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2AAA'"))
+        Assert.Equal("PAOLO", Valore("SELECT LOG_QSO_OPER FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2AAA'"))
+        Assert.Equal("16:28:00", Valore("SELECT LOG_T_IN FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2BBB'"))
+        Assert.Equal("3", Valore("SELECT LOG_QSO_PROG FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2CCC'"))
+        Assert.Equal("4", Valore("SELECT LOG_PROG FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+
+        ' The same file again: every QSO is already in the log.
+        Frm_Imp_Log.Rdb_Adg.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Frm_Imp_Log.Btn_End.PerformClick()
+        Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+
+    <Fact>
+    Public Sub Adif_In_Un_Log_Cacciatore_Va_In_Log_Hun()
+        Prepara(0, 1)
+        Dim X_File As String = Path.Combine(X_Dir, "uno.adi")
+        File.WriteAllText(X_File, "<EOH><CALL:6>IK2AAA<QSO_DATE:8>20260315<TIME_ON:6>140509<BAND:3>20M<MODE:3>SSB<EOR>")
+        Frm_Imp_Log.Show()
+        Frm_Imp_Log.Rdb_Adg.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Frm_Imp_Log.Btn_End.PerformClick()
+
+        Assert.Equal("2", Valore("SELECT LOG_QSO_PROG FROM LOG_HUN WHERE LOG_QSO_CALL = 'IK2AAA'"))
+        Assert.Equal("0", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+
+    <Fact>
+    Public Sub Invio_Di_Un_Log_Di_Sei_Qso_Scrive_Il_Cabrillo_Completo()
+        Prepara(1, 6)
+        Frm_Send_Log.Show()
+        Frm_Send_Log.Btn_Web.PerformClick()
+        Frm_Send_Log.Txt_Ema_Cab.Text = "i1res@prova.it"
+        Frm_Send_Log.Btn_Cab_Conf.PerformClick()
+        ' The contest page would open after 3 s: only the file is checked here.
+        Frm_Send_Log.Tim_Rit_Web.Enabled = False
+        Frm_Send_Log.btn_fine.PerformClick()
+
+        Dim X_File As String = Path.Combine(X_Dir, "IQ1TST_MARIO_7_CA.cab")
+        Assert.Equal(6, Righe(X_File, "QSO:").Count)
+        Assert.Contains("X-QSO: 6", File.ReadAllLines(X_File))
+        Assert.Contains("CALLSIGN: IQ1TST / I1RES", File.ReadAllLines(X_File))
+        Assert.Contains("EMAIL: i1res@prova.it", File.ReadAllLines(X_File))
+        Assert.Single(Righe(X_File, "ADDRESS-POSTALCODE:"))
+        Assert.Single(Righe(X_File, "ADDRESS-CITY:"))
+    End Sub
+
+    <Fact>
+    Public Sub Stampa_Di_Un_Log_Cacciatore_Con_I_Soli_Suoi_Qso()
+        Prepara(0, 2)
+        ' Another hunter log of the same call and year, whose serials run alongside.
+        Nuovo_Log("N", 0, 8, 3)
+        ' The logo the page draws, shipped beside the program.
+        Dim X_Logo As String = Path.Combine(Application.StartupPath, "Stemma_2.png")
+        If Not File.Exists(X_Logo) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Stemma_2.png"), X_Logo)
+        Frm_Pr_Log.Show()
+        Frm_Pr_Log.rdb_Print01.Checked = True
+        Frm_Pr_Log.print_Dn.PrintController = New Printing.PreviewPrintController
+        Frm_Pr_Log.print_Dn.Print()
+
+        Assert.Equal("2", Frm_Pr_Log.lbl_Qso.Text)
+        ' Summary page: the log's valid QSOs and worked calls, from LOG_HUN.
+        Dim X_Str() As String = CType(Campo(Frm_Pr_Log, "X_str"), String())
+        Assert.Equal("2", X_Str(42))
+        Assert.Equal("2", X_Str(44))
+        ' The row the page prints for serial 2 is the log's own, not log 8's.
+        Frm_Pr_Log.GetType.GetMethod("Legge_Qso", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm_Pr_Log, {0, 2, 0})
+        Assert.Equal("I7QBX", X_Str(1))
+        Frm_Pr_Log.btn_Exi.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Opzioni_Aperte_E_Salvate_Tengono_La_Password_Qrz()
+        Prepara(1, 0)
+        Esegui("UPDATE IMPOST_GEN SET QRZ_PWD = 'segreta', QRZ_LOGIN = 'iq1tst', HAMQTH_YN = 'Y', RST_SSB = '57', RST_DIG = '579'")
+        Frm_Opt_Gen.Show()
+        Frm_Opt_Gen.Btn_Save.PerformClick()
+        Frm_Opt_Gen.Btn_Exit.PerformClick()
+
+        Assert.Equal("segreta", Valore("SELECT QRZ_PWD FROM IMPOST_GEN"))
+        Assert.Equal("Y", Valore("SELECT HAMQTH_YN FROM IMPOST_GEN"))
+        Assert.Equal("57", Valore("SELECT RST_SSB FROM IMPOST_GEN"))
+        Assert.Equal("579", Valore("SELECT RST_DIG FROM IMPOST_GEN"))
+    End Sub
+
+    <Fact>
+    Public Sub Opzioni_Salvano_Insieme_Lingua_E_Cartelle_Ognuna_Nella_Sua_Colonna()
+        Prepara(1, 0)
+        Esegui("UPDATE IMPOST_GEN SET PER_BACK = 'b\', PER_LOG = 'l\', PER_EXP = 'e\', PER_DOWN = 'd\'")
+        Frm_Opt_Gen.Show()
+        ' Nothing changed: no write.
+        X_Backup = False
+        Frm_Opt_Gen.Btn_Save.PerformClick()
+        Assert.False(X_Backup)
+        ' A panel 1 value and a panel 3 folder changed together.
+        X_Lang_Value = 1000
+        Frm_Opt_Gen.Lbl_Dir_Ei.Text = "nuova\"
+        Frm_Opt_Gen.Btn_Save.PerformClick()
+        Frm_Opt_Gen.Btn_Exit.PerformClick()
+
+        Assert.Equal("1000", Valore("SELECT LANGUAGE_VALUE FROM IMPOST_GEN"))
+        Assert.Equal("nuova\", Valore("SELECT PER_EXP FROM IMPOST_GEN"))
+        Assert.Equal("d\", Valore("SELECT PER_DOWN FROM IMPOST_GEN"))
+        Assert.Equal("b\", Valore("SELECT PER_BACK FROM IMPOST_GEN"))
+        Assert.Equal("l\", Valore("SELECT PER_LOG FROM IMPOST_GEN"))
+        Assert.Equal("nuova\", X_Per_Expo)
+        Assert.Equal("d\", X_Per_Down)
+    End Sub
+
+    <Fact>
+    Public Sub Gestione_Elimina_Un_Log_Cacciatore_Con_I_Suoi_Qso_Dell_Anno_Della_Riga()
+        Prepara(0, 2)
+        ' The same log number in LOG_ATT (an activator log) and a QSO of another year stay.
+        Qso(1, 7, 1, "IK2ATT")
+        Esegui("UPDATE LOG_HUN SET LOG_QSO_YEAR = " & X_Year - 1 & " WHERE LOG_QSO_PROG = 2")
+        ' The year in use is not the year of the row chosen.
+        X_Year_Use = X_Year - 1
+        Frm_Gest_Log.Show()
+        Frm_Gest_Log.Btn_Delete.PerformClick()
+        Frm_Gest_Log.Btn_Ok.PerformClick()
+        Frm_Gest_Log.btn_fine.PerformClick()
+
+        Assert.Equal("0", Valore("SELECT COUNT(*) FROM ELEN_LOG WHERE LOG_NUM = 7"))
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_HUN"))
+        Assert.Equal(CStr(X_Year - 1), Valore("SELECT LOG_QSO_YEAR FROM LOG_HUN"))
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+End Class

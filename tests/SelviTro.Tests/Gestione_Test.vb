@@ -41,6 +41,11 @@ Public Class Gestione_Test
             Return SelviTro.My.MyProject.Forms.Frm_Gest_Log
         End Get
     End Property
+    Private Shared ReadOnly Property Frm_Crea_Log As Frm_Crea_Log
+        Get
+            Return SelviTro.My.MyProject.Forms.Frm_Crea_Log
+        End Get
+    End Property
     Private Shared ReadOnly Property Frm_Opt_Gen As Frm_Opt_Gen
         Get
             Return SelviTro.My.MyProject.Forms.Frm_Opt_Gen
@@ -317,5 +322,37 @@ Public Class Gestione_Test
         Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_HUN"))
         Assert.Equal(CStr(X_Year - 1), Valore("SELECT LOG_QSO_YEAR FROM LOG_HUN"))
         Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+
+    ''' <summary>Creates an activator log for X_Call, class FONIA, 20M SSB, as the user does in Log > Crea.</summary>
+    Private Shared Sub Crea_Log_Attivatore(X_Call As String)
+        Frm_Crea_Log.Show()
+        Frm_Crea_Log.Rdb_Att.Checked = True
+        Frm_Crea_Log.txt_Find_L.Text = X_Call
+        Frm_Crea_Log.btn_Find_L.PerformClick()
+        Frm_Crea_Log.Cmb_Tip_Cl.SelectedItem = "FONIA"
+        Frm_Crea_Log.cmb_Band.SelectedItem = "20M"
+        Frm_Crea_Log.cmb_Mod.SelectedItem = "SSB"
+        Frm_Crea_Log.btn_Crea.PerformClick()
+        Attendi(100)
+    End Sub
+
+    <Fact>
+    Public Sub Due_Log_Creati_Di_Seguito_Hanno_Numeri_Diversi_E_Il_Responsabile_Attivatore()
+        Prepara(1, 0)
+        ' IK0ABC is its own responsible (CODE_ATTIV 1), IK0XYZ is not.
+        Esegui("DELETE FROM DIR_ATT")
+        For Each X_Att As String In {"'IK0ABC','ROSSI','O',1,'ik0abc@prova.it'", "'IK0XYZ','VERDI','L',2,'ik0xyz@prova.it'"}
+            Esegui("INSERT INTO DIR_ATT (CALL,OPER,GEN_MF,CODE_ATTIV,EMAIL_ATT,CODE_BAND,CODE_PROG,LOCATOR,COUNTRY,ABIL_ATT,FLAG_CODE,CODE_POINT,CODE_SPEC,YEAR_ABIL) " &
+                   "VALUES (" & X_Att & ",1,'Y','JN61AA','Italy','Y','_248',1,'N'," & X_Year & ")")
+        Next
+        Dim X_Num As Integer = CInt(Valore("SELECT LOG_NEW_NUM FROM IMPOST_GEN"))
+        Crea_Log_Attivatore("IK0ABC")
+        Crea_Log_Attivatore("IK0XYZ")
+
+        Assert.Equal(CStr(X_Num + 1), Valore("SELECT LOG_NUM FROM ELEN_LOG WHERE CALL_LOG = 'IK0ABC'"))
+        Assert.Equal(CStr(X_Num + 2), Valore("SELECT LOG_NUM FROM ELEN_LOG WHERE CALL_LOG = 'IK0XYZ'"))
+        Assert.Equal("IK0ABC|ROSSI|O|ik0abc@prova.it|N",
+                     Valore("SELECT CALL_RESP || '|' || OPER_RES || '|' || LOG_RES_GEN || '|' || EMAIL_RESP || '|' || STAZ_SPEC FROM ELEN_LOG WHERE CALL_LOG = 'IK0ABC'"))
     End Sub
 End Class

@@ -8,6 +8,7 @@ Imports Xunit
 ''' forms as the program opens them (default instances) on a scratch copy of the databases.
 ''' </summary>
 Public Class Gestione_Test
+    Implements IDisposable
 
 #Region "Aiuti"
     ' The program's default instances, as its own code reaches them.
@@ -79,21 +80,33 @@ Public Class Gestione_Test
     Private Shared X_Dir As String
 
     ''' <summary>
-    ''' A scratch database with a log of IQ1TST (type 0 hunter, 1 activator) in use: number 7, this
-    ''' year, PROG_YN 'Y', CODE_PROG 'M', responsible I1RES; its folders in the scratch folder.
+    ''' Forms and modules keep their connections open on the database they first opened: the
+    ''' forms used here go back to new default instances and the modules' connections are closed,
+    ''' before and after each test; the language goes back to Italian.
     ''' </summary>
-    Private Shared Sub Prepara(X_Tipe As Integer, X_Qso As Integer)
-        ' Forms left by an earlier test keep their connections open on its database.
+    Private Shared Sub Libera()
+        X_Lang_Value = 0
         With SelviTro.My.MyProject.Forms
             .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Imp_Log = Nothing : .Frm_Send_Log = Nothing
             .Frm_Pr_Log = Nothing : .Frm_Gest_Log = Nothing : .Frm_Opt_Gen = Nothing : .Frm_Crea_Log = Nothing
         End With
-        ' And the modules' own connections, left open on an earlier test's database.
         For Each X_T As Type In GetType(Frm_Main).Assembly.GetTypes
             For Each X_F As FieldInfo In X_T.GetFields(BindingFlags.NonPublic Or BindingFlags.Static)
                 If X_F.FieldType Is GetType(SqlCeConnection) Then CType(X_F.GetValue(Nothing), SqlCeConnection).Close()
             Next
         Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Libera()
+    End Sub
+
+    ''' <summary>
+    ''' A scratch database with a log of IQ1TST (type 0 hunter, 1 activator) in use: number 7, this
+    ''' year, PROG_YN 'Y', CODE_PROG 'M', responsible I1RES; its folders in the scratch folder.
+    ''' </summary>
+    Private Shared Sub Prepara(X_Tipe As Integer, X_Qso As Integer)
+        Libera()
         X_Dir = Nuovo_Db()
         X_Year = Date.UtcNow.Year
         Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")

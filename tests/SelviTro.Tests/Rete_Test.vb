@@ -51,15 +51,19 @@ Public Class Rete_Test
             ' responses open.
             ServicePointManager.DefaultConnectionLimit = 1000
         End If
+        Nuove_Istanze()
         Prova_Db.Nuovo_Db()
         Esegui("UPDATE IMPOST_GEN SET WEB_PRG = @P0, WEB_AGG = @P1, QRZ_LINK = @P2, HAMQTH_LINK = @P3, USE_INTERN = 'Y'",
                X_Url & "prg/", X_Url & "agg/", X_Url & "xml", X_Url & "xml.php?")
-        ' A new options form: the default instance's connection stays on the first test's database.
-        Using X_Opt As New Frm_Opt_Gen
-            X_Opt.Legge_Impost()
-        End Using
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
         ' TAB_AGG of a fresh database, as Legge_Agg reads it at start.
         X_Agg_Num = "0-0"
+    End Sub
+
+    ''' <summary>Forms left by an earlier test keep their connections open on its database.</summary>
+    Private Shared Sub Nuove_Istanze()
+        SelviTro.My.MyProject.Forms.Frm_Main = Nothing
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen = Nothing
     End Sub
 
     Private Shared Sub Attendi_Che(X_Cond As Func(Of Boolean), X_Ms As Integer)
@@ -85,6 +89,22 @@ Public Class Rete_Test
             Assert.Equal("4", Valore("SELECT CODE_ATTIV AS X FROM DIR_ATT WHERE CALL = 'II4SLV'"))
             Assert.Equal("Trieste", Valore("SELECT CITY AS X FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
             Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK AS X FROM TAB_AGG"))
+        Finally
+            X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Aggiornamenti_Di_Un_Altro_Anno_Non_Sono_Offerti()
+        Avvia_Sito()
+        Esegui("UPDATE IMPOST_GEN SET SYSAREX_YEAR = 2025")
+        SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
+        Dim X_Frm As New Frm_Auto_Agg
+        Try
+            X_Frm.Show()
+            Prova_Db.Attendi(300)
+            Assert.True(X_Agg_Disp_F)
+            Assert.False(X_Frm.Btn_Esegui.Enabled)
         Finally
             X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
         End Try
@@ -118,7 +138,7 @@ Public Class Rete_Test
             File.Copy(X_File, Path.Combine(X_Prg, Path.GetFileName(X_File)))
         Next
         File.WriteAllText(Path.Combine(X_Prg, "Data.ini"), "0" & vbCrLf)
-        File.Copy(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
+        File.Move(Path.Combine(Application.StartupPath, "Agg_Ini.ini"), Path.Combine(X_Prg, "Agg_Ini.ini"))
         File.Move(X_Down, Path.Combine(X_Prg, "Download", "Note_Agg.txt"))
         Dim X_Psi As New ProcessStartInfo("mono", "Agg_Gen.exe") With {.WorkingDirectory = X_Prg, .UseShellExecute = False}
         X_Psi.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -178,6 +198,7 @@ Public Class Rete_Test
 
     <Fact>
     Public Sub Esporta_Excel_Scrive_Le_Due_Impaginazioni()
+        Nuove_Istanze()
         Prova_Db.Nuovo_Db()
         Dim X_Dir As String = Path.Combine(Path.GetTempPath, "Excel_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(X_Dir)

@@ -368,4 +368,52 @@ Public Class Gestione_Test
         Assert.Equal("IK0ABC|ROSSI|O|ik0abc@prova.it|N",
                      Valore("SELECT CALL_RESP || '|' || OPER_RES || '|' || LOG_RES_GEN || '|' || EMAIL_RESP || '|' || STAZ_SPEC FROM ELEN_LOG WHERE CALL_LOG = 'IK0ABC'"))
     End Sub
+
+    <Fact>
+    Public Sub Preferenze_Dal_Menu_Aggiornano_Lingua_E_Testi_Della_Finestra_Principale()
+        Prepara(1, 0)
+        Esegui("UPDATE TAB_REGI SET CALL_REG = 'IQ1TST', OPER_REG = 'MARIO'")
+        ' The main window is up, in Italian, as after start-up.
+        Frm_Main.Show()
+        Assert.True(Frm_Main.Mst_Ita.Checked)
+        ' Inside the dialog the user picks English and saves, then leaves.
+        Dim X_Tim As New Timer With {.Interval = 300}
+        AddHandler X_Tim.Tick, Sub()
+                                   X_Tim.Stop()
+                                   Frm_Opt_Gen.Rdb_Eng.Checked = True
+                                   Frm_Opt_Gen.Btn_Save.PerformClick()
+                                   Frm_Opt_Gen.Btn_Exit.PerformClick()
+                               End Sub
+        X_Tim.Start()
+        Frm_Main.Mst_Prefer.PerformClick()
+
+        Assert.True(Frm_Main.Mst_Eng.Checked)
+        Assert.False(Frm_Main.Mst_Ita.Checked)
+        Assert.Equal("Exit", Frm_Main.Btn_Exit.Text)
+        Frm_Main.Visible = False
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_Dati_Log_Dal_Menu_Apre_Il_Log_In_Uso()
+        Prepara(1, 0)
+        ' Another log, not in use, holds the lower ID.
+        Esegui("UPDATE ELEN_LOG SET ID_L = 100 WHERE LOG_IN_USO = 'Y'")
+        Nuovo_Log("N", 0, 8, 0)
+        Esegui("UPDATE ELEN_LOG SET CALL_LOG = 'IQ1ALT' WHERE LOG_NUM = 8")
+        Esegui("UPDATE TAB_REGI SET CALL_REG = 'IQ1TST', OPER_REG = 'MARIO'")
+        Frm_Main.Show()
+        Dim X_Call As String = ""
+        Dim X_Tim As New Timer With {.Interval = 300}
+        AddHandler X_Tim.Tick, Sub()
+                                   X_Tim.Stop()
+                                   X_Call = SelviTro.My.MyProject.Forms.Frm_Log_Mod.Lbl_Call_L.Text
+                                   SelviTro.My.MyProject.Forms.Frm_Log_Mod.btn_fine.PerformClick()
+                               End Sub
+        X_Tim.Start()
+        Frm_Main.Mst_Mod_Log.PerformClick()
+
+        Assert.Equal("IQ1TST", X_Call)
+        Frm_Main.Visible = False
+        SelviTro.My.MyProject.Forms.Frm_Log_Mod = Nothing
+    End Sub
 End Class

@@ -416,4 +416,22 @@ Public Class Gestione_Test
         Frm_Main.Visible = False
         SelviTro.My.MyProject.Forms.Frm_Log_Mod = Nothing
     End Sub
+
+    <Fact>
+    Public Sub Registrazione_Trova_L_Attivatore_Abilitato_Da_Abil_Att()
+        Prepara(1, 0)
+        ' ABIL_ATT is the flag every form reads; CODE_ABIL says the opposite here.
+        Esegui("DELETE FROM DIR_ATT")
+        Esegui("INSERT INTO DIR_ATT (CALL,OPER,GEN_MF,EMAIL_ATT,COUNTRY,LOCATOR,ABIL_ATT,CODE_ABIL,YEAR_ABIL) VALUES ('IK0ONX','ACCESO','O','','Italy','JN61AA','Y','N'," & X_Year & ")")
+        Esegui("INSERT INTO DIR_ATT (CALL,OPER,GEN_MF,EMAIL_ATT,COUNTRY,LOCATOR,ABIL_ATT,CODE_ABIL,YEAR_ABIL) VALUES ('IK0OFF','SPENTO','O','','Italy','JN61AA','N','Y'," & X_Year & ")")
+        For Each X_Prova As String() In {({"IK0ONX", "ACCESO"}), ({"IK0OFF", ""})}
+            SelviTro.My.MyProject.Forms.Frm_Regist = Nothing
+            Dim X_Frm As Frm_Regist = SelviTro.My.MyProject.Forms.Frm_Regist
+            X_Frm.Show()
+            X_Frm.txt_Find.Text = X_Prova(0)
+            X_Frm.btn_Find.PerformClick()
+            Assert.Equal(X_Prova(1), X_Frm.Txt_Oper.Text)
+        Next
+        SelviTro.My.MyProject.Forms.Frm_Regist = Nothing
+    End Sub
 End Class

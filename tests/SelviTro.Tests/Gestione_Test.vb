@@ -130,10 +130,10 @@ Public Class Gestione_Test
 
     Private Shared Sub Qso(X_Tipe As Integer, X_Num As Integer, X_Prog As Integer, X_Call As String)
         Esegui("INSERT INTO " & If(X_Tipe = 0, "LOG_HUN", "LOG_ATT") & " (LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_QTH,LOG_QSO_GEN,LOG_DATE,LOG_T_IN,LOG_T_OU,LOG_BAND,LOG_MODE,LOG_CLASS,LOG_QSO_PROG,LOG_NUM," &
-               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
+               "LOG_TYPE,LOG_QSO_COMM,LOG_QSO_LOCAT,LOG_QSO_JOLLY,LOG_QSO_SPECIAL_DAY,LOG_QSO_ANN,LOG_QSO_POINT,LOG_CALL_USE,LOG_OPER_USE,LOG_COUNTRY_QSO,LOG_QSO_QRG," &
                "LOG_QSO_PROG_SEND,LOG_QSO_YEAR,LOG_QSO_RST_TX,LOG_QSO_RST_RX,LOG_CODE_CLASS,LOG_DAY_CODE,LOG_REGION,LOG_COD_DXCC) VALUES " &
                "('" & X_Call & "','BIANCHI','Via Po','O','15/03/" & X_Year & "','14:05:0" & X_Prog & "','14:06:00','20M','SSB','Stazione fissa'," & X_Prog & "," & X_Num & "," &
-               "'1','','JN45OB','N','N','N',1,'IQ1TST','Italy','14.200','" & X_Prog & "'," & X_Year & ",'59','59','FONIA',74,0,248)")
+               "'1','','JN45OB','N','N','N',1,'IQ1TST','MARIO','Italy','14.200','" & X_Prog & "'," & X_Year & ",'59','59','FONIA',74,0,248)")
     End Sub
 
     Private Shared Function Righe(X_File As String, X_Inizio As String) As List(Of String)
@@ -433,5 +433,22 @@ Public Class Gestione_Test
             Assert.Equal(X_Prova(1), X_Frm.Txt_Oper.Text)
         Next
         SelviTro.My.MyProject.Forms.Frm_Regist = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub Excel_Dopo_Il_Cabrillo_Nella_Stessa_Finestra_Va_Nella_Cartella_Di_Esportazione()
+        Prepara(1, 2)
+        X_Time_Code = "0101"
+        Frm_Exp_Log.Show()
+        Frm_Exp_Log.Rdb_Cab.Checked = True
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.Btn_Cab_Conf.PerformClick()
+        Frm_Exp_Log.Rdb_Exc.Checked = True
+        Frm_Exp_Log.Rdb_Exc_Rid.Checked = True
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.btn_fine.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(X_Dir, "IQ1TST_MARIO_7_CA.cab")))
+        Assert.Single(Directory.GetFiles(X_Dir, "IQ1TST_MARIO-R-0101.xls*"))
     End Sub
 End Class

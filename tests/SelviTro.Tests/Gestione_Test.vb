@@ -451,4 +451,21 @@ Public Class Gestione_Test
         Assert.True(File.Exists(Path.Combine(X_Dir, "IQ1TST_MARIO_7_CA.cab")))
         Assert.Single(Directory.GetFiles(X_Dir, "IQ1TST_MARIO-R-0101.xls*"))
     End Sub
+
+    <Fact>
+    Public Sub Adif_Personalizzato_Scrive_Il_Genere_Del_Qso_Sotto_Gen_Qs()
+        Prepara(1, 1)
+        X_Time_Code = "0101"
+        Frm_Exp_Log.Show()
+        Frm_Exp_Log.Rdb_Adc.Checked = True
+        Frm_Exp_Log.Btn_Sel.PerformClick()
+        Frm_Exp_Log.Chb_21.Checked = True
+        Frm_Exp_Log.Btn_Conf.PerformClick()
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.btn_fine.PerformClick()
+
+        Dim X_Adi As String = File.ReadAllText(Directory.GetFiles(X_Dir, "IQ1TST_MARIO_0101_CA.adi").Single)
+        Assert.Contains("<GEN_QS:1>O", X_Adi)
+        Assert.DoesNotContain("<GEN_AT:", X_Adi)
+    End Sub
 End Class

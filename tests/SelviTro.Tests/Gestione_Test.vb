@@ -468,4 +468,37 @@ Public Class Gestione_Test
         Assert.Contains("<GEN_QS:1>O", X_Adi)
         Assert.DoesNotContain("<GEN_AT:", X_Adi)
     End Sub
+
+    <Fact>
+    Public Sub Crea_Log_Attivatore_Avvisa_Del_Log_Gia_Creato_E_Cambia_Il_Responsabile()
+        Prepara(1, 0)
+        Esegui("DELETE FROM DIR_ATT")
+        ' IK0XYZ is a special station (CODE_SPEC), whose log asks for a responsible.
+        For Each X_Att As String In {"'IK0ABC','ROSSI','O','N'", "'IK0XYZ','VERDI','L','Y'"}
+            Esegui("INSERT INTO DIR_ATT (CALL,OPER,GEN_MF,CODE_SPEC,CODE_ATTIV,EMAIL_ATT,CODE_BAND,CODE_PROG,LOCATOR,COUNTRY,ABIL_ATT,FLAG_CODE,CODE_POINT,YEAR_ABIL) " &
+                   "VALUES (" & X_Att & ",2,'',1,'Y','JN61AA','Italy','Y','_248',1," & X_Year & ")")
+        Next
+        Crea_Log_Attivatore("IK0ABC")
+        ' The same log again: error 1, shown to the activator.
+        Crea_Log_Attivatore("IK0ABC")
+        Assert.StartsWith(SelviTro.My.Resources.Resources.ResourceManager.GetString("String237"), Frm_Crea_Log.lbl_Avv_At.Text)
+        Assert.Equal(Color.Yellow, Frm_Crea_Log.lbl_Avv_At.BackColor)
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM ELEN_LOG WHERE CALL_LOG = 'IK0ABC'"))
+
+        ' A responsible found, then changed.
+        Frm_Crea_Log.btn_Esci.PerformClick()
+        Frm_Crea_Log.Show()
+        Frm_Crea_Log.Rdb_Att.Checked = True
+        Frm_Crea_Log.txt_Find_L.Text = "IK0XYZ"
+        Frm_Crea_Log.btn_Find_L.PerformClick()
+        Frm_Crea_Log.Txt_Find_R_At.Text = "IK0ABC"
+        Frm_Crea_Log.Btn_Find_R_At.PerformClick()
+        Assert.True(Frm_Crea_Log.Pan_Res_A.Visible)
+        Assert.Equal("ROSSI", Frm_Crea_Log.Lbl_Op_Re_At.Text)
+        Frm_Crea_Log.Btn_Camb_At.PerformClick()
+        Assert.Equal("", Frm_Crea_Log.Lbl_Op_Re_At.Text)
+        Assert.Equal("", Frm_Crea_Log.Txt_Find_R_At.Text)
+        Assert.True(Frm_Crea_Log.Btn_Find_R_At.Enabled)
+        Frm_Crea_Log.btn_Esci.PerformClick()
+    End Sub
 End Class

@@ -501,4 +501,25 @@ Public Class Gestione_Test
         Assert.True(Frm_Crea_Log.Btn_Find_R_At.Enabled)
         Frm_Crea_Log.btn_Esci.PerformClick()
     End Sub
+
+    <Fact>
+    Public Sub Cartella_Scelta_Nelle_Opzioni_Finisce_Con_Il_Separatore()
+        Prepara(1, 0)
+        Frm_Opt_Gen.Show()
+        Frm_Opt_Gen.Btn_Pan3_Click(Nothing, EventArgs.Empty)
+        Frm_Opt_Gen.Fdb_Gen.SelectedPath = X_Dir
+        ' The folder dialog is answered with its OK button.
+        Dim X_Tim As New Timer With {.Interval = 500}
+        AddHandler X_Tim.Tick, Sub()
+                                   For Each X_Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If X_Frm.Modal AndAlso X_Frm.AcceptButton IsNot Nothing Then X_Tim.Stop() : X_Frm.AcceptButton.PerformClick()
+                                   Next
+                               End Sub
+        X_Tim.Start()
+        Frm_Opt_Gen.Btn_M04.PerformClick()
+        Frm_Opt_Gen.Btn_Save.PerformClick()
+        Frm_Opt_Gen.Btn_Exit.PerformClick()
+
+        Assert.Equal(X_Dir & "\", Valore("SELECT PER_EXP FROM IMPOST_GEN"))
+    End Sub
 End Class

@@ -597,6 +597,7 @@ Public Class Frm_Pr_Log
       Dim X_Res As DialogResult
       Select Case X_Scelta
          Case 0
+            print_Dc.DefaultPageSettings.Landscape = True
             prd_Log.Document = print_Dc
             X_Res = prd_Log.ShowDialog
             If X_Res = Windows.Forms.DialogResult.OK Then

@@ -41,10 +41,7 @@ Public Class Rete_Test
     ''' </summary>
     Private Shared Sub Avvia_Sito()
         If X_Url Is Nothing Then
-            Dim X_Tcp As New TcpListener(IPAddress.Loopback, 0)
-            X_Tcp.Start()
-            Dim X_Porta As Integer = CType(X_Tcp.LocalEndpoint, IPEndPoint).Port
-            X_Tcp.Stop()
+            Dim X_Porta As Integer = Porta_Libera()
             AwardSite.Mod_Sito.Avvia(X_Porta, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"))
             X_Url = "http://127.0.0.1:" & X_Porta & "/"
             ' What SelviTro.exe.config sets for the program: the version-file reads leave their
@@ -59,6 +56,13 @@ Public Class Rete_Test
         ' TAB_AGG of a fresh database, as Legge_Agg reads it at start.
         X_Agg_Num = "0-0"
     End Sub
+
+    Private Shared Function Porta_Libera() As Integer
+        Dim X_Tcp As New TcpListener(IPAddress.Loopback, 0)
+        X_Tcp.Start()
+        Porta_Libera = CType(X_Tcp.LocalEndpoint, IPEndPoint).Port
+        X_Tcp.Stop()
+    End Function
 
     ''' <summary>Forms left by an earlier test keep their connections open on its database.</summary>
     Private Shared Sub Nuove_Istanze()
@@ -108,6 +112,36 @@ Public Class Rete_Test
         Finally
             X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Primo_Aggiornamento_Del_Nuovo_Anno_Esegue_Il_File_Dell_Anno()
+        Avvia_Sito()
+        ' A copy of the site that already serves award year 2027, reached in 2027.
+        Dim X_Sito As String = Path.Combine(Path.GetTempPath, "Sito_" & Guid.NewGuid.ToString("N"))
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"), X_Sito)
+        File.WriteAllText(Path.Combine(X_Sito, "agg", "Agg_Db.txt"), "0<0<0<0<2027")
+        Dim X_Porta As Integer = Porta_Libera()
+        Dim X_Sito_27 As HttpListener = AwardSite.Mod_Sito.Avvia(X_Porta, X_Sito)
+        Try
+            Esegui("UPDATE IMPOST_GEN SET WEB_AGG = @P0, PER_DOWN = @P1", "http://127.0.0.1:" & X_Porta & "/agg/", X_Sito & Path.DirectorySeparatorChar)
+            Esegui("UPDATE TAB_AGG SET AGG_LOG = 1")
+            SelviTro.My.MyProject.Forms.Frm_Opt_Gen.Legge_Impost()
+            X_Agg_Disp_F = False
+            Mod_Internet.Internet_Test()
+            Assert.True(X_Internet, "ping")
+            SelviTro.My.MyProject.Forms.Frm_Auto_Agg.Controllo_Agg()
+            Assert.True(X_Agg_Disp_F, "anno")
+            X_Year = 2027
+            GetType(Frm_Main).GetMethod("Controllo_First_Anno", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(SelviTro.My.MyProject.Forms.Frm_Main, Nothing)
+        Finally
+            X_Sito_27.Close()
+            X_Year = Date.UtcNow.Year
+        End Try
+
+        Assert.Empty(Prova_Db.Messaggi)
+        Assert.Equal("2027|2027|0|2027", Valore("SELECT AGG_FIRST_YEAR || '|' || AGG_L_YEA || '|' || AGG_LOG || '|' || (SELECT SYSAREX_YEAR FROM IMPOST_GEN) AS X FROM TAB_AGG"))
+        Assert.Equal("2", Valore("SELECT COUNT(*) AS X FROM DIR_ATT WHERE YEAR_ABIL = 2027 AND CALL IN ('II4SLV', 'IQ2TRV')"))
     End Sub
 
     <Fact>

@@ -53,25 +53,6 @@ Public Class Gestione_Test
         End Get
     End Property
 
-    ''' <summary>Runs one statement on the scratch Sysarex_Att database.</summary>
-    Private Shared Sub Esegui(X_Sql As String)
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
-        X_Con.Open()
-        Call New SqlCeCommand(X_Sql, X_Con).ExecuteNonQuery()
-        X_Con.Close()
-    End Sub
-
-    ''' <summary>First column of the first row, as text ("" for none or NULL).</summary>
-    Private Shared Function Valore(X_Sql As String) As String
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
-        X_Con.Open()
-        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql.Insert(X_Sql.IndexOf(" FROM "), " AS V"), X_Con).ExecuteReader
-        Dim X_Ris As String = ""
-        If X_Rd.Read Then X_Ris = X_Rd("V").ToString
-        X_Con.Close()
-        Return X_Ris
-    End Function
-
     ''' <summary>A private field of a form, where a job leaves what it read.</summary>
     Private Shared Function Campo(X_Frm As Object, X_Nome As String) As Object
         Return X_Frm.GetType.GetField(X_Nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(X_Frm)

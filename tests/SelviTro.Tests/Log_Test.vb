@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Data.SqlServerCe
 Imports Xunit
 
 ''' <summary>
@@ -50,26 +49,6 @@ Public Class Log_Test
             Return SelviTro.My.MyProject.Forms.Frm_Log_Mod
         End Get
     End Property
-
-    ''' <summary>Runs one statement on the scratch Sysarex_Att (or Book_1) database.</summary>
-    Private Shared Sub Esegui(X_Sql As String, Optional X_Db As String = "Sysarex_Att")
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
-        X_Con.Open()
-        Call New SqlCeCommand(X_Sql, X_Con).ExecuteNonQuery()
-        X_Con.Close()
-    End Sub
-
-    ''' <summary>First column of the first row, as text ("" for none or NULL).</summary>
-    Private Shared Function Valore(X_Sql As String) As String
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
-        X_Con.Open()
-        ' The reader is read by column name, so the value is named V.
-        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql.Insert(X_Sql.IndexOf(" FROM "), " AS V"), X_Con).ExecuteReader
-        Dim X_Ris As String = ""
-        If X_Rd.Read Then X_Ris = X_Rd("V").ToString
-        X_Con.Close()
-        Return X_Ris
-    End Function
 
     ''' <summary>Raises a control's protected On... event method, as a key or a click would.</summary>
     Private Shared Sub Evento(X_Ctl As Object, X_Nome As String, X_Arg As EventArgs)
@@ -356,8 +335,8 @@ Public Class Log_Test
     <Fact>
     Public Sub Attivatore_Qso_Nullo_Salvato_E_Il_Successivo_Normale()
         Prepara(1, X_Cart:="Y")
-        Esegui("INSERT INTO DIR_HUNT (CALL,OPER,GEN_MF,INDIR,COUNTRY,FLAG_COD,LOCATOR,CITY,STATE,ANNUL,SECTOR) VALUES " &
-               "('I1ABC','BIANCHI','O','Via Po','Italy','_248','JN45AA','Torino','Piemonte','N','Cac')", "Book_1")
+        Esegui_In("Book_1", "INSERT INTO DIR_HUNT (CALL,OPER,GEN_MF,INDIR,COUNTRY,FLAG_COD,LOCATOR,CITY,STATE,ANNUL,SECTOR) VALUES " &
+                  "('I1ABC','BIANCHI','O','Via Po','Italy','_248','JN45AA','Torino','Piemonte','N','Cac')")
         Try
             Frm_Log_Att.Show() : Attendi(200)
             Tasto_F(Frm_Log_Att, Keys.F6)

@@ -1,3 +1,4 @@
+Imports System.Data.SqlServerCe
 Imports System.IO
 Imports System.Reflection
 Imports Xunit
@@ -42,6 +43,39 @@ Public Module Prova_Db
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' Runs one statement on the scratch Sysarex_Att database; X_Par are its @P0, @P1...
+    ''' </summary>
+    Public Sub Esegui(X_Sql As String, ParamArray X_Par() As Object)
+        Esegui_In("Sysarex_Att", X_Sql, X_Par)
+    End Sub
+
+    ''' <summary>Runs one statement on the named scratch database (Sysarex_Att or Book_1).</summary>
+    Public Sub Esegui_In(X_Db As String, X_Sql As String, ParamArray X_Par() As Object)
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
+        X_Con.Open()
+        Dim X_Cmd As New SqlCeCommand(X_Sql, X_Con)
+        For X_I As Integer = 0 To X_Par.Length - 1
+            X_Cmd.Parameters.AddWithValue("@P" & X_I, X_Par(X_I))
+        Next
+        X_Cmd.ExecuteNonQuery()
+        X_Con.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The selected value of the first row, as text ("" for none or NULL). The reader is read by
+    ''' column name, so the value is named V before the first FROM.
+    ''' </summary>
+    Public Function Valore(X_Sql As String, Optional X_Db As String = "Sysarex_Att") As String
+        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
+        X_Con.Open()
+        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql.Insert(X_Sql.IndexOf(" FROM "), " AS V"), X_Con).ExecuteReader
+        Dim X_Ris As String = ""
+        If X_Rd.Read Then X_Ris = X_Rd("V").ToString
+        X_Con.Close()
+        Return X_Ris
+    End Function
 
     ''' <summary>Lets the forms' timers and pending events run for the given time.</summary>
     Public Sub Attendi(X_Ms As Integer)

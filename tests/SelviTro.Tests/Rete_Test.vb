@@ -1,4 +1,3 @@
-Imports System.Data.SqlServerCe
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
@@ -12,27 +11,6 @@ Imports Xunit
 Public Class Rete_Test
 
 #Region "Aiuti"
-    Private Shared Sub Esegui(X_Sql As String, ParamArray X_Par() As Object)
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\Sysarex_Att.sdf")
-        X_Con.Open()
-        Dim X_Cmd As New SqlCeCommand(X_Sql, X_Con)
-        For X_I As Integer = 0 To X_Par.Length - 1
-            X_Cmd.Parameters.AddWithValue("@P" & X_I, X_Par(X_I))
-        Next
-        X_Cmd.ExecuteNonQuery()
-        X_Con.Close()
-    End Sub
-
-    Private Shared Function Valore(X_Sql As String, Optional X_Db As String = "Sysarex_Att") As String
-        Dim X_Con As New SqlCeConnection("Data Source=|DataDirectory|\" & X_Db & ".sdf")
-        X_Con.Open()
-        Dim X_Rd As SqlCeDataReader = New SqlCeCommand(X_Sql, X_Con).ExecuteReader
-        Dim X_Ris As String = ""
-        If X_Rd.Read Then X_Ris = X_Rd("X").ToString
-        X_Con.Close()
-        Return X_Ris
-    End Function
-
     Private Shared X_Url As String
 
     ''' <summary>
@@ -89,10 +67,10 @@ Public Class Rete_Test
             X_Frm.Btn_Esegui.PerformClick()
             Prova_Db.Attendi(300)
 
-            Assert.Equal("3", Valore("SELECT COUNT(*) AS X FROM DIR_ATT WHERE YEAR_ABIL = 2026 AND CALL IN ('II4SLV', 'IQ2TRV', 'IZ5BNT')"))
-            Assert.Equal("4", Valore("SELECT CODE_ATTIV AS X FROM DIR_ATT WHERE CALL = 'II4SLV'"))
-            Assert.Equal("Trieste", Valore("SELECT CITY AS X FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
-            Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK AS X FROM TAB_AGG"))
+            Assert.Equal("3", Valore("SELECT COUNT(*) FROM DIR_ATT WHERE YEAR_ABIL = 2026 AND CALL IN ('II4SLV', 'IQ2TRV', 'IZ5BNT')"))
+            Assert.Equal("4", Valore("SELECT CODE_ATTIV FROM DIR_ATT WHERE CALL = 'II4SLV'"))
+            Assert.Equal("Trieste", Valore("SELECT CITY FROM DIR_HUNT WHERE CALL = 'IV3GFB'", "Book_1"))
+            Assert.Equal("1-1", Valore("SELECT AGG_LOG || '-' || AGG_BOOK FROM TAB_AGG"))
         Finally
             X_Frm.Btn_Esci_Click(X_Frm, EventArgs.Empty)
         End Try
@@ -140,8 +118,8 @@ Public Class Rete_Test
         End Try
 
         Assert.Empty(Prova_Db.Messaggi)
-        Assert.Equal("2027|2027|0|2027", Valore("SELECT AGG_FIRST_YEAR || '|' || AGG_L_YEA || '|' || AGG_LOG || '|' || (SELECT SYSAREX_YEAR FROM IMPOST_GEN) AS X FROM TAB_AGG"))
-        Assert.Equal("2", Valore("SELECT COUNT(*) AS X FROM DIR_ATT WHERE YEAR_ABIL = 2027 AND CALL IN ('II4SLV', 'IQ2TRV')"))
+        Assert.Equal("2027|2027|0|2027", Valore("SELECT AGG_FIRST_YEAR || '|' || AGG_L_YEA || '|' || AGG_LOG || '|' || SYSAREX_YEAR FROM TAB_AGG, IMPOST_GEN"))
+        Assert.Equal("2", Valore("SELECT COUNT(*) FROM DIR_ATT WHERE YEAR_ABIL = 2027 AND CALL IN ('II4SLV', 'IQ2TRV')"))
     End Sub
 
     <Fact>

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports System.Data.SqlServerCe
 Imports Xunit
 
 ''' <summary>
@@ -60,22 +59,11 @@ Public Class Gestione_Test
 
     Private Shared X_Dir As String
 
-    ''' <summary>
-    ''' Forms and modules keep their connections open on the database they first opened: the
-    ''' forms used here go back to new default instances and the modules' connections are closed,
-    ''' before and after each test; the language goes back to Italian.
-    ''' </summary>
+    ''' <summary>New form instances and closed connections before and after each test; the
+    ''' language goes back to Italian.</summary>
     Private Shared Sub Libera()
         X_Lang_Value = 0
-        With SelviTro.My.MyProject.Forms
-            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Imp_Log = Nothing : .Frm_Send_Log = Nothing
-            .Frm_Pr_Log = Nothing : .Frm_Gest_Log = Nothing : .Frm_Opt_Gen = Nothing : .Frm_Crea_Log = Nothing
-        End With
-        For Each X_T As Type In GetType(Frm_Main).Assembly.GetTypes
-            For Each X_F As FieldInfo In X_T.GetFields(BindingFlags.NonPublic Or BindingFlags.Static)
-                If X_F.FieldType Is GetType(SqlCeConnection) Then CType(X_F.GetValue(Nothing), SqlCeConnection).Close()
-            Next
-        Next
+        Nuove_Istanze()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -108,7 +108,7 @@ Public Class Log_Test
     ''' program reads the log in use as Frm_Main does before opening it.
     ''' </summary>
     Private Shared Sub Prepara(X_Tipe As Integer, Optional X_Cart As String = "N", Optional X_Ope_Att As String = "ROSSI")
-        Azzera_Form()
+        Nuove_Istanze()
         Dim X_Dir As String = Nuovo_Db()
         Dim X_Anno As Integer = Date.UtcNow.Year
         Esegui("UPDATE ELEN_LOG SET LOG_IN_USO = 'N'")
@@ -176,20 +176,9 @@ Public Class Log_Test
             If Not X_Frm.IsDisposed AndAlso X_Frm.Visible Then Chiudi_Form(X_Frm)
         Next
         Attendi(100)
-        Azzera_Form()
+        Nuove_Istanze()
     End Sub
 
-    ''' <summary>
-    ''' Default instances keep their connections open on the database they first used, so each
-    ''' test starts and ends with new ones.
-    ''' </summary>
-    Private Shared Sub Azzera_Form()
-        With SelviTro.My.MyProject.Forms
-            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Call_Sugg = Nothing : .Frm_Qrb = Nothing
-            .Frm_Log_Att = Nothing : .Frm_Log_Hunt = Nothing : .Frm_Ins_Log = Nothing : .Frm_Log_Mod = Nothing
-            .Frm_Mod_Log = Nothing : .Frm_Mod_Log_Hu = Nothing
-        End With
-    End Sub
 #End Region
 
 #Region "Lavori"
@@ -359,7 +348,7 @@ Public Class Log_Test
         Frm_Qrb.Txt_Loc_2.Text = "JN25AA"
         Frm_Qrb.Btn_Coor_Click(Nothing, EventArgs.Empty)
         Assert.InRange(CDbl(Frm_Qrb.Lbl_Azi.Text), 265, 285)
-        Azzera_Form()
+        Nuove_Istanze()
     End Sub
 #End Region
 
@@ -588,7 +577,7 @@ Public Class Log_Test
                         F.btn_Clea.PerformClick()
                         X_Visto = F.Txt_Call.Text & "|" & F.txt_Oper.Text & F.txt_FM.Text & F.txt_Qth.Text & F.Txt_Locat.Text & F.Txt_Ema.Text
                     End Sub)
-        Azzera_Form()
+        Nuove_Istanze()
         Assert.Equal("I1ABC|", X_Visto)
     End Sub
 

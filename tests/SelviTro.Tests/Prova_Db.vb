@@ -77,6 +77,25 @@ Public Module Prova_Db
         Return X_Ris
     End Function
 
+    ''' <summary>
+    ''' Forms and modules keep their connections open on the database they first opened: the
+    ''' forms the tests use go back to new default instances and the modules' connections are
+    ''' closed.
+    ''' </summary>
+    Public Sub Nuove_Istanze()
+        With SelviTro.My.MyProject.Forms
+            .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Imp_Log = Nothing : .Frm_Send_Log = Nothing
+            .Frm_Pr_Log = Nothing : .Frm_Gest_Log = Nothing : .Frm_Opt_Gen = Nothing : .Frm_Crea_Log = Nothing
+            .Frm_Call_Sugg = Nothing : .Frm_Qrb = Nothing : .Frm_Log_Att = Nothing : .Frm_Log_Hunt = Nothing
+            .Frm_Ins_Log = Nothing : .Frm_Log_Mod = Nothing : .Frm_Mod_Log = Nothing : .Frm_Mod_Log_Hu = Nothing
+        End With
+        For Each X_T As Type In GetType(SelviTro.Frm_Main).Assembly.GetTypes
+            For Each X_F As FieldInfo In X_T.GetFields(BindingFlags.NonPublic Or BindingFlags.Static)
+                If X_F.FieldType Is GetType(SqlCeConnection) Then CType(X_F.GetValue(Nothing), SqlCeConnection).Close()
+            Next
+        Next
+    End Sub
+
     ''' <summary>Lets the forms' timers and pending events run for the given time.</summary>
     Public Sub Attendi(X_Ms As Integer)
         Dim X_Fine As Date = Now.AddMilliseconds(X_Ms)

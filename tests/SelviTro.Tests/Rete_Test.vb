@@ -42,12 +42,6 @@ Public Class Rete_Test
         X_Tcp.Stop()
     End Function
 
-    ''' <summary>Forms left by an earlier test keep their connections open on its database.</summary>
-    Private Shared Sub Nuove_Istanze()
-        SelviTro.My.MyProject.Forms.Frm_Main = Nothing
-        SelviTro.My.MyProject.Forms.Frm_Opt_Gen = Nothing
-    End Sub
-
     Private Shared Sub Attendi_Che(X_Cond As Func(Of Boolean), X_Ms As Integer)
         Dim X_Fine As Date = Now.AddMilliseconds(X_Ms)
         While Not X_Cond() AndAlso Now < X_Fine

@@ -58,6 +58,17 @@ Public Class Frm_Call_Sugg
 
     End Sub
 
+    Private Sub Frm_Call_Sugg_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+
+        ' Shown beside a log window that is open with ShowDialog, this form gets mouse input only
+        ' once it is disabled and enabled again inside that window's modal loop.
+        If Visible Then BeginInvoke(New MethodInvoker(Sub()
+                                                          Enabled = False
+                                                          Enabled = True
+                                                      End Sub))
+
+    End Sub
+
     Private Sub Frm_Call_Sugg_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
 
         Invalidate()

@@ -35,6 +35,8 @@ Partial Public Class Frm_Exp_Log
         btn_Perc.Enabled = False
         btn_Exp.Enabled = False
         Pan_Scl.Enabled = False
+        ' The shared flag may still hold another form's error; only this export's may grey Pan_Scl.
+        X_Error = False
         ' Leaves 3 steps above X_Prog_Use; with X_Prog_Use = 51 the maximum is 54.
         Pgb_Stato.Maximum = X_Prog_Use + 3
 

@@ -304,7 +304,7 @@ Public Class Frm_Imp_Log
         Rdb_Sost.Checked = False
         Rdb_Tra.Checked = False
         Rdb_Cab.Checked = False
-        Pan_Sc.Visible = False
+        Pan_Sc.Enabled = False
         Pan_Mode.Enabled = True
         Lbl_Avvi_2.Text = ""
         Lbl_Avvi.BackColor = Color.White

@@ -13,10 +13,6 @@ Partial Public Class Frm_Log_Att
 
         Dim X_Ele_Err As Integer
 
-        ' The export form takes the current QSO number before any branch re-exports the Cabrillo
-        ' file.
-        Frm_Exp_Log.Lbl_Qso_N.Text = lbl_Pro.Text
-
         ' Save also confirms the pending cancel or delete armed by Btn_Ann or Btn_Del_Last; only
         ' one of the three branches runs per click.
         If X_Annulla Then
@@ -35,6 +31,7 @@ Partial Public Class Frm_Log_Att
             Conta_Qso(1)
 
             ' The Cabrillo file is re-exported after every change, so it follows the database.
+            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")
@@ -76,6 +73,7 @@ Partial Public Class Frm_Log_Att
             Calcola_Score()
             Conta_Qso(1)
 
+            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")
@@ -182,6 +180,7 @@ Partial Public Class Frm_Log_Att
             ' The score label is read after Legge_Log_In_Uso, not straight after Calcola_Score.
             lbl_Scor.Text = X_Score_Log
 
+            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")

@@ -302,7 +302,6 @@ Partial Public Class Frm_Log_Hunt
         ' Save is disabled at once so a second click or F9 cannot save twice. It comes back only
         ' for errors 1 and 2 below, or through a later find.
         btn_Sav_Hu.Enabled = False
-        Frm_Exp_Log.Lbl_Qso_N.Text = Lbl_Pro.Text
 
         ' Save runs one of three modes, checked in order: a pending cancel (X_Annulla), a pending
         ' delete (X_Delete), or a new contact. Each mode ends the sub.
@@ -320,6 +319,7 @@ Partial Public Class Frm_Log_Hunt
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             X_Backup = True
+            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
             Scrive_Int(X_Per_Logs, "log")
             Scrive_Qso(X_Per_Logs, "log")
@@ -347,6 +347,7 @@ Partial Public Class Frm_Log_Hunt
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             X_Backup = True
+            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
             Scrive_Int(X_Per_Logs, "log")
             Scrive_Qso(X_Per_Logs, "log")
@@ -407,6 +408,7 @@ Partial Public Class Frm_Log_Hunt
         If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
         X_Cmd.ExecuteNonQuery()
         ' The export and both log files are rewritten after every insert, cancel or delete.
+        Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
         Frm_Exp_Log.Esporta_Cabrillo(2)
         Scrive_Int(X_Per_Logs, "log")
         Scrive_Qso(X_Per_Logs, "log")

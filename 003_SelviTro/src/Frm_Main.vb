@@ -72,7 +72,7 @@ Public Class Frm_Main
 
                 'TASTO F12 - AZZERA ARCHIVIO ATTIVATORI
             Case Keys.F12
-                Frn_Azzera.ShowDialog()
+                If Frn_Azzera.ShowDialog() = DialogResult.OK Then Btn_Exit.PerformClick()
             Case Keys.Escape
         End Select
     End Sub
@@ -131,8 +131,8 @@ Public Class Frm_Main
 		Assegna_Stringhe()
 
 
-		' With no log in use the load stops here: Legge_Log_In_Uso is skipped, Tim_Clock is never
-		' enabled and no update check runs.
+		' With no log in use the load stops here: Legge_Log_In_Uso is skipped, Tim_Clock starts only
+		' when a log comes into use and no update check runs.
 		Controllo_Log()
 		If X_Error = True Then
 
@@ -308,7 +308,7 @@ Public Class Frm_Main
 
     ''' <summary>
     ''' If POS_FORM has no row for X_Form_Num, the position stays at 0,0 and the form moves to the
-    ''' top-left corner, overriding CenterScreen. With several rows the last one read wins. Setting
+    ''' top-left corner. With several rows the last one read wins. Setting
     ''' Location raises LocationChanged, which refreshes the shared position variables.
     ''' </summary>
     Private Sub Legge_Pos()
@@ -409,7 +409,7 @@ Public Class Frm_Main
     ''' <summary>
     ''' Order matters. This year's log list rows go first, then the in-use flag is cleared on every
     ''' remaining log so none is in use. This year's QSOs in both log tables are deleted next, and
-    ''' the registration is reset. X_Backup is cleared so the exit below shows no backup dialog.
+    ''' the registration is reset. X_Backup is cleared so the exit after Frn_Azzera shows no backup dialog.
     ''' </summary>
     Public Sub Azzera_Database()
         Dim X_Str As String
@@ -445,7 +445,6 @@ Public Class Frm_Main
 
         Frm_Regist.Azzera_Regis()
         X_Backup = False
-        Btn_Exit.PerformClick()
         Exit Sub
 
     End Sub
@@ -555,6 +554,7 @@ Public Class Frm_Main
     ''' <summary>
     ''' Loads the in-use log into the shared globals. With several in-use rows the last one wins.
     ''' With none, the globals keep their earlier values and the two Y/N flags become False.
+    ''' The clock starts here, also for a log that comes into use while the program runs.
     ''' </summary>
     Public Sub Legge_Log_In_Uso()
 
@@ -637,6 +637,7 @@ Public Class Frm_Main
             X_Pref_Us(5) = X_Mod
         End If
 
+        Tim_Clock.Enabled = True
     End Sub
 
     ''' <summary>
@@ -773,6 +774,8 @@ Public Class Frm_Main
         Me.Visible = False
         Frm_Imp_Log.ShowDialog()
         Frm_Main_LocationChanged(sender, e)
+        ' An import can bring a log into use, so the enabled controls are recomputed.
+        Controllo_Log()
         Me.Visible = True
     End Sub
 
@@ -908,7 +911,11 @@ Public Class Frm_Main
     End Sub
 
     Private Sub Mst_Web_Sysarex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mst_Web.Click
-        Process.Start("www.award-site.example")
+        Try
+            Process.Start("www.award-site.example")
+        Catch ex As Exception
+
+        End Try
     End Sub
 
 #End Region

@@ -6,15 +6,13 @@ Partial Public Class Frm_Mod_Log
 #Region "Dichiarazioni"
 #End Region
     ''' <summary>
-    ''' Controllo_DaTime sets X_Error and X_Err_Num when the edited date or time falls before a
-    ''' contact already logged.
-    ''' The checks run in this order: date/time order, modification, log duplicates. The first failure
+    ''' X_Error is reset first so the test after Assegna_New_Value reflects this save attempt only.
+    ''' The checks run in this order: new values, modification, log duplicates. The first failure
     ''' stops the save.
     ''' </summary>
     Private Sub btn_Sav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Sav.Click
         X_Error = False
         Assegna_New_Value() ' Assegna Variabili Call
-        Controllo_DaTime()
         If X_Error = True Then ' Controllo se ci sono stati errori nei numeri che indicano delle stringhe non valide
             lbl_Avvisa.BackColor = Color.Yellow
             lbl_Avvisa.ForeColor = Color.Red

@@ -31,7 +31,7 @@ Partial Public Class Frm_Mod_Log_Hu
             Case 4      'AGGIORNA LOG ELEN_LOG
 
                 X_Sql(4) = "UPDATE ELEN_LOG SET "
-                X_Sql(4) = X_Sql(4) & "LOG_PROG = " & X_Prog_Use & " "
+                X_Sql(4) = X_Sql(4) & "LOG_PROG = " & X_Prog_Use & ", "
                 X_Sql(4) = X_Sql(4) & "LOG_SCORE = " & CInt(Lbl_Scor.Text) & " "
 
                 ' Only the log marked in use with the current number and year gets the new

@@ -283,9 +283,9 @@ Partial Public Class Frm_Mod_Log_Hu
 
         X_Backup = True
 
-        Crea_Sql(8)
+        Crea_Sql(4)
 
-        X_Cmd_C = New SqlCeCommand(X_Sql(8), X_Con_Dbg)
+        X_Cmd_C = New SqlCeCommand(X_Sql(4), X_Con_Dbg)
         If X_Con_Dbg.State = ConnectionState.Closed Then
 
             X_Con_Dbg.Open()

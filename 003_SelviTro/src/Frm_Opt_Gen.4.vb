@@ -176,9 +176,9 @@ Partial Public Class Frm_Opt_Gen
     End Sub
     Private Sub Txt_Pref_D_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Pref_D.TextChanged
 
-        ' Written trimmed into X_Pref_Us on every change, so unlike the folders there is no cancel
-        ' step for this value.
-        X_Pref_Us(3) = Trim(Txt_Pref_D.Text)
+        ' Written trimmed into X_New_Pref on every change; X_Pref_Us keeps the stored value that
+        ' Controllo_Save compares with.
+        X_New_Pref(3) = Trim(Txt_Pref_D.Text)
 
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class Frm_Opt_Gen
     End Sub
     Private Sub Txt_Pref_F_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Pref_F.TextChanged
 
-        X_Pref_Us(2) = Trim(Txt_Pref_F.Text)
+        X_New_Pref(2) = Trim(Txt_Pref_F.Text)
 
     End Sub
 

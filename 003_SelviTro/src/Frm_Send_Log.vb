@@ -357,7 +357,11 @@ Public Class Frm_Send_Log
     Private Sub Tim_Rit_Web_Tick(sender As Object, e As System.EventArgs) Handles Tim_Rit_Web.Tick
         ' Attende il ritardo del Timer Per Avviare la Pagina Web
         Tim_Rit_Web.Enabled = False
-        Process.Start("https://www.contest-site.example")
+        Try
+            Process.Start("https://www.contest-site.example")
+        Catch ex As Exception
+
+        End Try
         Btn_Clea_Click(sender, e)
         Me.WindowState = FormWindowState.Minimized
     End Sub

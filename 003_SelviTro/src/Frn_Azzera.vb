@@ -73,7 +73,7 @@ Public Class Frn_Azzera
         ' If Azzera_Database throws, X_Esci stays False and the dialog stays open.
         Frm_Main.Azzera_Database()
         X_Esci = True
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub Btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Exit.Click

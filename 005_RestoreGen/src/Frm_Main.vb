@@ -131,9 +131,9 @@ Public Class Frm_Main
         X_Reder.Close()
         Dim X_Arr() As String = Split(X_Line(3), ">")
         X_Last_Back = X_Arr(1)
-        lbl_Avv_2.Text = My.Resources.ResourceManager.GetString("String" & Trim(Str(351 + X_Lang_Val))) & ": " & X_Last_Back
         X_Arr = Split(X_Line(10), ">")
         X_Lang_Val = CInt(X_Arr(1))
+        lbl_Avv_2.Text = My.Resources.ResourceManager.GetString("String" & Trim(Str(351 + X_Lang_Val))) & ": " & X_Last_Back
         X_Arr = Split(X_Line(11), ">")
         ' Only an exact, case-sensitive "Y" turns the flag on.
         If X_Arr(1) = "Y" Then

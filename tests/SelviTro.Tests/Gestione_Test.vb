@@ -113,6 +113,9 @@ Public Class Gestione_Test
     <Fact>
     Public Sub Trasferimento_Esportato_E_Reimportato_Sostituendo_Tiene_Prog_Yn_E_Code_Prog()
         Prepara(1, 2)
+        ' The class description as seeded for MIX-B.
+        Esegui("UPDATE ELEN_LOG SET LOG_CLASS_DESC = (SELECT DESC_CL FROM TAB_CLASS_MODE WHERE MODE_CL = 'MIX-B' AND LANG_VAL = 0)")
+        Dim X_Desc As String = Valore("SELECT LOG_CLASS_DESC FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'")
         Frm_Exp_Log.Show()
         Frm_Exp_Log.Rdb_Tra.Checked = True
         Frm_Exp_Log.btn_Exp.PerformClick()
@@ -120,8 +123,17 @@ Public Class Gestione_Test
         Dim X_File As String = Path.Combine(X_Dir, "IQ1TST_ATT_F111MN_7.exp")
         Assert.True(File.Exists(X_File))
 
+        ' Keep mode refuses the log that is there; after Pulisce the transfer type offers replace mode again.
         Frm_Imp_Log.Show()
         Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Rdb_No_S.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Assert.Equal(Color.Yellow, Frm_Imp_Log.Lbl_Avvi.BackColor)
+        Frm_Imp_Log.Btn_Clear.PerformClick()
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Assert.True(Frm_Imp_Log.Pan_Sc.Visible And Frm_Imp_Log.Pan_Sc.Enabled)
         Frm_Imp_Log.Rdb_Sost.Checked = True
         Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
         Frm_Imp_Log.Btn_Ok.Visible = True
@@ -133,6 +145,7 @@ Public Class Gestione_Test
         Assert.Equal("M", Valore("SELECT CODE_PROG FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
         ' The replaced log's QSOs are gone, the file's are there once.
         Assert.Equal("2", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7"))
+        Assert.Equal(X_Desc, Valore("SELECT LOG_CLASS_DESC FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
     End Sub
 
     <Fact>
@@ -142,19 +155,34 @@ Public Class Gestione_Test
         Frm_Exp_Log.Rdb_Tra.Checked = True
         Frm_Exp_Log.btn_Exp.PerformClick()
         Frm_Exp_Log.btn_fine.PerformClick()
-        ' Imported into a database that does not hold the log.
+        ' Imported from the main window into a database that does not hold the log: none is in use
+        ' when the program starts.
         Esegui("DELETE FROM LOG_HUN")
         Esegui("DELETE FROM ELEN_LOG")
-        Frm_Imp_Log.Show()
-        Frm_Imp_Log.Rdb_Tra.Checked = True
-        Frm_Imp_Log.Rdb_No_S.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "IQ1TST_HUN_F111MN_7.exp")
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
-        Frm_Imp_Log.Btn_End.PerformClick()
+        Esegui("UPDATE TAB_REGI SET CALL_REG = 'IQ1TST', OPER_REG = 'MARIO'")
+        Nuove_Istanze()
+        Frm_Main.Show()
+        Assert.False(Frm_Main.Btn_Apri.Enabled)
+        Dim X_Tim As New Timer With {.Interval = 300}
+        AddHandler X_Tim.Tick, Sub()
+                                   X_Tim.Stop()
+                                   Frm_Imp_Log.Rdb_Tra.Checked = True
+                                   Frm_Imp_Log.Rdb_No_S.Checked = True
+                                   Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "IQ1TST_HUN_F111MN_7.exp")
+                                   Frm_Imp_Log.Btn_Ok.Visible = True
+                                   Frm_Imp_Log.Btn_Ok.PerformClick()
+                                   Frm_Imp_Log.Btn_Clear.PerformClick()
+                                   Frm_Imp_Log.Btn_End.PerformClick()
+                               End Sub
+        X_Tim.Start()
+        Frm_Main.Mst_Imp.PerformClick()
 
         Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_HUN WHERE LOG_NUM = 7"))
         Assert.Equal("0", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+        ' The imported log is in use: it can be opened, and the clock that times its QSOs runs.
+        Assert.True(Frm_Main.Btn_Apri.Enabled)
+        Assert.True(Frm_Main.Tim_Clock.Enabled)
+        Frm_Main.Visible = False
     End Sub
 
     <Fact>
@@ -212,8 +240,9 @@ Public Class Gestione_Test
         Frm_Send_Log.Btn_Web.PerformClick()
         Frm_Send_Log.Txt_Ema_Cab.Text = "i1res@prova.it"
         Frm_Send_Log.Btn_Cab_Conf.PerformClick()
-        ' The contest page would open after 3 s: only the file is checked here.
-        Frm_Send_Log.Tim_Rit_Web.Enabled = False
+        ' After 3 s the contest page is opened, where a browser is, and the window clears and minimises.
+        Attendi(3500)
+        Assert.True(Frm_Send_Log.Pan_01.Visible)
         Frm_Send_Log.btn_fine.PerformClick()
 
         Dim X_File As String = Path.Combine(X_Dir, "IQ1TST_MARIO_7_CA.cab")
@@ -254,12 +283,14 @@ Public Class Gestione_Test
         Prepara(1, 0)
         Esegui("UPDATE IMPOST_GEN SET QRZ_PWD = 'segreta', QRZ_LOGIN = 'iq1tst', HAMQTH_YN = 'Y', RST_SSB = '57', RST_DIG = '579'")
         Frm_Opt_Gen.Show()
+        ' Only the SSB report changes.
+        Frm_Opt_Gen.Txt_Pref_F.Text = "55"
         Frm_Opt_Gen.Btn_Save.PerformClick()
         Frm_Opt_Gen.Btn_Exit.PerformClick()
 
         Assert.Equal("segreta", Valore("SELECT QRZ_PWD FROM IMPOST_GEN"))
         Assert.Equal("Y", Valore("SELECT HAMQTH_YN FROM IMPOST_GEN"))
-        Assert.Equal("57", Valore("SELECT RST_SSB FROM IMPOST_GEN"))
+        Assert.Equal("55", Valore("SELECT RST_SSB FROM IMPOST_GEN"))
         Assert.Equal("579", Valore("SELECT RST_DIG FROM IMPOST_GEN"))
     End Sub
 
@@ -363,6 +394,39 @@ Public Class Gestione_Test
     End Sub
 
     <Fact>
+    Public Sub Finestra_Principale_Al_Suo_Posto_E_F12_Azzera_L_Anno_E_Chiude()
+        Prepara(1, 2)
+        Esegui("UPDATE TAB_REGI SET CALL_REG = 'IQ1TST', OPER_REG = 'MARIO'")
+        Esegui("UPDATE POS_FORM SET POS_X = 60, POS_Y = 80 WHERE NUM_FORM = 0")
+        Dim X_Main As Frm_Main = Frm_Main
+        X_Main.Show()
+        Attendi(300)
+        Assert.Equal(New Point(60, 80), X_Main.Location)
+        ' The site's page, where no browser opens it, leaves the program running.
+        X_Main.Mst_Web.PerformClick()
+        ' F12 then Esci: nothing is reset and the window stays; F12, Azzera and OK: it closes.
+        For Each X_Azzera As Boolean In {False, True}
+            Dim X_Tim As New Timer With {.Interval = 300}
+            AddHandler X_Tim.Tick, Sub()
+                                       X_Tim.Stop()
+                                       Dim X_Frm As Frn_Azzera = SelviTro.My.MyProject.Forms.Frn_Azzera
+                                       If X_Azzera Then
+                                           X_Frm.Btn_Azz.PerformClick()
+                                           X_Frm.Btn_Confirm.PerformClick()
+                                       Else
+                                           X_Frm.Btn_Exit.PerformClick()
+                                       End If
+                                   End Sub
+            X_Tim.Start()
+            X_Main.GetType.GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(X_Main, {New KeyEventArgs(Keys.F12)})
+            Attendi(100)
+            Assert.Equal(X_Azzera, X_Main.IsDisposed)
+            Assert.Equal(If(X_Azzera, "", "IQ1TST"), Valore("SELECT CALL_REG FROM TAB_REGI"))
+        Next
+        Assert.Equal("0", Valore("SELECT COUNT(*) FROM LOG_ATT"))
+    End Sub
+
+    <Fact>
     Public Sub Modifica_Dati_Log_Dal_Menu_Apre_Il_Log_In_Uso()
         Prepara(1, 0)
         ' Another log, not in use, holds the lower ID.
@@ -407,24 +471,25 @@ Public Class Gestione_Test
     <Fact>
     Public Sub Excel_Dopo_Il_Cabrillo_Nella_Stessa_Finestra_Va_Nella_Cartella_Di_Esportazione()
         Prepara(1, 2)
-        X_Time_Code = "0101"
+        ' As Frm_Crea_Log leaves the shared flag after a log is created.
+        X_Error = True
         Frm_Exp_Log.Show()
         Frm_Exp_Log.Rdb_Cab.Checked = True
         Frm_Exp_Log.btn_Exp.PerformClick()
         Frm_Exp_Log.Btn_Cab_Conf.PerformClick()
+        Assert.True(Frm_Exp_Log.Pan_Scl.Enabled)
         Frm_Exp_Log.Rdb_Exc.Checked = True
         Frm_Exp_Log.Rdb_Exc_Rid.Checked = True
         Frm_Exp_Log.btn_Exp.PerformClick()
         Frm_Exp_Log.btn_fine.PerformClick()
 
         Assert.True(File.Exists(Path.Combine(X_Dir, "IQ1TST_MARIO_7_CA.cab")))
-        Assert.Single(Directory.GetFiles(X_Dir, "IQ1TST_MARIO-R-0101.xls*"))
+        Assert.Single(Directory.GetFiles(X_Dir, "IQ1TST_MARIO-R-*.xls*"))
     End Sub
 
     <Fact>
     Public Sub Adif_Personalizzato_Scrive_Il_Genere_Del_Qso_Sotto_Gen_Qs()
         Prepara(1, 1)
-        X_Time_Code = "0101"
         Frm_Exp_Log.Show()
         Frm_Exp_Log.Rdb_Adc.Checked = True
         Frm_Exp_Log.Btn_Sel.PerformClick()
@@ -433,7 +498,7 @@ Public Class Gestione_Test
         Frm_Exp_Log.btn_Exp.PerformClick()
         Frm_Exp_Log.btn_fine.PerformClick()
 
-        Dim X_Adi As String = File.ReadAllText(Directory.GetFiles(X_Dir, "IQ1TST_MARIO_0101_CA.adi").Single)
+        Dim X_Adi As String = File.ReadAllText(Directory.GetFiles(X_Dir, "IQ1TST_MARIO_*_CA.adi").Single)
         Assert.Contains("<GEN_QS:1>O", X_Adi)
         Assert.DoesNotContain("<GEN_AT:", X_Adi)
     End Sub

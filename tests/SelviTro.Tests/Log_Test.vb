@@ -259,6 +259,7 @@ Public Class Log_Test
                         End Sub)
             Assert.Equal("IK0ABC|ROSSI|20M|SSB|14.250|12|5", X_Visto)
             Assert.Equal("CW|40M|7|7.025", Valore("SELECT LOG_MODE || '|' || LOG_BAND || '|' || LOG_QSO_POINT || '|' || LOG_QSO_QRG FROM LOG_HUN"))
+            Assert.Equal("2|7", Valore("SELECT LOG_PROG || '|' || LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
         Finally
             Chiudi()
         End Try
@@ -512,25 +513,44 @@ Public Class Log_Test
     End Sub
 
     <Fact>
-    Public Sub Modifica_Attivatore_Data_Prima_Dell_Ultimo_Rifiutata()
+    Public Sub Modifica_Attivatore_Del_Primo_Di_Tre_Qso_Salvata_Punteggio_Invariato()
         Prepara(1)
-        Qso_Attivatore("I1ABC", 1, "SSB")
-        Qso_Attivatore("I1ABD", 2, "SSB")
-        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 3 WHERE LOG_IN_USO = 'Y'")
+        For X_P As Integer = 1 To 3
+            Qso_Attivatore("I1AB" & X_P, X_P, "SSB")
+        Next
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 4, LOG_SCORE = 3 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 0)
+            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
+                        Sub()
+                            Frm_Mod_Log.cmb_Banda.SelectedItem = "40M"
+                            Frm_Mod_Log.btn_Sav.PerformClick()
+                        End Sub)
+            Assert.Equal("40M", Valore("SELECT LOG_BAND FROM LOG_ATT WHERE LOG_QSO_PROG = 1"))
+            Assert.Equal("3", Valore("SELECT LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Attivatore_Annullo_Del_Secondo_Di_Sei_Qso_Lascia_Il_Cabrillo_Completo()
+        Prepara(1)
+        For X_P As Integer = 1 To 6
+            Qso_Attivatore("I1AB" & X_P, X_P, "SSB")
+        Next
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 7 WHERE LOG_IN_USO = 'Y'")
         Frm_Main.Legge_Log_In_Uso()
         Try
             Frm_Log_Att.Show() : Attendi(200)
             Clic_Riga(Frm_Log_Att.Dgv_Log_A, 1)
-            Dim X_Salva As Boolean = True
-            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
-                        Sub()
-                            ' The day before serial 1 would put serial 2 out of order.
-                            Frm_Mod_Log.Dtp_Data_M.Value = Date.UtcNow.Date.AddDays(-1)
-                            Frm_Mod_Log.btn_Sav.PerformClick()
-                            X_Salva = Frm_Mod_Log.btn_Sav.Enabled
-                        End Sub)
-            Assert.False(X_Salva)
-            Assert.Equal(Date.UtcNow.ToString("dd/MM/yyyy"), Valore("SELECT LOG_DATE FROM LOG_ATT WHERE LOG_QSO_PROG = 2"))
+            Frm_Log_Att.Btn_Ann.PerformClick()
+            Frm_Log_Att.btn_Sav.PerformClick()
+            Dim X_Cab() As String = IO.File.ReadAllLines(X_Per_Logs & "IQ1TST_MARIO_7_CA.cab")
+            Assert.Equal(6, X_Cab.Count(Function(X_R) X_R.StartsWith("QSO:")))
+            Assert.Contains("END-OF-LOG:", X_Cab)
         Finally
             Chiudi()
         End Try

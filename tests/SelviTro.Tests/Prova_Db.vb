@@ -80,9 +80,11 @@ Public Module Prova_Db
     ''' <summary>
     ''' Forms and modules keep their connections open on the database they first opened: the
     ''' forms the tests use go back to new default instances and the modules' connections are
-    ''' closed.
+    ''' closed. The program's internet use is off until a test's own settings switch it on, so the
+    ''' main window's clock looks for no updates.
     ''' </summary>
     Public Sub Nuove_Istanze()
+        X_Int_Use = False
         With SelviTro.My.MyProject.Forms
             .Frm_Main = Nothing : .Frm_Exp_Log = Nothing : .Frm_Imp_Log = Nothing : .Frm_Send_Log = Nothing
             .Frm_Pr_Log = Nothing : .Frm_Gest_Log = Nothing : .Frm_Opt_Gen = Nothing : .Frm_Crea_Log = Nothing

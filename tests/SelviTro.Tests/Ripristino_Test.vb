@@ -31,6 +31,8 @@ Public Class Ripristino_Test
         Processo(X_Dir, "Ripristino")
 
         Assert.Equal(X_Salvato, File.ReadAllBytes(X_Db))
+        ' The last backup's label is in the language of the program that made it.
+        Assert.StartsWith(Restore_Gen.My.Resources.ResourceManager.GetString("String1351"), File.ReadAllText(Path.Combine(X_Dir, "Etichetta.txt")))
         Dim X_Fine As Date = Now.AddSeconds(10)
         While Not File.Exists(Path.Combine(X_Dir, "Riavviato.txt")) AndAlso Now < X_Fine
             Threading.Thread.Sleep(100)
@@ -60,6 +62,7 @@ Public Class Ripristino_Test
         Dim X_Back As String = Path.Combine(Application.StartupPath, "Backup")
         If X_Arg(0) = "Backup" Then
             X_Per_Back = X_Back
+            X_Lang_Value = 1000
             Dim X_Frm As New Frm_Back
             X_Frm.Show()
             X_Frm.btn_Crea_B.PerformClick()
@@ -80,6 +83,7 @@ Public Class Ripristino_Test
                                    Next
                                End Sub
         AddHandler X_Res.Shown, Sub()
+                                    File.WriteAllText(Path.Combine(Application.StartupPath, "Etichetta.txt"), X_Res.lbl_Avv_2.Text)
                                     X_Tim.Start()
                                     X_Res.btn_Restore.PerformClick()
                                     X_Res.btn_Confirm.PerformClick()

@@ -394,18 +394,18 @@ INSERT INTO TAB_BAND (BANDA, BAND_MHZ, MHZ_END, BAND_INI, BAND_OUT,
   ('2M', 144, 146, 144000, 146000, '050', '300', '300', '500', '600', '370', '170', '174', 'Y');
 
 INSERT INTO TAB_CLASS_MODE (MODE_CL, DESC_CL, COD_CLASS, PRG_YNM, LANG_VAL, ABIL_CLASS) VALUES
-  ('FONIA', 'Solo fonia: SSB, AM, FM', 'F1', 'Y', 0, 'Y'),
+  ('FONIA', 'Solo fonia - SSB, AM, FM', 'F1', 'Y', 0, 'Y'),
   ('CW', 'Solo CW', 'C1', 'Y', 0, 'Y'),
-  ('DIGITALE', 'Digitale: RTTY, PSK', 'D1', 'Y', 0, 'Y'),
+  ('DIGITALE', 'Digitale - RTTY, PSK', 'D1', 'Y', 0, 'Y'),
   ('FT', 'Digitale FT4, FT8', 'FO', 'N', 0, 'Y'),
-  ('MIX-A', 'Misto: fonia e CW', 'MA', 'Y', 0, 'Y'),
-  ('MIX-B', 'Misto: tutti i modi', 'MB', 'Y', 0, 'Y'),
-  ('PHONE', 'Phone only: SSB, AM, FM', 'F1', 'Y', 1000, 'Y'),
+  ('MIX-A', 'Misto - fonia e CW', 'MA', 'Y', 0, 'Y'),
+  ('MIX-B', 'Misto - tutti i modi', 'MB', 'Y', 0, 'Y'),
+  ('PHONE', 'Phone only - SSB, AM, FM', 'F1', 'Y', 1000, 'Y'),
   ('CW', 'CW only', 'C1', 'Y', 1000, 'Y'),
-  ('DIGITAL', 'Digital: RTTY, PSK', 'D1', 'Y', 1000, 'Y'),
+  ('DIGITAL', 'Digital - RTTY, PSK', 'D1', 'Y', 1000, 'Y'),
   ('FT', 'Digital FT4, FT8', 'FO', 'N', 1000, 'Y'),
-  ('MIX-A', 'Mixed: phone and CW', 'MA', 'Y', 1000, 'Y'),
-  ('MIX-B', 'Mixed: all modes', 'MB', 'Y', 1000, 'Y');
+  ('MIX-A', 'Mixed - phone and CW', 'MA', 'Y', 1000, 'Y'),
+  ('MIX-B', 'Mixed - all modes', 'MB', 'Y', 1000, 'Y');
 
 INSERT INTO TAB_MODE (MODE, COD_CLASS, ABI_GEN, PRG_YNM, ORDINE) VALUES
   ('SSB', 'F1', 'Y', 'Y', 1), ('AM', 'F1', 'Y', 'Y', 2), ('FM', 'F1', 'Y', 'Y', 3),

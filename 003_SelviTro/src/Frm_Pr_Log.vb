@@ -1226,7 +1226,8 @@ Public Class Frm_Pr_Log
          For X_J = 1 To X_Lin_Pag
             X_Qso_Pt += 1
             Call Legge_Qso(1, X_Qso_Pt, 0)
-            If X_str(3) = "" Then X_str(3) = "O"
+            ' Only a row that was read gets the default gender; a row past the last QSO stays empty.
+            If X_str(3) = "" And X_str(0) <> "" Then X_str(3) = "O"
             ' Only a non-empty time is cut to its first five characters; a shorter non-empty value
             ' makes Substring throw.
             If X_str(9) <> "" Then
@@ -1421,7 +1422,7 @@ Public Class Frm_Pr_Log
             X_Qso_Pm = X_Qso_Pm + 1
             Call Legge_Qso(1, X_Qso_Pm, 0)
             X_A = 177 + X_Inc
-            If X_str(3) = "" Then X_str(3) = "O"
+            If X_str(3) = "" And X_str(0) <> "" Then X_str(3) = "O"
             ' In the left column any row whose LOG_QSO_ANN is not "N" takes the red branch. A
             ' missing row leaves every string empty, so nothing visible is drawn.
             If X_str(12) = "N" Then

@@ -161,6 +161,21 @@ Public Class Log_Test
                ",'Piemonte','Torino','',12,'15','28',248,1,1)")
     End Sub
 
+    ''' <summary>
+    ''' An activator log of X_Qso QSOs of 1 point each, a minute apart, open with row X_Riga picked.
+    ''' </summary>
+    Private Shared Sub Log_Attivatore_Aperto(X_Qso As Integer, X_Riga As Integer)
+        Prepara(1)
+        For X_P As Integer = 1 To X_Qso
+            Qso_Attivatore("I1AB" & X_P, X_P, "SSB")
+        Next
+        Esegui("UPDATE LOG_ATT SET LOG_T_IN = '00:0' || LOG_QSO_PROG || ':00'")
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = @P0, LOG_SCORE = @P1 WHERE LOG_IN_USO = 'Y'", X_Qso + 1, X_Qso)
+        Frm_Main.Legge_Log_In_Uso()
+        Frm_Log_Att.Show() : Attendi(200)
+        Clic_Riga(Frm_Log_Att.Dgv_Log_A, X_Riga)
+    End Sub
+
     ''' <summary>Closes a form through its own exit button, the only way its FormClosing lets it go.</summary>
     Private Shared Sub Chiudi_Form(X_Frm As Form)
         Const X_Bf As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
@@ -514,15 +529,8 @@ Public Class Log_Test
 
     <Fact>
     Public Sub Modifica_Attivatore_Del_Primo_Di_Tre_Qso_Salvata_Punteggio_Invariato()
-        Prepara(1)
-        For X_P As Integer = 1 To 3
-            Qso_Attivatore("I1AB" & X_P, X_P, "SSB")
-        Next
-        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 4, LOG_SCORE = 3 WHERE LOG_IN_USO = 'Y'")
-        Frm_Main.Legge_Log_In_Uso()
+        Log_Attivatore_Aperto(3, 0)
         Try
-            Frm_Log_Att.Show() : Attendi(200)
-            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 0)
             Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
                         Sub()
                             Frm_Mod_Log.cmb_Banda.SelectedItem = "40M"
@@ -537,15 +545,8 @@ Public Class Log_Test
 
     <Fact>
     Public Sub Attivatore_Annullo_Del_Secondo_Di_Sei_Qso_Lascia_Il_Cabrillo_Completo()
-        Prepara(1)
-        For X_P As Integer = 1 To 6
-            Qso_Attivatore("I1AB" & X_P, X_P, "SSB")
-        Next
-        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 7 WHERE LOG_IN_USO = 'Y'")
-        Frm_Main.Legge_Log_In_Uso()
+        Log_Attivatore_Aperto(6, 1)
         Try
-            Frm_Log_Att.Show() : Attendi(200)
-            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 1)
             Frm_Log_Att.Btn_Ann.PerformClick()
             Frm_Log_Att.btn_Sav.PerformClick()
             Dim X_Cab() As String = IO.File.ReadAllLines(X_Per_Logs & "IQ1TST_MARIO_7_CA.cab")

@@ -66,6 +66,8 @@ Partial Public Class Frm_Exp_Log
     'Modulo Esportazione Cabrillo --------------------------------------------------------------------------------------------
     Public Sub Esporta_Cabrillo(ByVal X_Sc As Integer)
         Frm_Main.Legge_Log_In_Uso()
+        ' The log's QSO count, for the header's X-QSO and the progress bar, whichever form exports.
+        Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
         Dim X_Operatore As String
         Dim X_Call As String
         Dim X_Call_Cabri As String

@@ -31,7 +31,6 @@ Partial Public Class Frm_Log_Att
             Conta_Qso(1)
 
             ' The Cabrillo file is re-exported after every change, so it follows the database.
-            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")
@@ -73,7 +72,6 @@ Partial Public Class Frm_Log_Att
             Calcola_Score()
             Conta_Qso(1)
 
-            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")
@@ -180,7 +178,6 @@ Partial Public Class Frm_Log_Att
             ' The score label is read after Legge_Log_In_Uso, not straight after Calcola_Score.
             lbl_Scor.Text = X_Score_Log
 
-            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
 
             Scrive_Int(X_Per_Logs, "log")

@@ -319,7 +319,6 @@ Partial Public Class Frm_Log_Hunt
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             X_Backup = True
-            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
             Scrive_Int(X_Per_Logs, "log")
             Scrive_Qso(X_Per_Logs, "log")
@@ -347,7 +346,6 @@ Partial Public Class Frm_Log_Hunt
             If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
             X_Cmd.ExecuteNonQuery()
             X_Backup = True
-            Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
             Frm_Exp_Log.Esporta_Cabrillo(2)
             Scrive_Int(X_Per_Logs, "log")
             Scrive_Qso(X_Per_Logs, "log")
@@ -408,7 +406,6 @@ Partial Public Class Frm_Log_Hunt
         If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
         X_Cmd.ExecuteNonQuery()
         ' The export and both log files are rewritten after every insert, cancel or delete.
-        Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString
         Frm_Exp_Log.Esporta_Cabrillo(2)
         Scrive_Int(X_Per_Logs, "log")
         Scrive_Qso(X_Per_Logs, "log")

@@ -285,7 +285,6 @@ Public Class Frm_Send_Log
         Rtb_Avv_2.AppendText("Preparazione del Log in Corso - Prego Attendere" & Environment.NewLine)
         Allinea_Text(2)
         ' The export runs on the UI thread, so the form does not respond until it returns.
-        Frm_Exp_Log.Lbl_Qso_N.Text = (X_Prog_Use - 1).ToString  ' Come nel Load di Frm_Exp_Log
         Frm_Exp_Log.Txt_Call_Resp.Text = Txt_Call_Resp.Text
         Frm_Exp_Log.Esporta_Cabrillo(1)                     ' 1 Formato Cabrillo Cartella Invio
         Rtb_Avv_2.AppendText(X_File_Cab & " Pronto per L'invio" & Environment.NewLine)

@@ -528,8 +528,8 @@ Public Class Log_Test
     End Sub
 
     <Fact>
-    Public Sub Modifica_Attivatore_Del_Primo_Di_Tre_Qso_Salvata_Punteggio_Invariato()
-        Log_Attivatore_Aperto(3, 0)
+    Public Sub Modifica_Attivatore_Del_Primo_Di_Sei_Qso_Salvata_Punteggio_Invariato()
+        Log_Attivatore_Aperto(6, 0)
         Try
             Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
                         Sub()
@@ -537,7 +537,7 @@ Public Class Log_Test
                             Frm_Mod_Log.btn_Sav.PerformClick()
                         End Sub)
             Assert.Equal("40M", Valore("SELECT LOG_BAND FROM LOG_ATT WHERE LOG_QSO_PROG = 1"))
-            Assert.Equal("3", Valore("SELECT LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
+            Assert.Equal("6", Valore("SELECT LOG_SCORE FROM ELEN_LOG WHERE LOG_IN_USO = 'Y'"))
         Finally
             Chiudi()
         End Try

@@ -142,7 +142,6 @@ Public Class Frm_Main
 		Legge_Log_In_Uso()
 		' Lets pending paint messages run, so the window is drawn before the network checks below.
 		Application.DoEvents()
-		Tim_Clock.Enabled = True
 
 		If X_Int_Use = True Then
 			If X_Internet = True Then

@@ -40,6 +40,7 @@ Public Class Frm_Main
         Dim brush1 As LinearGradientBrush
         brush1 = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_Colore_Down, X_Colore_Up)
         e.Graphics.FillRectangle(brush1, 0, 0, Me.Width, Me.Height)
+        brush1.Dispose()
     End Sub
     '------------------------------------------------------------------------------------------------------------------------------------------------------------------
     Private Sub Frm_Main_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
@@ -71,6 +72,7 @@ Public Class Frm_Main
         X_Lang = 0
         ' Data.ini must exist in the program folder or Load throws.
         X_Ri = My.Computer.FileSystem.OpenTextFileReader(X_File)
+        Try
         While X_Ri.EndOfStream = False                                              ' Legge ciclicamente il file fino a fine
             X_Cont = X_Ri.ReadLine
             Select Case X_Pnt
@@ -88,7 +90,9 @@ Public Class Frm_Main
             End Select
             X_Pnt = X_Pnt + 1
         End While
-        X_Ri.Close()
+        Finally
+            X_Ri.Close()
+        End Try
     End Sub
     '------------------------------------------------------------------------------------------------------------------------------------------------------------------
     Private Sub Legge_Ini()
@@ -99,6 +103,7 @@ Public Class Frm_Main
 
         X_Pnt = 0
         X_Ri = My.Computer.FileSystem.OpenTextFileReader(X_File)
+        Try
         While X_Ri.EndOfStream = False                                              ' Legge ciclicamente il file fino a fine
             X_Cont = X_Ri.ReadLine
             Rtb_Ver.AppendText(X_Cont & System.Environment.NewLine)
@@ -107,10 +112,12 @@ Public Class Frm_Main
             ' Lets the form repaint between files, since the loop blocks the UI thread.
             Application.DoEvents()
             ' Only 11 lines fit X_Line (indices 0 to 10).
-            X_Line(X_Pnt) = X_Cont
+            If X_Pnt <= UBound(X_Line) Then X_Line(X_Pnt) = X_Cont
             X_Pnt = X_Pnt + 1
         End While
-        X_Ri.Close()
+        Finally
+            X_Ri.Close()
+        End Try
         Rtb_Ver.AppendText(System.Environment.NewLine)
         Rtb_Ver.AppendText(My.Resources.ResourceManager.GetString("String" & Trim(Str(240 + X_Lang))))
         Rtb_Ver.AppendText(System.Environment.NewLine)

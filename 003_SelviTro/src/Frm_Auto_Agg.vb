@@ -32,6 +32,8 @@ Public Class Frm_Auto_Agg
     Dim X_Line_Agg() As String
 
     Private Sub Frm_Auto_Agg_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        X_Con_Dbg.Dispose()
+        X_Con_Dbb.Dispose()
         Me.Dispose()
     End Sub
 
@@ -163,6 +165,7 @@ Public Class Frm_Auto_Agg
                                                New Point(0, Me.Height), _
                                                c1, c2)
             e.Graphics.FillRectangle(lgb, 0, 0, Me.Width, Me.Height)
+            lgb.Dispose()
 
         Else
 
@@ -211,6 +214,7 @@ Public Class Frm_Auto_Agg
         Dim receiveStream As Stream
 
         X_Url = X_Imp_Data(20) + X_Imp_Data(22)
+        X_Err_Agg_Db = False
         Try
             myWebRequest = HttpWebRequest.Create(X_Url)
             myWebResponse = myWebRequest.GetResponse()
@@ -220,10 +224,13 @@ Public Class Frm_Auto_Agg
 
             files = reader.ReadLine
             X_Agg_Str(0) = files
+            reader.Close()
+            myWebResponse.Close()
 
         Catch ex As Exception
 
             Rtb_Avvis.Text = My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(9 + X_Lang_Value))) + " Db"
+            X_Err_Agg_Db = True
 
             Exit Sub
         End Try
@@ -247,6 +254,7 @@ Public Class Frm_Auto_Agg
 
         myWebRequest = HttpWebRequest.Create(X_Url)
         myWebResponse = myWebRequest.GetResponse()
+        Try
         receiveStream = myWebResponse.GetResponseStream()
         reader = New StreamReader(receiveStream)
         Dim files As String
@@ -265,6 +273,8 @@ Public Class Frm_Auto_Agg
 
                 Next
 
+            Else
+                Exit While
             End If
 
             Select Case X_Stringa_Suddivisa(0)
@@ -301,7 +311,9 @@ Public Class Frm_Auto_Agg
         End While
         Application.DoEvents()
 
-        myWebResponse.Close()
+        Finally
+            myWebResponse.Close()
+        End Try
         Rtb_Aggio.AppendText(X_Sc + X_Imp_Data(22) + " " + My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(240 + X_Lang_Value))) + Environment.NewLine)
 
         Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(175 + X_Lang_Value))) + " " + My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(176 + X_Lang_Value))))
@@ -319,6 +331,7 @@ Public Class Frm_Auto_Agg
 
         X_Url = X_Imp_Data(20) + X_Imp_Data(23)
         X_Error = False
+        X_Err_Agg_Bo = False
         Try
 
             myWebRequest = HttpWebRequest.Create(X_Url)
@@ -331,6 +344,7 @@ Public Class Frm_Auto_Agg
         Catch ex As Exception
             Rtb_Avvis.AppendText(Environment.NewLine)
             Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(9 + X_Lang_Value))) + "Book")
+            X_Err_Agg_Bo = True
 
             Allinea_Text()
             Exit Sub
@@ -434,6 +448,7 @@ Public Class Frm_Auto_Agg
         X_Nu = Split(X_Agg_Num, "-")
 
         Call Leggo_File_Agg_Db()
+        If X_Err_Agg_Db Then Exit Sub
         X_St = Split(X_Agg_Str(0), "<")
         If CInt(X_St(4)) <> X_Agg_First Then
             X_Agg_Disp_F = True
@@ -445,7 +460,7 @@ Public Class Frm_Auto_Agg
             End If
             Call Leggo_File_Agg_Book()
             X_St = Split(X_Agg_Str(1), "<")
-            If CInt(X_St(0)) > X_Nu(1) Then
+            If Not X_Err_Agg_Bo AndAlso CInt(X_St(0)) > X_Nu(1) Then
                 X_Agg_Disp_B = True
                 Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(249 + X_Lang_Value))))
                 X_Agg_Nu_Bo = CInt(X_St(0)) - CInt(X_Nu(1))
@@ -517,6 +532,7 @@ Public Class Frm_Auto_Agg
 
         Dim i As Integer
         Dim X As Integer
+        Try
         If X_Agg_Disp_D Then
             If X_Agg_Nu_Db > 0 Then
 
@@ -542,6 +558,10 @@ Public Class Frm_Auto_Agg
             End If
 
         End If
+        Catch ex As Exception
+            Rtb_Avvis.AppendText(Environment.NewLine + ex.Message)
+            Call Allinea_Text()
+        End Try
         Btn_Esci.Enabled = True
         Me.tim_Close.Enabled = True
 

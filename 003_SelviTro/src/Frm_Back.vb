@@ -111,6 +111,7 @@ Public Class Frm_Back
             Dim colorGrad As LinearGradientBrush
             colorGrad = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), color1, color2)
             e.Graphics.FillRectangle(colorGrad, 0, 0, Me.Width, Me.Height)
+            colorGrad.Dispose()
         End If
     End Sub
 

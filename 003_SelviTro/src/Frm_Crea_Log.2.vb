@@ -116,6 +116,7 @@ Partial Public Class Frm_Crea_Log
 
             ' The fill covers the form's full Width and Height.
             e.Graphics.FillRectangle(myBrush, 0, 0, Me.Width, Me.Height)
+            myBrush.Dispose()
         End If
     End Sub
     Private Sub Frm_Crea_Log_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged

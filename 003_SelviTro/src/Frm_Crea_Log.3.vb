@@ -231,6 +231,7 @@ Partial Public Class Frm_Crea_Log
             X_Pos_Form_X = CInt(X_Reader("POS_X").ToString)
             X_Pos_Form_Y = CInt(X_Reader("POS_Y").ToString)
         Loop
+        X_Reader.Close()
 
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
     End Sub

@@ -240,6 +240,7 @@ Partial Public Class Frm_Crea_Log
                 Do While X_Read.Read
                     Lbl_Gen_Lh.Text = X_Read.Item("GEN_COD").ToString
                 Loop
+                X_Read.Close()
             Case 1
                 If (X_Stroke = True) Then
                     For H As Integer = 0 To X_Stroke_Num
@@ -404,6 +405,7 @@ Partial Public Class Frm_Crea_Log
             Cmb_Tip_Cl.Items.Add(X_Read.Item("MODE_CL").ToString)
             Cmb_Tip_Clh.Items.Add(X_Read.Item("MODE_CL").ToString)
         Loop
+        X_Read.Close()
 
         ' The prompt text is not one of the items, so the list opens with no class selected.
         Cmb_Tip_Cl.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(48 + X_Lang_Value)))
@@ -527,6 +529,7 @@ Partial Public Class Frm_Crea_Log
                     X_Log_Us(14) = X_Read.Item("EMAIL").ToString
                     X_Error = False
                 Loop
+                X_Read.Close()
 
                 If (X_Error = False) Then
                     Lbl_Op_Re_Hu.Text = X_Log_Us(0)
@@ -552,6 +555,7 @@ Partial Public Class Frm_Crea_Log
                     X_Log_Us(14) = X_Read.Item("EMAIL_ATT").ToString
                     X_Error = False
                 Loop
+                X_Read.Close()
 
                 If (X_Error = False) Then
                     Lbl_Op_Re_At.Text = X_Log_Us(0)

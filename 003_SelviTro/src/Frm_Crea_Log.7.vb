@@ -44,6 +44,8 @@ Partial Public Class Frm_Crea_Log
                 Lbl_Gen_Lh.Text = rdr.Item("GEN_COD").ToString
 
             End While
+            rdr.Close()
+            X_Cmd.Dispose()
 
             ' On a callbook error the labels are already updated, but search stays enabled.
             If X_Err_Qrz Then Return

@@ -81,6 +81,7 @@ Public Class SqlCeParameterCollection
 End Class
 
 Public Class SqlCeCommand
+    Implements IDisposable
 
     Private X_Sql As String
     Private X_Conn As SqlCeConnection
@@ -141,6 +142,10 @@ Public Class SqlCeCommand
         Next
         Return String.Join("", X_Parti).TrimEnd(" "c, ";"c, vbCr, vbLf, vbTab) & X_Top
     End Function
+
+    ''' <summary>Nothing to release: each statement is made and released by the call that runs it.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+    End Sub
 End Class
 
 Public Class SqlCeDataReader

@@ -254,6 +254,7 @@ Partial Public Class Frm_Exp_Log
             X_Pos_Form_X = CInt(X_DR1.Item("POS_X").ToString())
             X_Pos_Form_Y = CInt(X_DR1.Item("POS_Y").ToString())
         Loop
+        X_DR1.Close()
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
     End Sub
 

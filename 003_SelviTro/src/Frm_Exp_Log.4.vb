@@ -24,7 +24,7 @@ Partial Public Class Frm_Exp_Log
 
             oExcel = CreateObject("Excel.Application")
 
-            X_1 = oExcel.Version
+            X_1 = Val(oExcel.Version)
 
             ' A version of 0 stops the export before any workbook is added. The warning shows, the
             ' close timer starts, and the save step is never reached.
@@ -190,7 +190,7 @@ Partial Public Class Frm_Exp_Log
 
             oExcel = CreateObject("Excel.Application")
 
-            X_1 = oExcel.Version
+            X_1 = Val(oExcel.Version)
 
             If X_1 = 0 Then
                 Lbl_Avvi_1.BackColor = Color.Yellow
@@ -309,6 +309,8 @@ Partial Public Class Frm_Exp_Log
                 oSheet.Cells(X_Y, 12).borders.LineStyle = 1
                 oSheet.Cells(X_Y, 12).borders.Weight = 2
                 oSheet.Cells(X_Y, 13).borders.LineStyle = 1
+                oSheet.Cells(X_Y, 13).borders.Weight = 2
+                oSheet.Cells(X_Y, 14).borders.LineStyle = 1
                 oSheet.Cells(X_Y, 14).borders.Weight = 2
                 oSheet.Cells(X_Y, 15).borders.LineStyle = 1
                 oSheet.Cells(X_Y, 15).borders.Weight = 2
@@ -361,7 +363,7 @@ Partial Public Class Frm_Exp_Log
         X_Call = X_Call.Replace("/", "-")
 
         Try
-            If X_1 > 110 Then
+            If X_1 > 11 Then
                 ' X_Per_Expo is joined directly to the name, so it must end with a path separator.
                 ' The file is named call_operator plus the extension.
                 oBook.SaveAs(X_Per_Expo & X_Call & "_" & X_Ope & ".xlsx")

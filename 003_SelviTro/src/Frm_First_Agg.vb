@@ -35,12 +35,12 @@ Public Class Frm_First_Agg
     Public Function IngAC_FILE_DOWNLOAD(ByVal URL_File As String, ByVal Percorso_File As String, ByVal Modalita_Errore As Boolean) As Byte
         'Funzione per il DWN degli aggiornamenti
         'Passaggio di parametri : URL del file e Percorso del file in locale
+        Dim rispostaSorgente As HttpWebResponse = Nothing
+        Dim streamSorgente As Stream = Nothing
+        Dim streamDestinazione As FileStream = Nothing
         Try
             Dim richiestaSorgente As HttpWebRequest
-            Dim rispostaSorgente As HttpWebResponse
-            Dim streamSorgente As Stream
             Dim Byte_Letti As Long
-            Dim streamDestinazione As FileStream
             'Si prepara la richiesta.
             richiestaSorgente = WebRequest.Create(URL_File)
             rispostaSorgente = richiestaSorgente.GetResponse
@@ -68,11 +68,15 @@ Public Class Frm_First_Agg
             Prb_Agg.Value = 0
             streamSorgente.Close()
             streamDestinazione.Close()
-            rispostaSorgente = Nothing
+            rispostaSorgente.Close()
             richiestaSorgente = Nothing
         Catch ex As Exception
             If Modalita_Errore = True Then MsgBox("Error :" & ex.Message)
             Return 1
+        Finally
+            If streamDestinazione IsNot Nothing Then streamDestinazione.Close()
+            If streamSorgente IsNot Nothing Then streamSorgente.Close()
+            If rispostaSorgente IsNot Nothing Then rispostaSorgente.Close()
         End Try
         Return 0
     End Function
@@ -168,6 +172,7 @@ Public Class Frm_First_Agg
             X_Color_2 = Color.Orange
             Dim linGrBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_Color_1, X_Color_2)
             e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            linGrBrush.Dispose()
         End If
     End Sub
     'Evento SizeChanged
@@ -214,6 +219,7 @@ Public Class Frm_First_Agg
             X_Per_S = X_Reader("PER_DOWN").ToString()
             X_Per_N = X_Reader("AGG_FI_YE").ToString()
         Loop
+        X_Reader.Close()
         If STR_01 = "Y" Then
             X_Color = True
         Else
@@ -225,6 +231,7 @@ Public Class Frm_First_Agg
         Dim TxtLine As String
         Dim X_Num_Line As Long
         Dim X_Read As StreamReader = My.Computer.FileSystem.OpenTextFileReader(X_Per_S & X_Per_N)
+        Try
         While X_Read.EndOfStream <> True
             X_Num_Line = X_Num_Line + 1
             TxtLine = X_Read.ReadLine
@@ -238,7 +245,9 @@ Public Class Frm_First_Agg
                 Prb_Agg.Value = 1
             End If
         End While
-        X_Read.Close()
+        Finally
+            X_Read.Close()
+        End Try
         Rtb_Agg.AppendText(System.Environment.NewLine)
         Rtb_Agg.AppendText(My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(240 + X_Lang_Value))))
         Rtb_Agg.AppendText(System.Environment.NewLine)
@@ -258,17 +267,17 @@ Public Class Frm_First_Agg
         Dim X_Sc_B(1) As String
         Dim Res_Str As String = ""
         Dim X_Db_1 As Integer = 0
-        X_Sc_B = Split(X_Sc, "<")
+        X_Sc_B = Split(X_Sc, "<", 2)
         Select Case X_Sc_B(0)
             Case Is = "INS_01"
             Case Is = "DEL_01"
                 Exit Select
             Case Is = "NO_STR"
                 X_Db_1 = 1
-                Res_Str = X_Sc_B(1)
+                If UBound(X_Sc_B) > 0 Then Res_Str = X_Sc_B(1)
             Case Is = "NO_STB"
                 X_Db_1 = 2
-                Res_Str = X_Sc_B(1)
+                If UBound(X_Sc_B) > 0 Then Res_Str = X_Sc_B(1)
             Case Is = "END_AGG"
                 Res_Str = ""
         End Select
@@ -331,6 +340,11 @@ Public Class Frm_First_Agg
             Tim_Rit_1.Enabled = True
         Else
             MsgBox("ERROR DOWN File Agg")
+            Tim_Prb.Enabled = False
+            Prb_Agg.Maximum = X_Tic_Cl
+            Prb_Agg.Value = X_Tic_Cl
+            btn_Esci.Enabled = True
+            Tim_Clo.Enabled = True
         End If
 
     End Sub

@@ -27,6 +27,7 @@ Public Class Frm_Gest_Log
     ''' </summary>
     Private Sub Frm_Gest_Log_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
     Private Sub Frm_Gest_Log_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -70,6 +71,7 @@ Public Class Frm_Gest_Log
             ' painted only when Mod_Variabili.X_Color is set.
             Dim backBrush As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.Yellow, Color.Orange)
             e.Graphics.FillRectangle(backBrush, 0, 0, Me.Width, Me.Height)
+            backBrush.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -158,6 +160,7 @@ Public Class Frm_Gest_Log
             X_Pos_Form_X = CInt(X_Reader.Item("POS_X").ToString())
             X_Pos_Form_Y = CInt(X_Reader.Item("POS_Y").ToString())
         Loop
+        X_Reader.Close()
         ' If POS_FORM has no row for X_Form_Num, the position stays at 0,0. If it has several
         ' rows, the last one read wins.
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
@@ -456,8 +459,8 @@ Public Class Frm_Gest_Log
             .Columns(23).Width = 50
             .Columns(23).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         End With
-        ' Only Show_Log closes the shared connection. Every other method opens it on demand and
-        ' leaves it open.
+        ' Show_Log closes the shared connection and FormClosed disposes it. Every other method opens
+        ' it on demand and leaves it open.
         X_Con_Dbg.Close()
         ' AllowUserToAddRows is False, so Rows.Count has no placeholder row and equals the number
         ' of logs read.
@@ -483,7 +486,7 @@ Public Class Frm_Gest_Log
 
             End If
             If Dgv_El_Log(22, X_Ind).Value.ToString = "1" Then
-                Lbl_Tipo.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(208 + Mod_Variabili.X_Lang_Value)))
+                Lbl_Tipo.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(44 + Mod_Variabili.X_Lang_Value)))
             End If
         Next
     End Sub
@@ -622,6 +625,7 @@ Public Class Frm_Gest_Log
         Do While X_Data_Reader2.Read()
             X_Log_N_Use = CInt(X_Data_Reader2.Item("X_ULOG").ToString())
         Loop
+        X_Data_Reader2.Close()
         ' This count is taken after the delete. Zero means no log for X_Year_Use is still in use.
         ' That is also true if none was in use before the delete.
         If X_Log_N_Use = 0 Then

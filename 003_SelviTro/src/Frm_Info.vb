@@ -46,9 +46,10 @@ Public Class Frm_Info
 
             Dim Col_Top As Color = Color.Yellow
             Dim Col_Botm As Color = Color.Lime
-            Dim gBrush As LinearGradientBrush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Col_Top, Col_Botm)
+            Using gBrush As LinearGradientBrush = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Col_Top, Col_Botm)
 
-            e.Graphics.FillRectangle(gBrush, 0, 0, Me.Width, Me.Height)
+                e.Graphics.FillRectangle(gBrush, 0, 0, Me.Width, Me.Height)
+            End Using
 
         End If
     End Sub

@@ -25,12 +25,16 @@ Public Class Frm_Ins_Log
     ''' Starting prefix, so the first load lists names beginning with "A".
     ''' </summary>
     Dim X_Nome As String = "A"
+    Dim X_Fnt_Bold As New Font("Arial", 8, FontStyle.Bold)
+    Dim X_Fnt_Ital As New Font("Arial", 8, FontStyle.Italic)
 #Region "funzioni organizzative"
     ''' <summary>
     ''' The form disposes itself on close, so the same instance cannot be shown again.
     ''' </summary>
     Private Sub Frm_Ins_Log_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
+        X_Fnt_Bold.Dispose()
+        X_Fnt_Ital.Dispose()
     End Sub
 
     Private Sub Frm_Ins_Log_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -60,6 +64,7 @@ Public Class Frm_Ins_Log
             Dim c2 As Color = Color.Orange
             Dim GrBrush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), C1, c2)
             e.Graphics.FillRectangle(GrBrush, 0, 0, Me.Width, Me.Height)
+            GrBrush.Dispose()
         End If
     End Sub
 
@@ -98,6 +103,7 @@ Public Class Frm_Ins_Log
             X_Con_Dbl.Open()
         End If
         X_Cmd.ExecuteNonQuery()
+        X_Con_Dbl.Close()
         btn_Clea_Click(sender, e)
         Frm_Log_Att.btn_Fin_Click(sender, e)
         ' This goes last: it closes the form, and FormClosed then disposes it.
@@ -132,6 +138,8 @@ Public Class Frm_Ins_Log
             txt_FM.Text = rdr("GEN_COD").ToString()
 
         End While
+        rdr.Close()
+        X_Con_Dbg.Close()
     End Sub
 
     Private Sub Controllo_Error()
@@ -263,14 +271,14 @@ Public Class Frm_Ins_Log
         ' Indexes 0 and 1 rely on the SELECT order NOME, GEN_COD in Crea_Sql(1).
         Dgv_Ope.Columns(0).Frozen = True
         With Me.Dgv_Ope
-            .ColumnHeadersDefaultCellStyle.Font = New Font("Arial", 8, FontStyle.Bold)
+            .ColumnHeadersDefaultCellStyle.Font = X_Fnt_Bold
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .DefaultCellStyle.Font = New Font("Arial", 8, FontStyle.Italic)
+            .DefaultCellStyle.Font = X_Fnt_Ital
 
             .Columns(0).HeaderText = "Nome"
             .Columns(0).Width = 80
             .Columns(0).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-            .Columns(0).DefaultCellStyle.Font = New Font("Arial", 8, FontStyle.Bold)
+            .Columns(0).DefaultCellStyle.Font = X_Fnt_Bold
             .Columns(0).DefaultCellStyle.ForeColor = Color.Blue
 
             .Columns(1).HeaderText = "Gen"

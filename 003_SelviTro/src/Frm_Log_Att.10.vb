@@ -332,17 +332,15 @@ Partial Public Class Frm_Log_Att
         ' A read-only note leaves X_Last_Char at its last tracked value.
         If Txt_Note.ReadOnly Then Exit Sub
         Dim X_Pos As Integer
-        If txt_Oper.TextLength > 0 Then
-            ' For "AB," X_Pos is 2 and X_Last_Char becomes ",".
-            X_Pos = (Txt_Note.TextLength) - 1
-            If X_Pos < 0 Then
-                ' An emptied note stores "0" so that later Asc calls get a one-character string
-                ' rather than an empty one.
-                X_Last_Char = "0"
-                Exit Sub
-            End If
-            X_Last_Char = Txt_Note.Text.Substring(X_Pos, 1)
+        ' For "AB," X_Pos is 2 and X_Last_Char becomes ",".
+        X_Pos = (Txt_Note.TextLength) - 1
+        If X_Pos < 0 Then
+            ' An emptied note stores "0" so that later Asc calls get a one-character string
+            ' rather than an empty one.
+            X_Last_Char = "0"
+            Exit Sub
         End If
+        X_Last_Char = Txt_Note.Text.Substring(X_Pos, 1)
 
 
     End Sub

@@ -192,6 +192,7 @@ Partial Public Class Frm_Log_Att
             Dradient_Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color2, Color1)
 
             e.Graphics.FillRectangle(Dradient_Brush, 0, 0, Me.Width, Me.Height)
+            Dradient_Brush.Dispose()
 
         End If
 

@@ -195,7 +195,7 @@ Partial Public Class Frm_Log_Att
             Case 15
                 X_Sql(15) = "SELECT * FROM TAB_POINT WHERE BAND_US = '" & Trim(cmb_Banda.Text) & "'"
             Case 16
-                X_Sql(16) = "SELECT * FROM TAB_DXCC WHERE NAME = '" & Trim(Cmb_Coun.Text) & "' "
+                X_Sql(16) = "SELECT * FROM TAB_DXCC WHERE NAME = '" & Trim(Cmb_Coun.Text).Replace("'", "''") & "' "
             Case 17
                 X_Sql(17) = "SELECT DISTINCT NAME FROM TAB_DXCC WHERE CANCELLATO = 'N' ORDER BY NAME"
             Case 18

@@ -56,6 +56,7 @@ Partial Public Class Frm_Log_Att
             Lbl_Dxcc_Cod.Text = X_Read_Coll("CODE_DXCC").ToString
             X_Error = False
         End While
+        X_Read_Coll.Close()
         ' An empty region is stored as "0" so later numeric use of the label still has a value.
         If Lbl_Region.Text.Length = 0 Then
             Lbl_Region.Text = "0"
@@ -111,6 +112,7 @@ Partial Public Class Frm_Log_Att
             X_Num_Cou += 1
             X_Error = False
         End While
+        X_dtr.Close()
         If X_Error = True Then
             If X_Call.Length > 0 Then
                 Exit Sub
@@ -130,6 +132,7 @@ Partial Public Class Frm_Log_Att
                     Cmb_Coun.Items.Add(X_dtr_L("NAME").ToString)
                     Frm_Ins_Log.Cmb_Country.Items.Add(X_dtr_L("NAME").ToString)
                 End While
+                X_dtr_L.Close()
             End If
             Sql = "SELECT * FROM TAB_DXCC WHERE NAME = @NAME  ORDER BY NAME DESC"
             X_Cmd = New SqlCeCommand(Sql, X_Con_Dbg)
@@ -146,6 +149,7 @@ Partial Public Class Frm_Log_Att
                 X_Coun_Dat(5) = X_dtr1("FLAG").ToString
                 X_Error = False
             End While
+            X_dtr1.Close()
 
         End If
         If X_Error = False Then
@@ -194,6 +198,7 @@ Partial Public Class Frm_Log_Att
         While X_Read_Coll_1.Read
             Lbl_Coll.Text = X_Read_Coll_1("X_Tot").ToString
         End While
+        X_Read_Coll_1.Close()
         Crea_Sql(24)
         X_Cmd = New SqlCeCommand(X_Sql(24), X_Con_Dbg)
         If X_Con_Dbg.State = ConnectionState.Closed Then
@@ -203,6 +208,7 @@ Partial Public Class Frm_Log_Att
         While X_Read_Coll_2.Read
             Lbl_Ann.Text = X_Read_Coll_2("X_Tot").ToString
         End While
+        X_Read_Coll_2.Close()
     End Sub
     Private Sub Calcola_Score()
         Crea_Sql(20)
@@ -215,6 +221,7 @@ Partial Public Class Frm_Log_Att
             ' If the query returns no row, the label keeps the previous score.
             Mod_Variabili.X_Score_Log = X_Read_Score("X_Tot").ToString
         End While
+        X_Read_Score.Close()
         ' SUM over no contacts reads as "", which counts as 0.
         If X_Score_Log = "" Then X_Score_Log = "0"
         lbl_Scor.Text = X_Score_Log
@@ -239,6 +246,7 @@ Partial Public Class Frm_Log_Att
             X_Log_Num_Err = CInt(X_dtr_c("LOG_QSO_PROG").ToString)
             X_Dupe = True
         End While
+        X_dtr_c.Close()
 
     End Sub
     Private Sub Controllo_DaTime()
@@ -254,7 +262,7 @@ Partial Public Class Frm_Log_Att
         ' Only contacts with LOG_QSO_ANN = 'N' count. The highest progressive number among them
         ' gives the last contact, whose day and start time the new one may not precede.
         X_Max = "SELECT MAX(LOG_QSO_PROG) AS X_Max FROM LOG_ATT WHERE LOG_QSO_ANN = 'N' "
-        X_Max &= "AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_QSO_YEAR = " & X_Year
+        X_Max &= "AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_QSO_YEAR = " & X_Year_Use
         X_Cmd_C = New SqlCeCommand(X_Max, X_Con_Dbg)
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
@@ -263,6 +271,7 @@ Partial Public Class Frm_Log_Att
         While X_dtr.Read
             X_Tmp_Max = X_dtr("X_Max").ToString
         End While
+        X_dtr.Close()
         ' With no earlier contact, MAX returns null and reads as "". Then no row matches
         ' progressive 0, the day code stays 0 and the time stays "00:00:00", so the check below
         ' always passes.
@@ -283,6 +292,7 @@ Partial Public Class Frm_Log_Att
             X_Log_T_In = X_dtr_c("LOG_T_IN").ToString
 
         End While
+        X_dtr_c.Close()
         X_Split = Split(X_Log_T_In, ":")
         X_Dt = Dtp_Data_L.Text
         Lbl_Day.Text = X_Dt.DayOfYear
@@ -330,6 +340,7 @@ Private Sub Controllo_Attiv()
         X_Error = True
 
     End While
+    X_dtr_c.Close()
 End Sub
 Private Sub Controllo_Qrg()
     X_Error = False
@@ -401,6 +412,7 @@ Private Sub Legge_Pos()
         X_Pos_Form_Y = X_Dtr("POS_Y").ToString
 
     End While
+    X_Dtr.Close()
     Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 
 End Sub

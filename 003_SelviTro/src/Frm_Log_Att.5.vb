@@ -76,6 +76,7 @@ Partial Public Class Frm_Log_Att
                 Flags(i) = X_Reader("FLAG").ToString
                 i += 1
             Loop
+            X_Reader.Close()
             ' No matching row falls back to "_248"; more than one match also shows _248, because
             ' the prefix is ambiguous.
             If i = 0 Then
@@ -337,6 +338,7 @@ Partial Public Class Frm_Log_Att
         Do While X_Reader_M.Read
             cmb_Mod.Items.Add(X_Reader_M("MODE").ToString)
         Loop
+        X_Reader_M.Close()
         Crea_Sql(6)
         X_Cmd = New SqlCeCommand(X_Sql(6), X_Con_Dbg)
         If X_Con_Dbg.State = ConnectionState.Closed Then
@@ -346,6 +348,7 @@ Partial Public Class Frm_Log_Att
         Do While X_Reader_B.Read
             cmb_Banda.Items.Add(X_Reader_B("BANDA").ToString)
         Loop
+        X_Reader_B.Close()
         Crea_Sql(17)
         X_Cmd = New SqlCeCommand(X_Sql(17), X_Con_Dbg)
         If X_Con_Dbg.State = ConnectionState.Closed Then
@@ -357,6 +360,7 @@ Partial Public Class Frm_Log_Att
             ' the countries again.
             Cmb_Coun.Items.Add(X_Reader("NAME").ToString)
         Loop
+        X_Reader.Close()
 
     End Sub
 End Class

@@ -135,6 +135,8 @@ Partial Public Class Frm_Log_Att
             X_Punti(1) = Reader("POINT_AT_C").ToString
             X_Punti(2) = Reader("POINT_AT_D").ToString
         End While
+        Reader.Close()
+        X_Cmd.Dispose()
         Select Case cmb_Mod.Text
             Case "SSB"
                 lbl_Pun.Text = X_Punti(0)

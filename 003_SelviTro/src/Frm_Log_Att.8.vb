@@ -108,32 +108,35 @@ Partial Public Class Frm_Log_Att
                 Else
                     Lbl_Call.Text = X_Rice_Call
                 End If
-                X_Rice_Call = X_Call_R(0) 'call prefisso solo combo
-                Legge_Hunters(0)
                 If X_Error = True Then
-                    Legge_Hunters(1)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
+                    X_Rice_Call = X_Call_R(0) 'call prefisso solo combo
+                    Legge_Hunters(0)
+                    If X_Error = True Then
+                        Legge_Hunters(1)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
+                    If X_Error = True Then
+                        Legge_Hunters(2)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
                 End If
+                ' Each part is looked up only while no earlier part was found, so the first part
+                ' found decides X_Error and stays in Lbl_Call.
                 If X_Error = True Then
-                    Legge_Hunters(2)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
-                End If
-                ' In this branch every part is looked up whatever the earlier results, so X_Error
-                ' afterward reflects only the X_Call_R(2) lookups, and Lbl_Call shows the last
-                ' part that was found.
-                X_Rice_Call = X_Call_R(2) 'call base/prefisso solo combo
-                Legge_Hunters(0)
-                If X_Error = True Then
-                    Legge_Hunters(1)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
-                End If
-                If X_Error = True Then
-                    Legge_Hunters(2)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
+                    X_Rice_Call = X_Call_R(2) 'call base/prefisso solo combo
+                    Legge_Hunters(0)
+                    If X_Error = True Then
+                        Legge_Hunters(1)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
+                    If X_Error = True Then
+                        Legge_Hunters(2)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
                 End If
 
 
@@ -498,6 +501,8 @@ Partial Public Class Frm_Log_Att
             X_Pun_Sta = dr("PRG_YNM").ToString
 
         End While
+        dr.Close()
+        X_Con_Dbg.Close()
 
         Select Case X_Pun_Sta
             Case "N"
@@ -749,7 +754,7 @@ Partial Public Class Frm_Log_Att
         End With
 
 
-        X_Con_Dbl.Close()
+        X_Con_Dbg.Close()
 
 
         If Dgv_Nomi.Rows.Count > 0 Then

@@ -311,6 +311,8 @@ Partial Public Class Frm_Log_Att
             X_Qrg_In = X_Reader.Item("BAND_INI").ToString  '"145.000-145.499"
             X_Qrg_End = X_Reader.Item("BAND_OUT").ToString  '"145.000-145.499"
         End While
+        X_Reader.Close()
+        X_Cmd.Dispose()
         'immissione Mhz in qrg
         Cmb_Mhz.Items.Clear()
         ' With equal start and end MHz there is one entry. Otherwise 28 lists the end value too,
@@ -519,6 +521,8 @@ Partial Public Class Frm_Log_Att
             X_Temp = X_Reader.Item("FLAG").ToString
             Txt_Stat.Text = X_Reader.Item("STATE").ToString
         End While
+        X_Reader.Close()
+        X_Cmd.Dispose()
         'modifica 2019 variabile X_Coun_Dat(5) restituiva aaf ora restituisce AFR 
         Lbl_Flag.Text = X_Temp
         'riporta tutti i dati

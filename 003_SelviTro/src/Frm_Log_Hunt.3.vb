@@ -265,6 +265,7 @@ Partial Public Class Frm_Log_Hunt
             X_Pos_Form_X = CInt(X_Rs.Item("POS_X").ToString())
             X_Pos_Form_Y = CInt(X_Rs.Item("POS_Y").ToString())
         End While
+        X_Rs.Close()
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 
 

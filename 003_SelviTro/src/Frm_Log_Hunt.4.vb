@@ -156,6 +156,7 @@ Partial Public Class Frm_Log_Hunt
             X_Qrg_In = X_Reader("BAND_INI").ToString
             X_Qrg_End = X_Reader("BAND_OUT").ToString
         End While
+        X_Reader.Close()
         Cmb_Mhz.Items.Clear()
         Dim A1, A3, A4 As Integer
         ' 22/10/2015 ----------------------------
@@ -306,6 +307,7 @@ Partial Public Class Frm_Log_Hunt
             X_Log_Num_Err = CInt(X_Reader("LOG_QSO_PROG").ToString)
             X_Dupe = True
         End While
+        X_Reader.Close()
     End Sub
     Private Sub Legge_Country(ByVal X_Ri As String)
         ' Legge Paese da Tabella DXCC x Hunter
@@ -319,6 +321,8 @@ Partial Public Class Frm_Log_Hunt
             Txt_Cou_Hu.Text = X_Reader("NAME").ToString
             Txt_Stat.Text = X_Reader("STATE").ToString
         End While
+        X_Reader.Close()
+        X_Cmd.Dispose()
     End Sub
     Public Sub Legge_Attiv()
         ' recupera dati da Tabella Anagrafica Attivatori
@@ -348,6 +352,7 @@ Partial Public Class Frm_Log_Hunt
             X_Error = False
             X_At_Ok = True
         End While
+        X_Reader.Close()
         If X_Code_Prog_Use = "N" Then
             txt_Prog_ric_Hu.Text = "0"
             txt_Prog_ric_Hu.Enabled = False

@@ -21,6 +21,7 @@ Partial Public Class Frm_Log_Hunt
             X_Pun(1) = X_Read_old("POINT_HU_C").ToString
             X_Pun(2) = X_Read_old("POINT_HU_D").ToString
         End While
+        X_Read_old.Close()
 
         ' Any mode not listed here leaves the points label unchanged. All digital modes share the
         ' POINT_HU_D value with RTTY.
@@ -59,6 +60,7 @@ Partial Public Class Frm_Log_Hunt
         While X_Read_old.Read
             X_Tot = X_Read_old("X_TOT").ToString
         End While
+        X_Read_old.Close()
         ' An empty string comes from a DBNull total, for example a SUM over no rows. It is treated
         ' the same as zero.
         If X_Tot = "0" Or X_Tot = "" Then
@@ -108,6 +110,7 @@ Partial Public Class Frm_Log_Hunt
         While Read.Read()
             cmb_Mod_Hu.Items.Add(Read("MODE").ToString)
         End While
+        Read.Close()
         cmb_Mod_Hu.Text = X_Pref_Us(5)
         'Cmb_Band------------------------------------------------
         cmb_Band_Hu.Items.Clear()
@@ -121,6 +124,7 @@ Partial Public Class Frm_Log_Hunt
         While Read.Read()
             cmb_Band_Hu.Items.Add(Read("BANDA").ToString)
         End While
+        Read.Close()
         cmb_Band_Hu.Text = X_Pref_Us(4)
     End Sub
     Private Sub Carica_Dgv()
@@ -260,6 +264,7 @@ Partial Public Class Frm_Log_Hunt
                 While X_Read_old.Read
                     Lbl_Ann.Text = X_Read_old("X_Tot").ToString
                 End While
+                X_Read_old.Close()
             Case 2
                 Crea_Sql(22)
                 X_Cmd = New SqlCeCommand(X_Sql(22), X_Con_Dbl)
@@ -270,6 +275,7 @@ Partial Public Class Frm_Log_Hunt
                 While X_Read_new.Read
                     Lbl_Ann.Text = X_Read_new("X_Tot").ToString
                 End While
+                X_Read_new.Close()
         End Select
 
     End Sub

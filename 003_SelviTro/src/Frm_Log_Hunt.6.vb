@@ -16,10 +16,10 @@ Partial Public Class Frm_Log_Hunt
         If txt_Cerc_Hu.TextLength > 0 Then
             X_Riga = Trim(txt_Cerc_Hu.Text)
             ' X_Last_Char keeps the final character of the entry, so "IK0ABC" gives "C".
-            If txt_Cerc_Hu.TextLength = 1 Then
+            If X_Riga.Length <= 1 Then
                 X_Last_Char = Trim(txt_Cerc_Hu.Text)
             Else
-                X_Pos_Last = txt_Cerc_Hu.TextLength - 1
+                X_Pos_Last = X_Riga.Length - 1
                 X_Last_Char = X_Riga.Substring(X_Pos_Last, 1)
             End If
             ' X_Stroke and X_Stroke_Num are read right after this call, so it must run before the

@@ -193,6 +193,7 @@ Public Class Frm_Main
             col2 = Color.Blue
             Dim braccio As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), col1, col2)
             e.Graphics.FillRectangle(braccio, 0, 0, Me.Width, Me.Height)
+            braccio.Dispose()
         End If
     End Sub
 
@@ -327,6 +328,7 @@ Public Class Frm_Main
             X_Pos_Form_Y = (X_Read("POS_Y").ToString)
 
         End While
+        X_Read.Close()
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 
 
@@ -489,6 +491,7 @@ Public Class Frm_Main
             X_Reg_Ope = (X_Read("OPER_REG").ToString)
             X_Error = False
         End While
+        X_Read.Close()
 
     End Sub
 
@@ -507,6 +510,8 @@ Public Class Frm_Main
         While X_Read.Read
             X_Error = False
         End While
+        X_Read.Close()
+        X_Cmd.Dispose()
 
         'CONTROLLO CARICAMENTO E ATTIVAZIONE FUNZIONI PRINCIPALI LEGATE ALLA PRESENZA DI UN LOG IN USO
         If X_Error = True Then
@@ -600,6 +605,7 @@ Public Class Frm_Main
             X_Ema_Use = (X_Read("EMAIL").ToString)
             X_Ema_Resp_Use = (X_Read("EMAIL_RESP").ToString)
         End While
+        X_Read.Close()
 
         If X_Star = "Y" Then
             X_Spec_Call_Use = True

@@ -72,9 +72,10 @@ Partial Public Class Frm_Mod_Log
          Dim Col_Backcolor_2 As Color = Color.Orange
          ' Runs vertically from yellow at the top to orange at the bottom edge. With X_Color
          ' False, the default background shows.
-         Dim Linear_1 As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Col_Backcolor_1, Col_Backcolor_2)
+         Using Linear_1 As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Col_Backcolor_1, Col_Backcolor_2)
 
-         e.Graphics.FillRectangle(Linear_1, 0, 0, Me.Width, Me.Height)
+            e.Graphics.FillRectangle(Linear_1, 0, 0, Me.Width, Me.Height)
+         End Using
       End If
    End Sub
    Private Sub Frm_Mod_Log_SizeChanged(sender As Object, e As System.EventArgs) Handles Me.SizeChanged

@@ -130,33 +130,36 @@ Partial Public Class Frm_Mod_Log
                 Else
                     Lbl_Call.Text = X_Rice_Call
                 End If
-                X_Rice_Call = X_Call_R(0)
-                Legge_Hunters(0)
                 If X_Error = True Then
-                    Legge_Hunters(1)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
+                    X_Rice_Call = X_Call_R(0)
+                    Legge_Hunters(0)
+                    If X_Error = True Then
+                        Legge_Hunters(1)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
+                    If X_Error = True Then
+                        Legge_Hunters(2)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
                 End If
+                ' Each part is searched only while no earlier part has matched, so the first
+                ' match decides the result tested after the Select and leaves its callsign in
+                ' Lbl_Call. Case 2 searches the parts in the order 1, 0, 2.
                 If X_Error = True Then
-                    Legge_Hunters(2)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
-                End If
-                ' Each Legge_Hunters pass below overwrites X_Error, so only the search on
-                ' X_Call_R(2) decides the result tested after the Select. A match on an earlier
-                ' part only leaves its callsign in Lbl_Call. Case 2 searches the parts in the
-                ' order 1, 0, 2.
-                X_Rice_Call = X_Call_R(2)
-                Legge_Hunters(0)
-                If X_Error = True Then
-                    Legge_Hunters(1)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
-                End If
-                If X_Error = True Then
-                    Legge_Hunters(2)
-                Else
-                    Lbl_Call.Text = X_Rice_Call
+                    X_Rice_Call = X_Call_R(2)
+                    Legge_Hunters(0)
+                    If X_Error = True Then
+                        Legge_Hunters(1)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
+                    If X_Error = True Then
+                        Legge_Hunters(2)
+                    Else
+                        Lbl_Call.Text = X_Rice_Call
+                    End If
                 End If
         End Select
         If X_Error = True Then
@@ -268,6 +271,8 @@ Partial Public Class Frm_Mod_Log
         While X_Read_Beac.Read
             txt_FM.Text = X_Read_Beac("GEN_COD").ToString
         End While
+        X_Read_Beac.Close()
+        X_Cmd_C.Dispose()
         Tim_Rit1.Enabled = True
         If X_Err_Qrz = True Then
             lbl_Avvisa.ForeColor = Color.Red
@@ -335,6 +340,8 @@ Partial Public Class Frm_Mod_Log
         While X_Read_Beac.Read
             txt_FM.Text = X_Read_Beac("GEN_COD").ToString
         End While
+        X_Read_Beac.Close()
+        X_Cmd_C.Dispose()
         If X_Err_HamQ = True Then
             lbl_Avvisa.ForeColor = Color.Red
             lbl_Avvisa.Text = X_Err_St_HamQ

@@ -209,6 +209,8 @@ Partial Public Class Frm_Mod_Log
             X_Error = False
 
         Loop
+        MyReader_XX_2.Close()
+        X_Con_DbB.Close()
 
         ' If no row set a flag code, the resource "_248" is shown. If no row was read at all,
         ' X_Flag keeps whatever it held before.
@@ -255,6 +257,8 @@ Partial Public Class Frm_Mod_Log
             X_Log_Num_Err = CInt(MyReader_X_9("LOG_QSO_PROG").ToString) 'Progressivo
             X_Dupe = True
         Loop
+        MyReader_X_9.Close()
+        X_Con_Dbg.Close()
 
     End Sub
 
@@ -274,9 +278,10 @@ Partial Public Class Frm_Mod_Log
         ' ID_Q <> current Id keeps the record being edited out of the maximum, so its own stored
         ' day cannot block the edit. Cancelled contacts (LOG_QSO_ANN other than 'N') are ignored.
         ' CInt throws if Lbl_Id is not numeric.
-        sql &= "WHERE LOG_QSO_ANN = 'N' AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_NUM = " & X_Log_Num_Use & " AND ID_Q <> " & CInt(Lbl_Id.Text) & ""
+        sql &= "WHERE LOG_QSO_ANN = 'N' AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_NUM = " & X_Log_Num_Use & " AND LOG_QSO_YEAR = @YEAR AND ID_Q <> " & CInt(Lbl_Id.Text) & ""
 
         X_Cmd_C = New SqlCeCommand(sql, X_Con_Dbg)
+        X_Cmd_C.Parameters.AddWithValue("@YEAR", X_Year_Use)
 
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
@@ -286,6 +291,7 @@ Partial Public Class Frm_Mod_Log
             X_Dat(1) = MyReader_Max("X_Dat").ToString 'Giorno Max Log .
 
         Loop
+        MyReader_Max.Close()
 
         ' With no other live contact in the log, the current day is used, so the day check
         ' compares the day with itself.
@@ -302,8 +308,10 @@ Partial Public Class Frm_Mod_Log
         sql &= "AND LOG_NUM = " & X_Log_Num_Use & " "
         sql &= "AND LOG_QSO_YEAR = " & X_Year_Use & " "
         sql &= "AND LOG_DAY_CODE = " & CInt(X_Dat(1)) & " "
+        sql &= "AND ID_Q <> @ID "
 
         X_Cmd_C = New SqlCeCommand(sql, X_Con_Dbg)
+        X_Cmd_C.Parameters.AddWithValue("@ID", CInt(Lbl_Id.Text))
 
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
@@ -313,6 +321,8 @@ Partial Public Class Frm_Mod_Log
             X_Dat(2) = MyReader_X_Tim("X_Tim").ToString 'Ora Max giorno Log .
 
         Loop
+        MyReader_X_Tim.Close()
+        X_Con_Dbg.Close()
 
         If X_Dat(2) = "" Then
             X_Dat(2) = Lbl_H_L.Text & Lbl_M_L.Text & Lbl_S_L.Text  'Ora corrente.
@@ -348,9 +358,9 @@ Partial Public Class Frm_Mod_Log
                 X_Error = True
                 X_Err_Num = 2
             Else
-                ' Minutes are compared only when the entered hhmmss is not exactly the stored
-                ' maximum.
-                If X_Dat(3) <> X_Dat(2) Then
+                ' Minutes are compared only when the entered hour equals the stored maximum
+                ' hour.
+                If X_Oraz(0) = CInt(X_Dat(2).Substring(0, 2)) Then
 
                     If X_Oraz(1) < CInt(X_Dat(2).Substring(2, 2)) Then
                         X_Error = True
@@ -378,6 +388,8 @@ Partial Public Class Frm_Mod_Log
             ' Here X_Error is True when query 12 returns any row.
             X_Error = True
         Loop
+        MyReader_X_6.Close()
+        X_Con_Dbg.Close()
     End Sub
 
     Private Sub Controllo_Operatore()
@@ -404,6 +416,8 @@ Partial Public Class Frm_Mod_Log
             ' matches the last one wins.
             txt_FM.Text = MyReader_X_Op("GEN_COD").ToString 'Codice Generazione corretta.
         Loop
+        MyReader_X_Op.Close()
+        X_Con_Dbg.Close()
 
     End Sub
 
@@ -466,6 +480,7 @@ Partial Public Class Frm_Mod_Log
                     lbl_Pun_Hu.Text = MyReader_Pun("POINT_AT_D").ToString
             End Select
         Loop
+        MyReader_Pun.Close()
     End Sub
 
     Private Sub Calcola_Score()
@@ -482,6 +497,8 @@ Partial Public Class Frm_Mod_Log
             Lbl_Scor.Text = MyReader_Tot("X_Tot").ToString
 
         Loop
+        MyReader_Tot.Close()
+        X_Con_Dbg.Close()
     End Sub
 
     Private Sub Dgv_Time_S_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgv_Time_S.LostFocus
@@ -610,6 +627,7 @@ Partial Public Class Frm_Mod_Log
                 'Barra trova
                 If X_Str_Num = 2 Then
                     letter = 0
+                    e.KeyChar = Chr(letter)
                 Else
                     X_Str_Num += 1
                     ' A slash straight after another slash is dropped. X_Last_Char is kept by

@@ -349,6 +349,8 @@ Partial Public Class Frm_Mod_Log
             X_Qrg(7) = (reader("FT4_FREQ")).ToString
             X_Qrg(8) = (reader("FT8_FREQ")).ToString
         End While
+        reader.Close()
+        X_Cmd_C.Dispose()
 
         ' The three PSK modes share PSK_FREQ, and a mode not listed leaves Txt_Qrg_K unchanged.
         ' Slots 0, 9 and 10 of X_Qrg are never filled.
@@ -406,6 +408,7 @@ Partial Public Class Frm_Mod_Log
         While reader.Read()
             X_Prg = (reader("PRG_YNM")).ToString
         End While
+        reader.Close()
 
         ' Only "N" or "Y" change the colour; any other value, or no row at all, leaves the
         ' previous colour.
@@ -463,6 +466,7 @@ Partial Public Class Frm_Mod_Log
             X_Coun_Dat(5) = (reader("FLAG")).ToString
             X_Coun_Dat(6) = (reader("STATE")).ToString
         End While
+        reader.Close()
         X_Tip = X_Coun_Dat(5)
         Txt_Sta.Text = X_Coun_Dat(6)
 

@@ -96,8 +96,9 @@ Partial Public Class Frm_Mod_Log_Hu
             Dim color1 As Color = Color.Yellow
             Dim color2 As Color = Color.Orange
             ' Vertical gradient over the whole form, yellow at the top and orange at the bottom.
-            Dim linGrBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), color1, color2)
-            e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            Using linGrBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), color1, color2)
+                e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            End Using
         End If
     End Sub
 

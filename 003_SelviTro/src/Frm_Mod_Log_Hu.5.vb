@@ -133,6 +133,8 @@ Partial Public Class Frm_Mod_Log_Hu
 
         End While
 
+        X_Reader.Close()
+
     End Sub
 
 
@@ -204,6 +206,7 @@ Partial Public Class Frm_Mod_Log_Hu
 
         X_Reader = X_Cmd_C.ExecuteReader
 
+        Try
         ' With several rows, the last one wins. With none, the fields keep their earlier values
         ' and X_At_Ok is left unchanged.
         While X_Reader.Read
@@ -245,6 +248,9 @@ Partial Public Class Frm_Mod_Log_Hu
 
 
         End While
+        Finally
+            X_Reader.Close()
+        End Try
 
         ' Only "N" disables the field. Any other value, including the empty value left when no row
         ' was read, enables it.
@@ -366,6 +372,8 @@ Partial Public Class Frm_Mod_Log_Hu
             X_Pun(2) = X_Reader("POINT_HU_D").ToString
 
         End While
+
+        X_Reader.Close()
 
         ' The match on the mode text is case-sensitive. An unlisted mode leaves the points label
         ' unchanged.

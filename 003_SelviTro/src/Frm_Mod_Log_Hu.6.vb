@@ -66,6 +66,8 @@ Partial Public Class Frm_Mod_Log_Hu
         Do While X_Reader.Read = True
             X_Val_Crx_Prg = X_Reader.Item("PRG_YNM").ToString
         Loop
+        X_Reader.Close()
+        X_Cmd_C.Dispose()
         ' Values other than "N" and "Y" leave the label colour as it is.
         Select Case X_Val_Crx_Prg
             Case "N"

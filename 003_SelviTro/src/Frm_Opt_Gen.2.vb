@@ -45,6 +45,7 @@ Partial Public Class Frm_Opt_Gen
 
             'Riempe l'Area del Form con il gradiente
             e.Graphics.FillRectangle(Gradient, 0, 0, Me.Width, Me.Height)
+            Gradient.Dispose()
         End If
     End Sub
 

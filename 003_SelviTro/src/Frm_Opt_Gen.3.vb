@@ -73,11 +73,15 @@ Partial Public Class Frm_Opt_Gen
         Rd_Imp = X_Cmd.ExecuteReader
         ' If several rows come back the last one wins. With none, the previous X_Pos_Form_X and Y
         ' are kept and still applied below.
-        While Rd_Imp.Read
-            ' An empty or non-numeric column makes CInt throw before the form is moved.
-            X_Pos_Form_X = CInt(Rd_Imp("POS_X").ToString)
-            X_Pos_Form_Y = CInt(Rd_Imp("POS_Y").ToString)
-        End While
+        Try
+            While Rd_Imp.Read
+                ' An empty or non-numeric column makes CInt throw before the form is moved.
+                X_Pos_Form_X = CInt(Rd_Imp("POS_X").ToString)
+                X_Pos_Form_Y = CInt(Rd_Imp("POS_Y").ToString)
+            End While
+        Finally
+            Rd_Imp.Close()
+        End Try
 
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 
@@ -150,6 +154,7 @@ Partial Public Class Frm_Opt_Gen
             ' with no rows they are not touched.
             Assegna_Imp()
         End While
+        Rd_Imp.Close()
     End Sub
     ' ==============================================================
     '    Lettura Preferenze Generali 
@@ -196,6 +201,7 @@ Partial Public Class Frm_Opt_Gen
             X_Pref_Us(24) = Rd_Pref("SUGG_NA_IN").ToString
 
         End While
+        Rd_Pref.Close()
 
         ' Called once after the loop, so with several rows only the last one is shown. With no
         ' rows the previous X_Pref_Us contents are used, and an empty language string makes CInt
@@ -477,6 +483,7 @@ Partial Public Class Frm_Opt_Gen
         While Rdr_Mod_P.Read
             cmb_Mod_P.Items.Add(Rdr_Mod_P("MODE").ToString)
         End While
+        Rdr_Mod_P.Close()
 
         cmb_Ban_P.Items.Clear()
         Crea_Sql(2)
@@ -487,6 +494,7 @@ Partial Public Class Frm_Opt_Gen
         While Rdr_Band_P.Read
             cmb_Ban_P.Items.Add(Rdr_Band_P("BANDA").ToString)
         End While
+        Rdr_Band_P.Close()
 
     End Sub
 

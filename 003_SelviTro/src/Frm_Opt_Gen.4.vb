@@ -490,9 +490,9 @@ Partial Public Class Frm_Opt_Gen
         End If
         If X_Numb = 8 And Txt_No_In.TextLength > 0 Then
             X_Numb = 0
-        ElseIf X_Numb = 13 And Txt_Ca_In.TextLength > 1 Then
+        ElseIf X_Numb = 13 And Txt_No_In.TextLength > 0 Then
             X_Numb = 0
-            Txt_No_In.Focus()
+            Me.SelectNextControl(Txt_No_In, True, True, True, True)
         Else
             X_Numb = 0
             e.KeyChar = Chr(X_Numb)

@@ -48,6 +48,8 @@ Public Class Frm_Pers_Dat
     Private Sub Frm_Pers_Dat_FormClosed( _
        ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) _
        Handles Me.FormClosed
+        X_Con_Dbl.Dispose()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 
@@ -98,6 +100,7 @@ Public Class Frm_Pers_Dat
 
             ' Draw the rectangle across the form
             e.Graphics.FillRectangle(b, 0, 0, Me.Width, Me.Height)
+            b.Dispose()
         End If
 
 
@@ -224,7 +227,7 @@ Public Class Frm_Pers_Dat
         X_Cmd.Parameters.AddWithValue("@COUNTRY", X_New_Dat(7))
         X_Cmd.Parameters.AddWithValue("@EMAIL", X_New_Dat(8))
         X_Cmd.Parameters.AddWithValue("@STATE", X_New_Dat(9))
-        X_Cmd.Parameters.AddWithValue("@CALL", Me.txt_Rice.Text)
+        X_Cmd.Parameters.AddWithValue("@CALL", Trim(Me.txt_Rice.Text))
 
     End Sub
 
@@ -291,6 +294,7 @@ Public Class Frm_Pers_Dat
             ' X_Old_Dat.
             X_Ti_Use = 1
         End While
+        rdr.Close()
 
         ' DIR_Hunt
         If X_Ti_Use = 0 Then
@@ -315,6 +319,7 @@ Public Class Frm_Pers_Dat
                 X_Ti_Use = 2
 
             End While
+            rdr.Close()
         End If
 
         '---------------------------------------------------------------------------------------

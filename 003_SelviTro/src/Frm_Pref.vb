@@ -27,6 +27,7 @@ Public Class Frm_Pref
 
     Private Sub Frm_Pref_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' After closing, the form is disposed and cannot be shown again; a new instance is needed.
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 
@@ -62,6 +63,7 @@ Public Class Frm_Pref
             Dim X_Col_Due As Color = Color.Orange
             Dim X_Linear_Grad_Brush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_Col_Uno, X_Col_Due)
             e.Graphics.FillRectangle(X_Linear_Grad_Brush, 0, 0, Me.Width, Me.Height)
+            X_Linear_Grad_Brush.Dispose()
         End If
     End Sub
 
@@ -137,6 +139,7 @@ Public Class Frm_Pref
             X_Pos_Form_X = CType(X_Read.Item("POS_X").ToString, Integer)
             X_Pos_Form_Y = CType(X_Read.Item("POS_Y").ToString, Integer)
         End While
+        X_Read.Close()
 
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
     End Sub
@@ -177,6 +180,7 @@ Public Class Frm_Pref
             X_Pref_Us(9) = CType(X_Read.Item("AW_COMMENT").ToString, String)
             X_Pref_Us(10) = CType(X_Read.Item("BACK_AUTO").ToString, String)
         End While
+        X_Read.Close()
 
         ' Throws if LANGUAGE_VALUE is empty or not numeric.
         X_Lang_Value = CInt(X_Pref_Us(0))

@@ -26,6 +26,7 @@ Public Class Frm_Send_Log
     ''' </summary>
     Private Sub Frm_Send_Log_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 
@@ -89,6 +90,7 @@ Public Class Frm_Send_Log
             ' Code for 2 color gradient
             Dim br As System.Drawing.Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), startColor, endColor)
             e.Graphics.FillRectangle(br, 0, 0, Me.Width, Me.Height)
+            br.Dispose()
             ' Fine DEMO colori
         End If
     End Sub
@@ -164,6 +166,7 @@ Public Class Frm_Send_Log
             X_Pos_Form_X = CInt(Leg_Pos("POS_X").ToString)
             X_Pos_Form_Y = CInt(Leg_Pos("POS_Y").ToString)
         Loop
+        Leg_Pos.Close()
         Me.Location = New System.Drawing.Point(X_Pos_Form_X, X_Pos_Form_Y)
     End Sub
 
@@ -367,11 +370,11 @@ Public Class Frm_Send_Log
 
     Private Sub Rtb_Comm_TextChanged(sender As System.Object, e As System.EventArgs) Handles Rtb_Comm.TextChanged
         ' The comment is copied to Frm_Exp_Log as it is typed, so the export sees it without being
-        ' passed it. Clearing the box does not clear that copy.
+        ' passed it. Clearing the box clears that copy too.
         If Rtb_Comm.TextLength > 0 Then        ' Se Commento Caricato nell'esportazione cabrillo lo predispone
             Allinea_Text(3)
-            Frm_Exp_Log.Rtb_Comm.Text = Rtb_Comm.Text
         End If
+        Frm_Exp_Log.Rtb_Comm.Text = Rtb_Comm.Text
     End Sub
 
    

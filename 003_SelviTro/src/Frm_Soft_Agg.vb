@@ -29,9 +29,10 @@ Public Class Frm_Soft_Agg
         Try
             wRemote = System.Net.WebRequest.Create(URL_File)
             myWebResponse = wRemote.GetResponse()
-            Dim sChemin As Stream = myWebResponse.GetResponseStream()
+            Using myWebResponse
+            Using sChemin As Stream = myWebResponse.GetResponseStream()
 
-            Dim fsFichier As New FileStream(X_Per_File, FileMode.Create)
+            Using fsFichier As New FileStream(X_Per_File, FileMode.Create)
             Dim iByteSize As Long
             Dim btContent(8196) As Byte
             iByteSize = sChemin.Read(btContent, 0, btContent.Length)
@@ -50,6 +51,9 @@ Public Class Frm_Soft_Agg
             Tim_Prb.Enabled = False
             sChemin.Close()
             fsFichier.Close()
+            End Using
+            End Using
+            End Using
 
             myWebResponse = Nothing
             wRemote = Nothing
@@ -117,6 +121,7 @@ Public Class Frm_Soft_Agg
             Dim X_Brush As Drawing.Drawing2D.LinearGradientBrush
             X_Brush = New Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_Color_01, X_Color_02)
             e.Graphics.FillRectangle(X_Brush, 0, 0, Me.Width, Me.Height)
+            X_Brush.Dispose()
         End If
     End Sub
 
@@ -127,6 +132,10 @@ Public Class Frm_Soft_Agg
         Leggo_File_Soft()
         X_Agg_Str = Split(X_Line, "<")
         X_File_Num = UBound(X_Agg_Str)
+        If X_File_Num < 1 OrElse Not IsNumeric(X_Agg_Str(0)) Then
+            X_Agg_Disp_S = False
+            Exit Sub
+        End If
         X_File_Name = X_Agg_Str(1)
         'Cerchiamo aggiornamenti con il numero di versione
         If X_Vers_Cont < CDbl(X_Agg_Str(0)) Then
@@ -154,6 +163,8 @@ Public Class Frm_Soft_Agg
             Dim text As String
             text = leggo.ReadLine
             X_Line = text
+            leggo.Close()
+            wresp.Close()
         Catch ex As Exception
             Rtb_Avvis.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(9 + X_Lang_Value))) & " " & "Db"
         End Try
@@ -181,6 +192,7 @@ Public Class Frm_Soft_Agg
         Prb_Agg.Value = X_Close
 
         If X_Close = 0 Then
+            tim_Close.Enabled = False
             Try
                 Me.Visible = False
                 Dim P1 As Process
@@ -188,9 +200,8 @@ Public Class Frm_Soft_Agg
                 P1.StartInfo = New ProcessStartInfo("Agg_Gen.exe")
                 P1.Start()
             Catch ex As Exception
-
+                MsgBox("Error : " & ex.Message.ToString, MsgBoxStyle.Critical)
             End Try
-            tim_Close.Enabled = False
 
             End
         End If

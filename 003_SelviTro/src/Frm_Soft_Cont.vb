@@ -14,17 +14,18 @@ Public Class Frm_Soft_Cont
     Dim X_File_Num As Integer = 0
     Dim X_Nu As Integer
     Public Function File_Download(ByVal URL_File As String, ByVal X_Per_File As String, ByVal X_Mod_Err As Boolean) As Byte
+        Dim X_Web_Resp As System.Net.HttpWebResponse = Nothing
+        Dim X_Stream As System.IO.Stream = Nothing
+        Dim X_File_Stream As System.IO.FileStream = Nothing
         Try
             'Veloce Ma No Login
             Dim X_Web_Req As System.Net.HttpWebRequest
-            Dim X_Web_Resp As System.Net.HttpWebResponse
-            Dim X_Stream As System.IO.Stream
 
             X_Web_Req = System.Net.HttpWebRequest.Create(URL_File)
             X_Web_Resp = X_Web_Req.GetResponse()
             X_Stream = X_Web_Resp.GetResponseStream
 
-            Dim X_File_Stream As New System.IO.FileStream(X_Per_File, System.IO.FileMode.Create)
+            X_File_Stream = New System.IO.FileStream(X_Per_File, System.IO.FileMode.Create)
             Dim X_Buffer(8196) As Byte
             Dim X_Letti As Long = X_Stream.Read(X_Buffer, 0, X_Buffer.Length)
             Tim_Prb.Enabled = True
@@ -41,13 +42,17 @@ Public Class Frm_Soft_Cont
             Tim_Prb.Enabled = False
             X_Stream.Close()
             X_File_Stream.Close()
-            X_Web_Resp = Nothing
+            X_Web_Resp.Close()
             X_Web_Req = Nothing
         Catch EX As Exception
             If X_Mod_Err Then
                 MsgBox("Error :" & EX.Message)
             End If
             Return 1
+        Finally
+            If X_File_Stream IsNot Nothing Then X_File_Stream.Close()
+            If X_Stream IsNot Nothing Then X_Stream.Close()
+            If X_Web_Resp IsNot Nothing Then X_Web_Resp.Close()
         End Try
         Return 0
     End Function
@@ -209,6 +214,10 @@ Public Class Frm_Soft_Cont
         Leggo_File_Soft()
         X_Agg_Str = Split(X_Line, "<")
         X_File_Num = UBound(X_Agg_Str)
+        If X_File_Num < 1 Then
+            X_Agg_Disp_S = False
+            Exit Sub
+        End If
         X_File_Name = X_Agg_Str(1)
         If X_Vers_Cont < CDbl(X_Agg_Str(0)) Then
             X_Agg_Disp_S = True 'se è True c'è aggiornamento
@@ -232,6 +241,8 @@ Public Class Frm_Soft_Cont
             Dim X_Reader As New IO.StreamReader(X_Stre)
 
             X_Line = X_Reader.ReadLine
+            X_Reader.Close()
+            X_Resp.Close()
         Catch ex As Exception
             Rtb_Avvis.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(9 + X_Lang_Value))) & " Db"
 
@@ -243,15 +254,15 @@ Public Class Frm_Soft_Cont
 
         Prb_Agg.Value = X_Close
         If X_Close = 0 Then 'Esce x Riavvio Programma
+            tim_Close.Enabled = False
             Try
                 Me.Visible = False
                 Dim newProcess As New Process
                 newProcess.StartInfo = New ProcessStartInfo("Agg_Gen.exe")
                 newProcess.Start()
             Catch ex As Exception
-
+                MsgBox("Error : " & ex.Message.ToString, MsgBoxStyle.Critical)
             End Try
-            tim_Close.Enabled = False
             End
         End If
     End Sub
@@ -269,10 +280,19 @@ Public Class Frm_Soft_Cont
             Rtb_Avvis.AppendText(Environment.NewLine)
             Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(241 + X_Lang_Value))))
             Allinea_Text()
+            X_Error = False
             File_Unzip()
             Application.DoEvents()
-            Tim_Rit_1.Enabled = True
+            If X_Error Then
+                Btn_Esci.Enabled = True
+                Btn_Esegui.Enabled = True
+            Else
+                Tim_Rit_1.Enabled = True
+            End If
         Else
+            Tim_Prb.Enabled = False
+            Btn_Esci.Enabled = True
+            Btn_Esegui.Enabled = True
             MsgBox("ERROR Download Zip File")
 
         End If

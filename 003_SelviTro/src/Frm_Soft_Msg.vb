@@ -37,9 +37,9 @@ Public Class Frm_Soft_Msg
         ' Resource keys are "String" plus a base number plus X_Lang_Value. With an offset of 2,
         ' 228 gives "String230". Trim removes the leading space that Str adds.
         X_Mess = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(228 + X_Lang_Value))) & vbCr & My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(161 + X_Lang_Value))) & " Software " & X_Vers_Num
+        Rtb_Avvis.Text = X_Mess
         Allinea_Text()
         tim_Close.Enabled = True
-        Rtb_Avvis.Text = X_Mess
     End Sub
 
     Private Sub Frm_Soft_Msg_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
@@ -49,8 +49,9 @@ Public Class Frm_Soft_Msg
     Private Sub Frm_Soft_Msg_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
         If X_Color = True Then
-            Dim glb As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.Yellow, Color.Red)
-            e.Graphics.FillRectangle(glb, 0, 0, Me.Width, Me.Height)
+            Using glb As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.Yellow, Color.Red)
+                e.Graphics.FillRectangle(glb, 0, 0, Me.Width, Me.Height)
+            End Using
         End If
 
     End Sub

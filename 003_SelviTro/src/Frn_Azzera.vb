@@ -45,8 +45,9 @@ Public Class Frn_Azzera
 
 
         If X_Color = True Then
-            Dim glb As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.Orange, Color.Yellow)
-            e.Graphics.FillRectangle(glb, 0, 0, Me.Width, Me.Height)
+            Using glb As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Color.Orange, Color.Yellow)
+                e.Graphics.FillRectangle(glb, 0, 0, Me.Width, Me.Height)
+            End Using
         End If
 
 

@@ -48,6 +48,8 @@ Module HamQ
             End If
 
         Catch ex As Exception
+            If X_Strm IsNot Nothing Then X_Strm.Close()
+            If X_Web_Client IsNot Nothing Then X_Web_Client.Dispose()
             X_Err_HamQ = True
             X_Err_St_HamQ = My.Resources.ResourceManager.GetString("String" & Trim$(Str$(118 + X_Lang_Value)))
             Exit Sub
@@ -102,6 +104,8 @@ Module HamQ
             X_Error = False
 
         Catch ex As Exception
+            If X_Strm IsNot Nothing Then X_Strm.Close()
+            If X_Web_Client IsNot Nothing Then X_Web_Client.Dispose()
             X_Err_HamQ = True
             X_Err_St_HamQ = My.Resources.ResourceManager.GetString("String" & Trim$(Str$(118 + X_Lang_Value)))
             Exit Sub

@@ -33,6 +33,8 @@ Module Mod_Agg
             X_Agg(6) = X_dr("AGG_FIRST_YEAR").ToString()
 
         End While
+        X_dr.Close()
+        X_Cmd.Dispose()
 
         ' Example: AGG_LOG "3" and AGG_BOOK "7" give X_Agg_Num "3-7".
         X_Agg_Num = X_Agg(0) & "-" & X_Agg(2)

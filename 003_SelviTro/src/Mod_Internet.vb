@@ -4,6 +4,8 @@ Module Mod_Internet
 			IF My.Computer.Network.IsAvailable Then		'se il computer è in rete
 				If My.Computer.Network.Ping("www.award-site.example") Then			'se il sito è online
 					X_Internet = True
+				Else
+					X_Internet = False
 				End If
 			Else
 				X_Internet = False

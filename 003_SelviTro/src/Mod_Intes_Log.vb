@@ -21,7 +21,7 @@ Module Mod_Intes_Log
 				X_Line(8) = " "			'riga bianca
 
 				X_Tw = File.CreateText(X_Percorso)
-				For Fld As Integer = 0 To 7
+				For Fld As Integer = 0 To 8
 					'Scrive un campo del file
 					X_Tw.WriteLine(X_Line(Fld))
 				Next

@@ -120,7 +120,7 @@ Module Mod_Latitud
         X_Nord = False
     End Select
 
-    X_Mi = Split(CStr(X_Lat(2)), ",")
+    X_Mi = Split(CStr(X_Lat(2)), System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
     If X_Mi(1).Length = 1 Then X_Mi(1) = X_Mi(1) & "0"
 
     X_Latitud = CStr(X_Lat(0)) & "°" & X_Mi(0) & "'" & X_Mi(1) & "''"

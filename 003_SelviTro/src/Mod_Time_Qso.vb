@@ -34,6 +34,8 @@ Module Mod_Time_Qso
             X_T_In = LeggoRec("X_Tmin").ToString
 
         Loop
+        LeggoRec.Close()
+        X_Cmd_C.Dispose()
 
         X_SSql = "SELECT MAX(LOG_T_IN) AS X_Tmax" & _
                 " FROM LOG_ATT WHERE LOG_QSO_ANN = 'N' AND LOG_DAY_CODE = @Day_Code"
@@ -49,6 +51,8 @@ Module Mod_Time_Qso
         Do While LeggoRec_H.Read 'CICLO DI LETTURA
             X_T_Out = LeggoRec_H("X_Tmax").ToString
         Loop
+        LeggoRec_H.Close()
+        X_Cmd_C.Dispose()
 
         ' An aggregate over no matching rows still returns one NULL row. ToString turns that NULL
         ' into an empty string, so the defaults set above are restored here.
@@ -191,6 +195,8 @@ Module Mod_Time_Qso
             End If
 
         Loop
+        LeggoRec_D.Close()
+        X_Cmd_C.Dispose()
         If X_Day > X_Sc Then
             Return True
         Else

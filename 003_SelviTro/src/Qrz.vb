@@ -49,6 +49,9 @@ Module Qrz
         Catch ex As Exception
             X_Err_Qrz = True
             X_Err_St_Qrz = My.Resources.ResourceManager.GetString("String" & Trim(Str(114 + X_Lang_Value)))
+        Finally
+            If X_Strm IsNot Nothing Then X_Strm.Close()
+            If X_Web_Client IsNot Nothing Then X_Web_Client.Dispose()
         End Try
     End Sub
 
@@ -98,6 +101,8 @@ Module Qrz
         Catch ex As Exception
             X_Err_Qrz = True
             X_Err_St_Qrz = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(136 + X_Lang_Value)))
+        Finally
+            If X_Strm IsNot Nothing Then X_Strm.Close()
         End Try
     End Sub
 End Module

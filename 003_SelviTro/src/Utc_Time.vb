@@ -13,13 +13,13 @@ Module Utc_Time
 
         data = DateTime.UtcNow
 
-        X_Year = DateTime.UtcNow.Year
-        X_Month = DateTime.UtcNow.Month
-        X_Day = DateTime.UtcNow.Day
-        X_Day_Num = DateTime.UtcNow.DayOfYear
-        X_Ora = DateTime.UtcNow.Hour
-        X_Minut = DateTime.UtcNow.Minute
-        X_Second = DateTime.UtcNow.Second
+        X_Year = data.Year
+        X_Month = data.Month
+        X_Day = data.Day
+        X_Day_Num = data.DayOfYear
+        X_Ora = data.Hour
+        X_Minut = data.Minute
+        X_Second = data.Second
 
         X_Data_Utc = Format(data, "dd MM yyyy")
         ' Spaces are used in the format and swapped afterwards, so the separator is always a

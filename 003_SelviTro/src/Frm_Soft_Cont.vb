@@ -121,6 +121,7 @@ Public Class Frm_Soft_Cont
             Dim X_Col_Bass As Color = Color.Red
             Dim X_Pnd_Bk As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_Col_Belg, X_Col_Bass)
             e.Graphics.FillRectangle(X_Pnd_Bk, 0, 0, Me.Width, Me.Height)
+            X_Pnd_Bk.Dispose()
         End If
     End Sub
     Private Sub Frm_Soft_Cont_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged

@@ -72,6 +72,7 @@ Partial Public Class Frm_Exp_Log
 
             lgbr = New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), c1, c2)
             e.Graphics.FillRectangle(lgbr, 0, 0, Me.Width, Me.Height)
+            lgbr.Dispose()
 
         End If
 

@@ -125,6 +125,7 @@ Public Class Frm_Imp_Log
             Dim X_2 As Color = Color.Red
             Dim X_Lg As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), X_1, X_2)
             e.Graphics.FillRectangle(X_Lg, 0, 0, Me.Width, Me.Height)
+            X_Lg.Dispose()
         End If
     End Sub
 

@@ -168,6 +168,7 @@ Partial Public Class Frm_Log_Hunt
                                                               X_Color1,
                                                               X_Color2)
             e.Graphics.FillRectangle(col_Back, 0, 0, Me.Width, Me.Height)
+            col_Back.Dispose()
         End If
     End Sub
 

@@ -114,6 +114,7 @@ Public Class Frm_Log_Mod
             Dim c2 As Color = Color.Red
             Dim linGrBrush As New Drawing2D.LinearGradientBrush(pt1, pt2, c1, c2)
             e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            linGrBrush.Dispose()
         End If
 
     End Sub

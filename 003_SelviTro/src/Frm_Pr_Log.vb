@@ -144,6 +144,7 @@ Public Class Frm_Pr_Log
                  New Point(0, Me.Height), _
                  c1, c2)
          e.Graphics.FillRectangle(br, 0, 0, Me.Width, Me.Height)
+         br.Dispose()
       End If
    End Sub
 

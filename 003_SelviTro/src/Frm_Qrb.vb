@@ -651,6 +651,7 @@ Public Class Frm_Qrb
                X_Col_2)                     ' Secondo Colore 
 
             e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            linGrBrush.Dispose()
 
         End If
 

@@ -97,6 +97,7 @@ Public Class Frm_Regist
             Dim linGrBrush As New LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), x_clr_1, x_clr_2)
 
             e.Graphics.FillRectangle(linGrBrush, 0, 0, Me.Width, Me.Height)
+            linGrBrush.Dispose()
 
         End If
 

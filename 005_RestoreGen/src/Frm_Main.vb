@@ -56,6 +56,7 @@ Public Class Frm_Main
             col_1, col_2)
 
         e.Graphics.FillRectangle(X1, 0, 0, Me.Width, Me.Height)
+        X1.Dispose()
     End Sub
 
     Private Sub Frm_Main_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged

@@ -797,6 +797,7 @@ Public Class Frm_Imp_Log
             X_Pos_Form_X = CInt((X_Read("POS_X")).ToString)
             X_Pos_Form_Y = CInt((X_Read("POS_Y")).ToString)
         End While
+        X_Read.Close()
         '
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
         '

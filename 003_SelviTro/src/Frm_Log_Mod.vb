@@ -314,6 +314,7 @@ Public Class Frm_Log_Mod
             X_Pos_Form_X = X_Read("POS_X").ToString
             X_Pos_Form_Y = X_Read("POS_Y").ToString
         End While
+        X_Read.Close()
 
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 

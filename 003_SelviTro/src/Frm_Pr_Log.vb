@@ -269,6 +269,7 @@ Public Class Frm_Pr_Log
          X_Pos_Form_Y = Row.Item("POS_Y").ToString
 
       End While
+      Row.Close()
       Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
    End Sub
 

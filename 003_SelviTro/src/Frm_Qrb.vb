@@ -745,6 +745,7 @@ Public Class Frm_Qrb
             X_Pos_Form_X = (X_Reader("POS_X").ToString())
             X_Pos_Form_Y = (X_Reader("POS_Y").ToString())
         End While
+        X_Reader.Close()
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
     End Sub
     Private Sub Salva_Pos()

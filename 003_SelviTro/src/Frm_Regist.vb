@@ -468,6 +468,7 @@ Public Class Frm_Regist
             X_Pos_Form_Y = (Rgen("POS_Y").ToString)
 
         End While
+        Rgen.Close()
 
         Me.Location = New Point(X_Pos_Form_X, X_Pos_Form_Y)
 

@@ -369,10 +369,10 @@ Partial Public Class Frm_Crea_Log
         X_Log_Cer = Trim(txt_Find_L.Text)
         X_Return = Trim(txt_Find_L.Text)
 
-        If (txt_Find_L.TextLength = 1) Then
+        If (X_Return.Length <= 1) Then
             X_Last_Char = Trim(txt_Find_L.Text)
         Else
-            X_Char_Pos = txt_Find_L.TextLength - 1
+            X_Char_Pos = X_Return.Length - 1
             X_Last_Char = X_Return.Substring(X_Char_Pos, 1)
         End If
 

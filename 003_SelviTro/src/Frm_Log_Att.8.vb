@@ -413,10 +413,10 @@ Partial Public Class Frm_Log_Att
 
         If txt_Rice.TextLength > 0 Then
             X_Val_Str = Trim(txt_Rice.Text)
-            If txt_Rice.TextLength = 1 Then
+            If X_Val_Str.Length <= 1 Then
                 X_Last_Char = Trim(txt_Rice.Text)
             Else
-                X_Last = txt_Rice.TextLength - 1
+                X_Last = X_Val_Str.Length - 1
                 ' Example: for "AB1/P" the length is 5, X_Last is 4 and X_Last_Char is "P".
                 X_Last_Char = X_Val_Str.Substring(X_Last, 1)
             End If

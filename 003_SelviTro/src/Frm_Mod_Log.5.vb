@@ -660,10 +660,10 @@ Partial Public Class Frm_Mod_Log
             Dim X_Rice_Val As String = Trim(txt_Rice.Text)
             Dim Idx_Last As Integer
 
-            If txt_Rice.TextLength = 1 Then
+            If X_Rice_Val.Length <= 1 Then
                 X_Last_Char = Trim(txt_Rice.Text)
             Else
-                Idx_Last = txt_Rice.TextLength - 1
+                Idx_Last = X_Rice_Val.Length - 1
                 X_Last_Char = X_Rice_Val.Substring(Idx_Last, 1) 'Rileva Ultimo Carattere.
             End If
 

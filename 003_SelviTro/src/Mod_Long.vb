@@ -125,9 +125,8 @@ Module Mod_Long
 
         If X_Neg_East Then X_Neg_East = False
 
-        ' Splitting on a comma assumes the current culture writes decimals with a comma. With a
-        ' point there is no second element and the next line throws.
-        X_App_S = Split(X_App(2), ",")
+        ' Splits on the decimal separator of the current culture, which writes X_App(2).
+        X_App_S = Split(CStr(X_App(2)), System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         ' Pads the single decimal digit, so "JN45C" prints as 8°12'30''.
         If X_App_S(1).Length = 1 Then X_App_S(1) = X_App_S(1) + "0"
 

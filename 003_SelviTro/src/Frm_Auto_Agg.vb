@@ -265,7 +265,7 @@ Public Class Frm_Auto_Agg
         While (files IsNot Nothing)
             files = reader.ReadLine()
             If (files IsNot Nothing) Then
-                X_Stringa_Suddivisa = Split(files, "<")
+                X_Stringa_Suddivisa = Split(files, "<", 2)
                 X_Lung = UBound(X_Stringa_Suddivisa)
                 For i = 0 To X_Lung
 
@@ -341,6 +341,8 @@ Public Class Frm_Auto_Agg
             Dim files As String
             files = reader.ReadLine
             X_Agg_Str(1) = files
+            reader.Close()
+            myWebResponse.Close()
         Catch ex As Exception
             Rtb_Avvis.AppendText(Environment.NewLine)
             Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(9 + X_Lang_Value))) + "Book")
@@ -372,6 +374,7 @@ Public Class Frm_Auto_Agg
 
         myWebRequest = HttpWebRequest.Create(X_Url)
         myWebResponse = myWebRequest.GetResponse()
+        Try
         receiveStream = myWebResponse.GetResponseStream()
         reader = New StreamReader(receiveStream)
         Dim files As String
@@ -382,7 +385,7 @@ Public Class Frm_Auto_Agg
         While (files IsNot Nothing)
             files = reader.ReadLine()
             If (files IsNot Nothing) Then
-                X_Stringa_Suddivisa = Split(files, "<")
+                X_Stringa_Suddivisa = Split(files, "<", 2)
                 X_Lung = UBound(X_Stringa_Suddivisa)
                 For i = 0 To X_Lung
 
@@ -390,6 +393,8 @@ Public Class Frm_Auto_Agg
 
                 Next
 
+            Else
+                Exit While
             End If
 
             Select Case X_Stringa_Suddivisa(0)
@@ -434,7 +439,9 @@ Public Class Frm_Auto_Agg
         End While
         Application.DoEvents()
 
-        myWebResponse.Close()
+        Finally
+            myWebResponse.Close()
+        End Try
         Rtb_Aggio.AppendText(X_Sc + X_Imp_Data(23) + " " + My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(240 + X_Lang_Value))) + Environment.NewLine)
 
         Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(175 + X_Lang_Value))) + " " + My.Resources.Resources.ResourceManager.GetString("String" + Trim(Str(176 + X_Lang_Value))))

@@ -266,11 +266,19 @@ Public Class Frm_Soft_Agg
             Rtb_Avvis.AppendText(Environment.NewLine)
             Rtb_Avvis.AppendText(My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(241 + X_Lang_Value))))
             Allinea_Text()
-
+            X_Error = False
             File_Unzip()
             Application.DoEvents()
-            Tim_Rit_1.Enabled = True
+            If X_Error Then
+                Btn_Esci.Enabled = True
+                Btn_Esegui.Enabled = True
+            Else
+                Tim_Rit_1.Enabled = True
+            End If
         Else
+            Tim_Prb.Enabled = False
+            Btn_Esci.Enabled = True
+            Btn_Esegui.Enabled = True
             MsgBox("ERROR Download Zip File", MsgBoxStyle.OkOnly)
         End If
     End Sub

@@ -430,6 +430,7 @@ Partial Public Class Frm_Crea_Log
             cmb_Band.Items.Add(X_Read.Item("BANDA").ToString)
             cmb_Band_Hu.Items.Add(X_Read.Item("BANDA").ToString)
         Loop
+        X_Read.Close()
     End Sub
 
     Private Sub Carica_Cmb_Mo()
@@ -450,6 +451,7 @@ Partial Public Class Frm_Crea_Log
             cmb_Mod.Items.Add(X_Read.Item("MODE").ToString)
             cmb_Mod_Hu.Items.Add(X_Read.Item("MODE").ToString)
         Loop
+        X_Read.Close()
     End Sub
 
     Private Sub Conta_Log()

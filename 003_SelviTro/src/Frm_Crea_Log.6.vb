@@ -43,6 +43,7 @@ Partial Public Class Frm_Crea_Log
 
             X_Error = False
         End While
+        Dbc_Log_At.Close()
         If X_Error = False Then
             Lbl_Log_Ope.Text = X_Log_Us(0)
             Lbl_Gen_La.Text = X_Log_Us(1)
@@ -149,6 +150,7 @@ Partial Public Class Frm_Crea_Log
 
             X_Error = False
         End While
+        Dbc_Log_Hu.Close()
         If X_Error = True Then
             lbl_Avv_At.Text = ""   '  Messaggio
 
@@ -209,6 +211,7 @@ Partial Public Class Frm_Crea_Log
         While Dbc_Att.Read
             X_Error = True
         End While
+        Dbc_Att.Close()
     End Sub
     ''' <summary>
     ''' Checks run in a fixed order and stop at the first failure. X_Err_Num then tells which one

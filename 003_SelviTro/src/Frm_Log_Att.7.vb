@@ -371,6 +371,7 @@ Partial Public Class Frm_Log_Att
         Do While X_Cmd_Read.Read
             txt_FM.Text = X_Cmd_Read("GEN_COD").ToString
         Loop
+        X_Cmd_Read.Close()
 
         If X_Err_HamQ Then
             lbl_Avvisa.ForeColor = Color.Red
@@ -470,6 +471,7 @@ Partial Public Class Frm_Log_Att
         Do While X_Cmd_Read.Read
             txt_FM.Text = X_Cmd_Read("GEN_COD").ToString
         Loop
+        X_Cmd_Read.Close()
 
         ' Unlike the HamQTH path, Tim_Rit1 is restarted here whether or not the lookup reported an
         ' error.

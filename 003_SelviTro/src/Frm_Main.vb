@@ -463,6 +463,7 @@ Public Class Frm_Main
         While X_Read.Read
             X_First_Year = (X_Read("AGG_FIRST_YEAR").ToString)
         End While
+        X_Read.Close()
 
 
         If X_First_Year = X_Year Then

@@ -62,6 +62,7 @@ Partial Public Class Frm_Mod_Log
             Do While Ric_Dxb_Name.Read
                 Cmb_Coun.Items.Add(Ric_Dxb_Name("NAME").ToString)
             Loop
+            Ric_Dxb_Name.Close()
             If Cmb_Coun.Items.Count > 0 Then Exit For
         Next
     End Sub

@@ -150,6 +150,7 @@ Partial Public Class Frm_Mod_Log_Hu
             X_Qrg_End = Ric.Item("BAND_OUT").ToString
 
         Loop
+        Ric.Close()
 
         Cmb_Mhz.Items.Clear()
         ' Equal start and end MHz give a single entry. Otherwise both values must convert with

@@ -229,6 +229,7 @@ Partial Public Class Frm_Mod_Log_Hu
         While X_Rec_Tab_Mode.Read
             cmb_Mod_Hu.Items.Add(X_Rec_Tab_Mode("MODE").ToString)
         End While
+        X_Rec_Tab_Mode.Close()
         cmb_Banda.Items.Clear()
         Crea_Sql(6)
         X_Cmd_C = New SqlCeCommand(X_Sql(6), X_Con_Dbg)
@@ -239,6 +240,7 @@ Partial Public Class Frm_Mod_Log_Hu
         While X_Rec_Tab_Band.Read
             cmb_Banda.Items.Add(X_Rec_Tab_Band("BANDA").ToString)
         End While
+        X_Rec_Tab_Band.Close()
     End Sub
 
     ''' <summary>

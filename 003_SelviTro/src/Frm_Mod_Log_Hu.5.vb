@@ -319,6 +319,7 @@ Partial Public Class Frm_Mod_Log_Hu
         While X_Reader.Read
             X_Cod_Point = CInt(X_Reader("CODE_ATTIV").ToString)
         End While
+        X_Reader.Close()
         Carica_Punti()
     End Sub
 
@@ -341,6 +342,7 @@ Partial Public Class Frm_Mod_Log_Hu
         While X_Reader.Read
             X_Tot = X_Reader("X_Tot").ToString
         End While
+        X_Reader.Close()
         If X_Tot = "" Then X_Tot = "0"
         X_Score_Log = X_Tot
         Lbl_Scor.Text = X_Tot

@@ -260,6 +260,7 @@ Partial Public Class Frm_Mod_Log_Hu
             X_Coun_Dat(5) = X_Reader("FLAG").ToString
             X_Coun_Dat(6) = X_Reader("STATE").ToString
         End While
+        X_Reader.Close()
         X_Tip = X_Coun_Dat(5)
         Txt_Sta.Text = X_Coun_Dat(6)
         Lbl_Flag.Text = X_Tip

@@ -359,6 +359,33 @@ Public Class Log_Test
     End Sub
 
     <Fact>
+    Public Sub Attivatore_Chiamata_Con_Prefisso_E_Suffisso_Trovata_Nel_Log_E_Nella_Modifica()
+        Prepara(1)
+        Esegui_In("Book_1", "INSERT INTO DIR_HUNT (CALL,OPER,GEN_MF,INDIR,COUNTRY,FLAG_COD,LOCATOR,CITY,STATE,ANNUL,SECTOR) VALUES " &
+                  "('I1ABC','BIANCHI','O','Via Po','Italy','_248','JN45AA','Torino','Piemonte','N','Cac')")
+        Qso_Attivatore("I1XYZ", 1, "SSB")
+        Esegui("UPDATE ELEN_LOG SET LOG_PROG = 2 WHERE LOG_IN_USO = 'Y'")
+        Frm_Main.Legge_Log_In_Uso()
+        Try
+            Frm_Log_Att.Show() : Attendi(200)
+            Digita(Frm_Log_Att.txt_Rice, "f/i1abc/p")
+            Tasto(Frm_Log_Att.txt_Rice, ChrW(13))
+            Dim X_Visto As String = Frm_Log_Att.txt_Oper.Text & "|" & Frm_Log_Att.Btn_Insert.Visible
+            Frm_Log_Att.btn_Clea.PerformClick()
+            Clic_Riga(Frm_Log_Att.Dgv_Log_A, 0)
+            Nel_Dialogo(Sub() Frm_Log_Att.Btn_Modi.PerformClick(),
+                        Sub()
+                            Digita(Frm_Mod_Log.txt_Rice, "f/i1abc/p")
+                            Tasto(Frm_Mod_Log.txt_Rice, ChrW(13))
+                            X_Visto &= "|" & Frm_Mod_Log.txt_Oper.Text & "|" & Frm_Mod_Log.btn_Sav.Enabled
+                        End Sub)
+            Assert.Equal("BIANCHI|False|BIANCHI|True", X_Visto)
+        Finally
+            Chiudi()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Rilevamento_Da_JN45_A_Ovest_Circa_270()
         Frm_Qrb.Txt_Loc_1.Text = "JN45AA"
         Frm_Qrb.Txt_Loc_2.Text = "JN25AA"
@@ -397,6 +424,10 @@ Public Class Log_Test
             ' Leading zero, a slash first, symbols, a double slash and a third slash are refused.
             Digita(Frm_Log_Hunt.txt_Cerc_Hu, "0/f-//ik0abc/p/x")
             Assert.Equal("F/IK0ABC/PX", Frm_Log_Hunt.txt_Cerc_Hu.Text)
+            ' A call pasted with a space after it is found as typed.
+            Frm_Log_Hunt.txt_Cerc_Hu.Text = "IK0ABC "
+            Tasto(Frm_Log_Hunt.txt_Cerc_Hu, ChrW(13))
+            Assert.Equal("ROSSI", Frm_Log_Hunt.txt_Ope_Hu.Text)
         Finally
             Chiudi()
         End Try

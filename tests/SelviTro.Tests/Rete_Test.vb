@@ -93,6 +93,9 @@ Public Class Rete_Test
         Dim X_Sito As String = Path.Combine(Path.GetTempPath, "Sito_" & Guid.NewGuid.ToString("N"))
         My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sito"), X_Sito)
         File.WriteAllText(Path.Combine(X_Sito, "agg", "Agg_Db.txt"), "0<0<0<0<2027")
+        ' A statement that holds the separator itself, as a comparison does.
+        Dim X_Dat As String = Path.Combine(X_Sito, "agg", "Agg_Fi_Ye_2027.dat")
+        File.WriteAllText(X_Dat, File.ReadAllText(X_Dat).Replace("END_AGG", "NO_STR<UPDATE DIR_ATT SET CODE_POINT = 9 WHERE CODE_POINT < 4" & vbCrLf & "END_AGG"))
         Dim X_Porta As Integer = Porta_Libera()
         Dim X_Sito_27 As HttpListener = AwardSite.Mod_Sito.Avvia(X_Porta, X_Sito)
         Try
@@ -114,6 +117,7 @@ Public Class Rete_Test
         Assert.Empty(Prova_Db.Messaggi)
         Assert.Equal("2027|2027|0|2027", Valore("SELECT AGG_FIRST_YEAR || '|' || AGG_L_YEA || '|' || AGG_LOG || '|' || SYSAREX_YEAR FROM TAB_AGG, IMPOST_GEN"))
         Assert.Equal("2", Valore("SELECT COUNT(*) FROM DIR_ATT WHERE YEAR_ABIL = 2027 AND CALL IN ('II4SLV', 'IQ2TRV')"))
+        Assert.Equal("5|9", Valore("SELECT GROUP_CONCAT(CODE_POINT, '|') FROM (SELECT CODE_POINT FROM DIR_ATT WHERE YEAR_ABIL = 2027 ORDER BY CALL)"))
     End Sub
 
     <Fact>

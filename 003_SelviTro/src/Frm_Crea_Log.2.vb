@@ -8,6 +8,7 @@ Partial Public Class Frm_Crea_Log
 
         ' The position is saved before Dispose, while the form still exists.
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 

@@ -6,6 +6,7 @@ Partial Public Class Frm_Exp_Log
 
         ' The position is saved before Dispose, while the form still holds its final location.
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 

@@ -70,6 +70,7 @@ Public Class Frm_Imp_Log
     Private Sub Frm_Imp_Log_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The position is saved on FormClosed, which only follows a close allowed by X_Esci.
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 

@@ -10,6 +10,7 @@ Partial Public Class Frm_Log_Att
     Private Sub Frm_Log_Att_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
 
     End Sub

@@ -7,6 +7,7 @@ Partial Public Class Frm_Log_Hunt
 
         ' The position is saved and the suggestion window is closed before this form is disposed.
         Salva_Pos()
+        X_Con_Dbl.Dispose()
         If X_Sugg_Call Then Frm_Call_Sugg.Btn_Close_Click(sender, e)
         Dispose()
 

@@ -38,6 +38,7 @@ Public Class Frm_Log_Mod
 
     Private Sub Frm_Log_Mod_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 

@@ -5,6 +5,7 @@ Partial Public Class Frm_Opt_Gen
         ' Stores the last position caught in LocationChanged under X_Form_Num before the form is
         ' disposed.
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
 

@@ -74,6 +74,7 @@ Public Class Frm_Pr_Log
    Private Sub Frm_Pr_Log_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
       Salva_Pos()
+      X_Con_Dbg.Dispose()
       Me.Dispose()
 
    End Sub

@@ -607,6 +607,7 @@ Public Class Frm_Qrb
     ''' </summary>
     Private Sub Frm_Qrb_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Salva_Pos()
+        X_Con_Dbg.Dispose()
         Me.Dispose()
     End Sub
     Private Sub Frm_Qrb_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

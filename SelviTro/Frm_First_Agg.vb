@@ -68,7 +68,6 @@ Public Class Frm_First_Agg
             Prb_Agg.Value = 0
             streamSorgente.Close()
             streamDestinazione.Close()
-            rispostaSorgente.Close()
             richiestaSorgente = Nothing
         Catch ex As Exception
             If Modalita_Errore = True Then MsgBox("Error :" & ex.Message)

@@ -42,7 +42,6 @@ Public Class Frm_Soft_Cont
             Tim_Prb.Enabled = False
             X_Stream.Close()
             X_File_Stream.Close()
-            X_Web_Resp.Close()
             X_Web_Req = Nothing
         Catch EX As Exception
             If X_Mod_Err Then

@@ -290,7 +290,7 @@ Partial Public Class Frm_Exp_Log
 
     ''' <summary>
     ''' Rdb_Exc leaves X_Expo_Value unchanged, and only the choice of Rdb_Exc_Rid or Rdb_Exc_Comp
-    ''' inside Pan_Exc sets it.
+    ''' inside Pan_Exc sets it and enables the export again.
     ''' </summary>
     Private Sub Rdb_Exc_CheckedChanged(sender As Object, e As EventArgs) Handles Rdb_Exc.CheckedChanged
 
@@ -301,8 +301,10 @@ Partial Public Class Frm_Exp_Log
             Pan_Sel_Adi.Visible = False
             Pan_Adi_G.Visible = False
             Pan_Exc.Visible = True
-            btn_Exp.Enabled = True
-            btn_Perc.Enabled = True
+            Rdb_Exc_Rid.Checked = False
+            Rdb_Exc_Comp.Checked = False
+            btn_Exp.Enabled = False
+            btn_Perc.Enabled = False
             Allinea_Text()
 
         End If

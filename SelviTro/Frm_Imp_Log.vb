@@ -205,6 +205,8 @@ Public Class Frm_Imp_Log
                 ' This must run before Controllo_Imp, because the name lookup in Crea_Sql(2) uses
                 ' X_Lin_Int(16), which is filled here.
                 Legge_Int_Log_Imp()
+                ' A header that could not be read stops the import before any row is written.
+                If X_Error = True Then Exit Sub
                 X_Tip_Imp = CInt(X_Lin_Int(7))
                 '
                 If X_Sost = False Then
@@ -363,6 +365,9 @@ Public Class Frm_Imp_Log
             Pan_Sc.Enabled = True
             Rdb_No_S.Checked = False
             Rdb_Sost.Checked = False
+            ' With neither button chosen the import keeps the existing log, whatever the last
+            ' import did.
+            X_Sost = False
             X_Imp_Type = 0
             btn_Perc.Enabled = True
             Rtb_Imp.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(331 + X_Lang_Value)))
@@ -915,7 +920,7 @@ Public Class Frm_Imp_Log
     ''' Reads the transfer file header. Every line up to the line "LOG" is shown numbered in Rtb_Imp
     ''' and stored in X_Lin_Int under its line number. For a line with a colon, only the text
     ''' between the first and second colon is kept, so "NAME:ABC" stores "ABC" and "A:B:C" stores
-    ''' "B". A line without a colon is stored whole.
+    ''' "B". A line without a colon is stored whole. A read that fails is shown and sets X_Error.
     ''' </summary>
     Private Sub Legge_Int_Log_Imp()
         Dim X_Num_Row As Integer = 0
@@ -933,6 +938,7 @@ Public Class Frm_Imp_Log
         X_Num_Col = 0
         '
         Dim X_Stringa As String = ""
+        X_Error = False
         Try
             Using X_Sr As New System.IO.StreamReader(X_File)
                 Dim X_Row As String
@@ -968,6 +974,8 @@ Public Class Frm_Imp_Log
                 Loop Until (X_Row Is Nothing)
             End Using
         Catch ex As Exception
+            MsgBox("Error : " & ex.Message.ToString, MsgBoxStyle.Critical)
+            X_Error = True
         End Try
     End Sub
 
@@ -1028,8 +1036,8 @@ Public Class Frm_Imp_Log
         Allinea_Text()
         '
         Try
-            ' Any exception, from a short line or a failing insert, leaves the loop. Rows inserted
-            ' before it stay in LOG_ATT or LOG_HUN.
+            ' Any exception, from a short line or a failing insert, leaves the loop and is shown.
+            ' Rows inserted before it stay in LOG_ATT or LOG_HUN.
             Using X_Sr As New System.IO.StreamReader(X_File)
                 Dim X_Row As String
                 Dim X_St() As String
@@ -1101,6 +1109,7 @@ Public Class Frm_Imp_Log
                 Loop Until (X_Row Is Nothing)
             End Using
         Catch ex As Exception
+            MsgBox("Error : " & ex.Message.ToString, MsgBoxStyle.Critical)
         End Try
     End Sub
 

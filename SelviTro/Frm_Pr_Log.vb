@@ -425,9 +425,9 @@ Public Class Frm_Pr_Log
       Row1 = X_Cmd.ExecuteReader
 
 
-      ' X_SlinB holds six bands in rows 0 to 5; a seventh band group runs past the array bound and
-      ' throws.
-      While Row1.Read
+      ' X_SlinB holds six bands in rows 0 to 5, the six slots of the summary page; further band
+      ' groups are not read.
+      While X_N < 6 AndAlso Row1.Read
          X_SlinB(X_N, 0) = Row1.Item("LOG_BAND").ToString
          X_SlinB(X_N, 1) = Row1.Item("X_TOT").ToString
          X_N += 1
@@ -473,7 +473,7 @@ Public Class Frm_Pr_Log
 
 
       ' Modes have the same six-entry limit.
-      While Row3.Read
+      While X_N < 6 AndAlso Row3.Read
          X_Sline(X_N, 0) = Row3.Item("LOG_MODE").ToString
          X_Sline(X_N, 1) = Row3.Item("X_TOT").ToString
          X_N += 1
@@ -1494,6 +1494,8 @@ Public Class Frm_Pr_Log
             e.Graphics.DrawLine(Pens.Black, 62, X_A, 791, X_A)
             X_Inc += 19
          Next
+         ' The right column's records are printed too, so the next page starts after them.
+         X_Qso_Pm = X_Qso_Pm + X_Lin_Pag
 
          X_Page_Pm = X_Page_Pm + 1
          e.Graphics.DrawString(X_String_Print(5) & " n." & X_Page_Pm, Font6, Brushes.Black, 650, 1100)

@@ -138,6 +138,13 @@ Public Class Gestione_Test
         Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
         Frm_Imp_Log.Btn_Ok.Visible = True
         Frm_Imp_Log.Btn_Ok.PerformClick()
+        ' The next transfer, with neither button chosen, keeps the log that is there.
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Assert.Equal(Color.Yellow, Frm_Imp_Log.Lbl_Avvi.BackColor)
+        Frm_Imp_Log.Btn_Clear.PerformClick()
         Frm_Imp_Log.Btn_End.PerformClick()
 
         Assert.Equal("1", Valore("SELECT COUNT(*) FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
@@ -146,6 +153,38 @@ Public Class Gestione_Test
         ' The replaced log's QSOs are gone, the file's are there once.
         Assert.Equal("2", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7"))
         Assert.Equal(X_Desc, Valore("SELECT LOG_CLASS_DESC FROM ELEN_LOG WHERE LOG_NAME = 'IQ1TST_ATT_F111MN_7.log'"))
+    End Sub
+
+    <Fact>
+    Public Sub Trasferimento_Illeggibile_O_Troncato_Mostra_L_Errore()
+        Prepara(1, 2)
+        Frm_Exp_Log.Show()
+        Frm_Exp_Log.Rdb_Tra.Checked = True
+        Frm_Exp_Log.btn_Exp.PerformClick()
+        Frm_Exp_Log.btn_fine.PerformClick()
+        Dim X_File As String = Path.Combine(X_Dir, "IQ1TST_ATT_F111MN_7.exp")
+        ' A file gone before Ok: no log row is written from an unread header.
+        Frm_Imp_Log.Show()
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "altro.exp")
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Assert.Single(Messaggi, Function(X_M) X_M.StartsWith("Error : "))
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM ELEN_LOG"))
+        Assert.Equal("Y", Valore("SELECT LOG_IN_USO FROM ELEN_LOG"))
+        ' A contact line cut short stops the import, and says so.
+        Dim X_Righe As List(Of String) = File.ReadAllLines(X_File).ToList
+        X_Righe(X_Righe.IndexOf("LOG") + 2) = "2<I7QBX"
+        File.WriteAllLines(X_File, X_Righe)
+        Frm_Imp_Log.Btn_Clear.PerformClick()
+        Frm_Imp_Log.Rdb_Tra.Checked = True
+        Frm_Imp_Log.Rdb_Sost.Checked = True
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Frm_Imp_Log.Btn_End.PerformClick()
+        Assert.Equal(2, Messaggi.Where(Function(X_M) X_M.StartsWith("Error : ")).Count)
+        Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7"))
     End Sub
 
     <Fact>
@@ -275,6 +314,32 @@ Public Class Gestione_Test
         ' The row the page prints for serial 2 is the log's own, not log 8's.
         Frm_Pr_Log.GetType.GetMethod("Legge_Qso", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm_Pr_Log, {0, 2, 0})
         Assert.Equal("I7QBX", X_Str(1))
+        Frm_Pr_Log.btn_Exi.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Stampa_Ridotta_Su_Due_Colonne_Di_150_Qso_In_Sette_Bande()
+        Prepara(1, 0)
+        For X_P As Integer = 1 To 150
+            Qso(1, 7, X_P, "IK2A" & X_P)
+        Next
+        Dim X_Bande() As String = {"160M", "80M", "40M", "30M", "17M", "15M"}
+        For X_B As Integer = 0 To 5
+            Esegui("UPDATE LOG_ATT SET LOG_BAND = @P0 WHERE LOG_QSO_PROG = @P1", X_Bande(X_B), X_B + 1)
+        Next
+        Dim X_Logo As String = Path.Combine(Application.StartupPath, "Stemma_2.png")
+        If Not File.Exists(X_Logo) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Stemma_2.png"), X_Logo)
+        ' Seven bands: the summary keeps the six it has room for.
+        Frm_Pr_Log.Show()
+        Frm_Pr_Log.rdb_Print02.Checked = True
+        Assert.Equal("3", Frm_Pr_Log.lbl_Page.Text)
+        Frm_Pr_Log.print_Dm.PrintController = New Printing.PreviewPrintController
+        Frm_Pr_Log.print_Dm.Print()
+        ' Page 1 holds 1-48 and 49-96, page 2 goes on from 97: its last left row is 144.
+        Dim X_Str() As String = CType(Campo(Frm_Pr_Log, "X_str"), String())
+        Assert.Equal("144", X_Str(0))
+        ' The summary read after the bands is there.
+        Assert.Equal("150", X_Str(42))
         Frm_Pr_Log.btn_Exi.PerformClick()
     End Sub
 
@@ -479,6 +544,8 @@ Public Class Gestione_Test
         Frm_Exp_Log.Btn_Cab_Conf.PerformClick()
         Assert.True(Frm_Exp_Log.Pan_Scl.Enabled)
         Frm_Exp_Log.Rdb_Exc.Checked = True
+        ' Nothing is exported until the spreadsheet's kind is chosen.
+        Assert.False(Frm_Exp_Log.btn_Exp.Enabled)
         Frm_Exp_Log.Rdb_Exc_Rid.Checked = True
         Frm_Exp_Log.btn_Exp.PerformClick()
         Frm_Exp_Log.btn_fine.PerformClick()

@@ -105,6 +105,13 @@ Public Class Gestione_Test
                "'1','','JN45OB','N','N','N',1,'IQ1TST','MARIO','Italy','14.200','" & X_Prog & "'," & X_Year & ",'59','59','FONIA',74,0,248)")
     End Sub
 
+    ''' <summary>The file the user picked in Frm_Imp_Log, then Ok.</summary>
+    Private Shared Sub Importa(X_File As String)
+        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
+        Frm_Imp_Log.Btn_Ok.Visible = True
+        Frm_Imp_Log.Btn_Ok.PerformClick()
+    End Sub
+
     Private Shared Function Righe(X_File As String, X_Inizio As String) As List(Of String)
         Return File.ReadAllLines(X_File).Where(Function(X_R) X_R.StartsWith(X_Inizio)).ToList
     End Function
@@ -127,22 +134,16 @@ Public Class Gestione_Test
         Frm_Imp_Log.Show()
         Frm_Imp_Log.Rdb_Tra.Checked = True
         Frm_Imp_Log.Rdb_No_S.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         Assert.Equal(Color.Yellow, Frm_Imp_Log.Lbl_Avvi.BackColor)
         Frm_Imp_Log.Btn_Clear.PerformClick()
         Frm_Imp_Log.Rdb_Tra.Checked = True
         Assert.True(Frm_Imp_Log.Pan_Sc.Visible And Frm_Imp_Log.Pan_Sc.Enabled)
         Frm_Imp_Log.Rdb_Sost.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         ' The next transfer, with neither button chosen, keeps the log that is there.
         Frm_Imp_Log.Rdb_Tra.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         Assert.Equal(Color.Yellow, Frm_Imp_Log.Lbl_Avvi.BackColor)
         Frm_Imp_Log.Btn_Clear.PerformClick()
         Frm_Imp_Log.Btn_End.PerformClick()
@@ -166,9 +167,7 @@ Public Class Gestione_Test
         ' A file gone before Ok: no log row is written from an unread header.
         Frm_Imp_Log.Show()
         Frm_Imp_Log.Rdb_Tra.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "altro.exp")
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(Path.Combine(X_Dir, "altro.exp"))
         Assert.Single(Messaggi, Function(X_M) X_M.StartsWith("Error : "))
         Assert.Equal("1", Valore("SELECT COUNT(*) FROM ELEN_LOG"))
         Assert.Equal("Y", Valore("SELECT LOG_IN_USO FROM ELEN_LOG"))
@@ -179,9 +178,7 @@ Public Class Gestione_Test
         Frm_Imp_Log.Btn_Clear.PerformClick()
         Frm_Imp_Log.Rdb_Tra.Checked = True
         Frm_Imp_Log.Rdb_Sost.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         Frm_Imp_Log.Btn_End.PerformClick()
         Assert.Equal(2, Messaggi.Where(Function(X_M) X_M.StartsWith("Error : ")).Count)
         Assert.Equal("1", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7"))
@@ -207,9 +204,7 @@ Public Class Gestione_Test
                                    X_Tim.Stop()
                                    Frm_Imp_Log.Rdb_Tra.Checked = True
                                    Frm_Imp_Log.Rdb_No_S.Checked = True
-                                   Frm_Imp_Log.Lbl_Avvi_2.Text = Path.Combine(X_Dir, "IQ1TST_HUN_F111MN_7.exp")
-                                   Frm_Imp_Log.Btn_Ok.Visible = True
-                                   Frm_Imp_Log.Btn_Ok.PerformClick()
+                                   Importa(Path.Combine(X_Dir, "IQ1TST_HUN_F111MN_7.exp"))
                                    Frm_Imp_Log.Btn_Clear.PerformClick()
                                    Frm_Imp_Log.Btn_End.PerformClick()
                                End Sub
@@ -235,9 +230,7 @@ Public Class Gestione_Test
 
         Frm_Imp_Log.Show()
         Frm_Imp_Log.Rdb_Adg.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
 
         Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_ATT WHERE LOG_NUM = 7 AND LOG_CALL_USE = 'IQ1TST'"))
         Assert.Equal("15/03/2026", Valore("SELECT LOG_DATE FROM LOG_ATT WHERE LOG_QSO_CALL = 'IK2AAA'"))
@@ -249,9 +242,7 @@ Public Class Gestione_Test
 
         ' The same file again: every QSO is already in the log.
         Frm_Imp_Log.Rdb_Adg.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         Frm_Imp_Log.Btn_End.PerformClick()
         Assert.Equal("3", Valore("SELECT COUNT(*) FROM LOG_ATT"))
     End Sub
@@ -263,9 +254,7 @@ Public Class Gestione_Test
         File.WriteAllText(X_File, "<EOH><CALL:6>IK2AAA<QSO_DATE:8>20260315<TIME_ON:6>140509<BAND:3>20M<MODE:3>SSB<EOR>")
         Frm_Imp_Log.Show()
         Frm_Imp_Log.Rdb_Adg.Checked = True
-        Frm_Imp_Log.Lbl_Avvi_2.Text = X_File
-        Frm_Imp_Log.Btn_Ok.Visible = True
-        Frm_Imp_Log.Btn_Ok.PerformClick()
+        Importa(X_File)
         Frm_Imp_Log.Btn_End.PerformClick()
 
         Assert.Equal("2", Valore("SELECT LOG_QSO_PROG FROM LOG_HUN WHERE LOG_QSO_CALL = 'IK2AAA'"))
